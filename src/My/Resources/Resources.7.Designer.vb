@@ -1,0 +1,552 @@
+Namespace My.Resources
+
+    Partial Friend Module Resources
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintFunctionEnable() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintFunctionEnable", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintReceiversName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintReceiversName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServiceEnable() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServiceEnable", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServiceName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServiceName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServicePlaceName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServicePlaceName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServicePrinterInfo() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServicePrinterInfo", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServicePrinterName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PrintServicePrinterName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PriorityJobChangeLock() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PriorityJobChangeLock", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ProductURL() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ProductURL", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerFileServer() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerFileServer", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerMode() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerMode", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerNdsContext() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerNdsContext", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerNdsTree() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerNdsTree", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerPassword() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerPassword", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerQueueScanRate() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerQueueScanRate", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerServerName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PServerServerName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PublicAccountStop() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PublicAccountStop", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PublicBoxLimit() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PublicBoxLimit", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PublicUser() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_PublicUser", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_QuickSend() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_QuickSend", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort1() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort1", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort2() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort2", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort3() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort3", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort4() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort4", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort5() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort5", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort6() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_RawPort6", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel01() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel01", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel02() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel02", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel03() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel03", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel04() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel04", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel05() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel05", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel06() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel06", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel07() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel07", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel08() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel08", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel09() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel09", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel10() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel10", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel11() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel11", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel12() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel12", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel13() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel13", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel14() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel14", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel15() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel15", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel16() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel16", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel17() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel17", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel18() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel18", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel19() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel19", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel20() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ReferLevel20", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Resolution() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Resolution", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Result() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Result", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SavePowerKey() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SavePowerKey", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceEnable() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceEnable", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServicePlaceName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServicePlaceName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceScannerInfo() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceScannerInfo", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceScannerName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceScannerName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceTimeOut() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanServiceTimeOut", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanToUSB() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ScanToUSB", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Searchablepdf() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Searchablepdf", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SecondaryWinsServerIpAddress() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SecondaryWinsServerIpAddress" &
+                        "", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SecurityLevel() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SecurityLevel", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SecurityProtocol() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SecurityProtocol", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SendAddressLimit() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SendAddressLimit", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SerialNumber() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SerialNumber", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ServerAddress() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ServerAddress", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ServiceEmail() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ServiceEmail", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ServiceNumber() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_ServiceNumber", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SiteInfo() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SiteInfo", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SiteName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SiteName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Size() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_Size", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SleepMode() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SleepMode", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SleepModeSetting() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SleepModeSetting", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmbName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmbName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmbSendingEnable() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmbSendingEnable", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeAutomaticObtain() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeAutomaticObtain", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeCondition() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeCondition", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeEnable() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeEnable", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeEncryption() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeEncryption", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeEncryptSetting() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeEncryptSetting", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimePrintInfomation() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimePrintInfomation", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeSignature() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeSignature", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeUntrustedMail() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SmimeUntrustedMail", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpContextName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpContextName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpDiscoveryUser() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpDiscoveryUser", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpDiscoveryUserName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpDiscoveryUserName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpEnable() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpEnable", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpReadCommunityName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpReadCommunityName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpReadUserName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpReadUserName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpSecurityLevel() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpSecurityLevel", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpUdpPortNo() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpUdpPortNo", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpUserName() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpUserName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpV1() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpV1", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpV1V2() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpV1V2", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpV3() As String
+            Get
+                Return ResourceManager.GetString("DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ColumnName_SnmpV3", resourceCulture)
+            End Get
+        End Property
+    End Module
+End Namespace
