@@ -4,9 +4,8 @@ Option Explicit On
 
 Namespace My.Resources
 
-    Friend Module Resources
+    Partial Friend Module Resources
 
-        Private resourceCulture As Global.System.Globalization.CultureInfo
 
         Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_ListColumn_AuthModeSetting() As String
             Get

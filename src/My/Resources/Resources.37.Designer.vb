@@ -1,8 +1,7 @@
 Namespace My.Resources
 
-    Friend Module Resources
+    Partial Friend Module Resources
 
-        Private resourceCulture As Global.System.Globalization.CultureInfo
 
         Friend ReadOnly Property DRADEVIO_bt_psa_v4_Plugin_CaldaLio_GUI_MdiChild_AdminSetting_Network_LDAP_MfpServerSetting_pnlDetail_grpSetting_ctlLdapTimeOut_lblTitle_Acs() As String
             Get

@@ -1,0 +1,2 @@
+' Stand-in for the host program's SDK (see README): assembly attributes.
+<Assembly: System.Reflection.AssemblyTitle("PsaSdk")>
