@@ -35,6 +35,7 @@ Public Class CCaldaLio
     ''' </summary>
     ''' <returns>DeviceInfoフォーム</returns>
     Protected Overrides Function GetDeviceInfoFormImpl() As Form
+        Library.CResource.LogFolderPath = LogFolderPath
         Library.CResource.CreateLogFile("")
 
         ' 制御クラス
@@ -649,6 +650,18 @@ Public Class CCaldaLioTypes
         AuthDeviceInfoType
         AddressPageName
         AuthProhibitionSetting
+    End Enum
+
+    ''' <summary>
+    ''' 編集状態の表示文字列の位置（CParameterInfoのEditModeListの添字）
+    ''' </summary>
+    Public Enum EditFlagType
+        add = 0
+        delete
+        edit
+        nodata
+        none
+        err
     End Enum
 End Class
 

@@ -40,7 +40,7 @@ Namespace GUI
             Return ""
         End Function
 
-        Public Function GetBindDirectionName(ByVal strBindDirection As String, ByVal enmSendGroupType As Common.CEnumDefine.SendGroupType) As String
+        Public Function GetBindDirectionName(ByVal strBindDirection As String, ByVal enmSendGroupType As DataObjectV422.Device.Common.CEnumDefine.SendGroupType) As String
             Select Case strBindDirection
                 Case "Left"
                     Return myBindDirectionNameLeft

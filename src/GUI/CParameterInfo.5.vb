@@ -32,8 +32,8 @@ Namespace GUI
 
         Private Sub ClearUpdateCounter()
             Dim i As Integer
-            ' Throws if myIsErrorNode is Nothing; both arrays are reset before each recomputation
-            ' so old flags cannot keep the write button enabled or disabled.
+            ' Both arrays are reset before each recomputation so old flags cannot keep the write
+            ' button enabled or disabled.
             For i = 0 To UBound(myIsErrorNode)
                 myIsErrorNode(i) = False        ' [\tG[ʒm]
                 myIsEditedNode(i) = False       ' [ύXʒm]

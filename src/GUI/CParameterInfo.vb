@@ -136,19 +136,19 @@ Partial Public Class CParameterInfo
     Private myWriteButton As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Until this array is created it is Nothing, and indexing it throws. Once created with New
-    ''' Boolean(n), every entry starts False, which marks no error.
+    ''' One entry per section number, 0 to TreeItem_BoxSetting. Every entry starts False, which
+    ''' marks no error.
     ''' </summary>
-    Private myIsErrorNode As Boolean() 'エラーがあったらTrue
+    Private myIsErrorNode(TreeItem_BoxSetting) As Boolean 'エラーがあったらTrue
     ''' <summary>
     ''' Every entry starts False, just as in myIsErrorNode, so a node counts as unedited until it is
     ''' set.
     ''' </summary>
-    Private myIsEditedNode As Boolean() 'editedの設定があったらTrue
+    Private myIsEditedNode(TreeItem_BoxSetting) As Boolean 'editedの設定があったらTrue
 
 
     Private myWellUse As String
-    Private myServerType As String()
+    Private myServerType(5) As String
 
     ''' <summary>
     ''' Like the other display strings here, this starts as Nothing. The &amp; operator treats
@@ -291,9 +291,9 @@ Partial Public Class CParameterInfo
     'エラーリスト
     Private myAdminErrorList As CErrorItemCollection
     ''' <summary>
-    ''' This stays Nothing until assigned, so indexing by weekday before that throws.
+    ''' Seven names, indexed by weekday from 0 (Sunday) to 6 (Saturday).
     ''' </summary>
-    Private myWeekDayName As String()
+    Private myWeekDayName(6) As String
     Private myRunSettingColumn As CListView.CListColumnCollection
     Private myStartRunning As String
 

@@ -165,6 +165,24 @@ Namespace MainControl
 #Region "Private Methods"
 
         ''' <summary>
+        ''' 読み込み：ローカルファイル管理はローカルファイルから(形式4.0はV4の読み込み)、それ以外はMFP機から
+        ''' </summary>
+        Private Function executeLoad() As Boolean
+            m_LoadResult = False
+            If m_DeviceManagementInfo.IsLocalFileManagement Then
+                Dim backup_data As BackupV422.CCommonBackupContainer = BackupV422.CBackupDataFactory.LoadFromFileWithCrypto(m_DataFolderPath & m_DeviceManagementInfo.LocalFileName, m_CaldaLio.CryptoKey)
+                If backup_data IsNot Nothing AndAlso backup_data.FileHeader.FileFormatVersion.Equals("4.0") Then
+                    loadLocalMfpInfoV4()
+                Else
+                    loadLocalMfpInfo()
+                End If
+            Else
+                loadMfpInfo()
+            End If
+            Return m_LoadResult
+        End Function
+
+        ''' <summary>
         ''' MFP機からの読み込み結果をIFに渡す
         ''' </summary>
         ''' <remarks></remarks>
@@ -341,7 +359,7 @@ Namespace MainControl
         ''' <param name="source"></param>
         ''' <returns>Source</returns>
         ''' <remarks></remarks>
-        Private Function ChgDecimalpoint(ByRef source As String) As String
+        Private Shared Function ChgDecimalpoint(ByRef source As String) As String
             Dim SrcVal As String = source
             ' A null or empty value is returned unchanged.
             If String.IsNullOrEmpty(SrcVal) Then Return source
@@ -367,7 +385,7 @@ Namespace MainControl
             Return SrcVal
         End Function
 
-        Private Function ChgDecimalpoint(ByRef source As CProgramKey) As Boolean
+        Private Function ChgDecimalpoint(ByRef source As Device.Address.CProgramKey) As Boolean
             Try
 
                 With source.ScanConfiguration.OriginalSize

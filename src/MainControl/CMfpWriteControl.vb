@@ -73,6 +73,18 @@ Namespace MainControl
 
         End Function
 
+        ''' <summary>
+        ''' 書き込み：ローカルファイル管理はローカルファイルへ、それ以外はMFP機へ
+        ''' </summary>
+        Private Function executeWrite() As Boolean
+            If Me.m_DeviceManagementInfo.IsLocalFileManagement Then
+                writeMfpToFile()
+            Else
+                writeMfpInfo()
+            End If
+            Return m_LoadResult
+        End Function
+
         '2014.04.01 書き込み処理の中にファイルへの書き込みとデータの再読込の機能を移動 Start
         '新規にMFP情報を書き込んで
         '読込みし直す

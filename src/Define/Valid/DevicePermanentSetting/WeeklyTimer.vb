@@ -13,7 +13,7 @@ Namespace Define.Valid.DevicePermanentSetting
         ''' ErrorLists.
         ''' </summary>
         Overloads Shared Function Valids(ByVal objCheckObject As DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Permanent.CWeeklyTimer, _
-                                         ByVal objDefObject As DevicePermanentSetting.CWeeklyTimer) As Boolean
+                                         ByVal objDefObject As Objects.DevicePermanentSetting.CWeeklyTimer) As Boolean
 
             ' ErrorLists is shared, so it is cleared first to keep failures from an earlier call
             ' out of this result.

@@ -12,7 +12,7 @@ Namespace Define.Valid.DevicePermanentSetting
         ''' Checks one month's working-day setting (year, month, list size and each day entry)
         ''' against the definition. Returns False when any check fails.
         ''' </summary>
-        Public Overloads Shared Function Valids(ByVal objCheckObject As Permanent.CWorkingDaySetting, ByVal objDefObject As DevicePermanentSetting.CWorkingDayInf) As Boolean
+        Public Overloads Shared Function Valids(ByVal objCheckObject As Permanent.CWorkingDaySetting, ByVal objDefObject As Objects.DevicePermanentSetting.CWorkingDayInf) As Boolean
 
             'エラーリストの初期化
             ErrorLists.Clear()

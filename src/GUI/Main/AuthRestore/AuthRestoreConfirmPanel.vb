@@ -74,6 +74,36 @@ Public Class AuthRestoreConfirmPanel
 
     Public Event OnNextEvent As IWizardPanel.OnNextEventEventHandler Implements IWizardPanel.OnNextEvent
 
+    '------------------------------------------------------------------------
+    'Name :setListView
+    'Abstract : バックアップデータ（ユーザー数・トラック数・ICカード種類）を一覧に表示する
+    '------------------------------------------------------------------------
+    Private Sub setListView()
+        Dim intMaxCount, intEntryCount, intEmptyCount, intErrorCount As Integer
+
+        lstRestoreData.Columns.Clear()
+        lstRestoreData.Items.Clear()
+        lstRestoreData.Columns.Add(CResource.GetResource("ColumnName_Item", "", ""), 300)
+        lstRestoreData.Columns.Add(CResource.GetResource("ColumnName_Value", "", ""), 240)
+
+        With m_AuthRestoreSetting.Device.DeviceDataB02
+            If DoUserSetting(.Authentication.AuthSetting) Then
+                Utility.CUser.DataCount(.Authentication, intMaxCount, intEntryCount, intEmptyCount, intErrorCount)
+                lstRestoreData.Items.Add(CResource.GetResource("GUI.Main.AuthRestore.UserCount", "", "")).SubItems.Add(CStr(intEntryCount))
+            End If
+            If DoTrackSetting(.Authentication.AuthSetting) Then
+                Utility.CTrack.DataCount(.Authentication, intMaxCount, intEntryCount, intEmptyCount, intErrorCount)
+                lstRestoreData.Items.Add(CResource.GetResource("GUI.Main.AuthRestore.TrackCount", "", "")).SubItems.Add(CStr(intEntryCount))
+            End If
+            ' The card type is listed only when the backup authenticates at all and has a card
+            ' type with a name.
+            Dim sCardType As String = GetResourceCardTypeName(.DeviceAdminSetting.PermanentSetting.AuthDeviceSetting.CardAuthSetting.CardType)
+            If Not IsAuthSettingNone(.Authentication.AuthSetting) AndAlso sCardType <> "" Then
+                lstRestoreData.Items.Add(CResource.GetResource("DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.Setting.Authentication.User.FEdit.tbFuncLimit.tabICAuth.lblICType", "", "")).SubItems.Add(sCardType)
+            End If
+        End With
+    End Sub
+
 #Region "デバイス情報データをユーザー認証設定クラスに依存するギミック"
     ''' <summary>
     ''' True only for MainUnitCertification and NetworkUserCode. Unknown modes give False.

@@ -130,7 +130,7 @@ Namespace GUI.MdiChild.AuthSetting
 
         End Function
 
-        Public Sub DispListView()
+        Public Overrides Sub DispListView()
             Dim i As Int32
             Dim lstItem As ListViewItem
 
@@ -809,7 +809,7 @@ Namespace GUI.MdiChild.AuthSetting
 
 #Region "Button Enabled"
 
-        Public Sub SetButtonsEnabled()
+        Public Overrides Sub SetButtonsEnabled()
 
             Dim dataEmpty As CParameterInfo.DataEmptyStatus
             Dim dataExist As CParameterInfo.DataExistStatus
@@ -1069,7 +1069,7 @@ Namespace GUI.MdiChild.AuthSetting
         ''' Works on the selected departments, or on all of them when nothing is selected. An empty
         ''' collection shows an error and stops.
         ''' </summary>
-        Public Sub ClearCounterProcess()
+        Public Overrides Sub ClearCounterProcess()
 
             Dim fCounterClear As Track.FCounterClear
             Dim intLoopNo As Int32
@@ -1131,7 +1131,7 @@ Namespace GUI.MdiChild.AuthSetting
 
         End Sub
 
-        Public Sub CounterLimitSettingProcess()
+        Public Overrides Sub CounterLimitSettingProcess()
 
             Dim fCounterLimit As Track.FCounterLimit
             Dim intLoopNo As Int32
@@ -1277,7 +1277,7 @@ Namespace GUI.MdiChild.AuthSetting
             Me.btnAdd_AcsD.PerformClick()
         End Sub
 
-        Public Sub PasteProcess()
+        Public Overrides Sub PasteProcess()
 
             Dim objPasteCollection As DataObjectV422.Device.UserAuth.CTrackInfoCollection
             Dim intLoopNo As Int32
@@ -1432,7 +1432,7 @@ Namespace GUI.MdiChild.AuthSetting
 
         End Function
 
-        Public Sub CopyProcess()
+        Public Overrides Sub CopyProcess()
 
             Dim objCopyCollection As New DataObjectV422.Device.UserAuth.CTrackInfoCollection()
             Dim intLoopNo As Int32

@@ -3,7 +3,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
 Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth
 Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
 Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.Utility
-Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine
+Imports CEnumDefine = DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common.CEnumDefine
 Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.Setting
 
 Namespace GUI.MdiChild.AuthSetting
@@ -136,7 +136,7 @@ Public Class MfpUserSetting
         End With
     End Function
 
-    Public Sub DispListView()
+    Public Overrides Sub DispListView()
         Dim intItemNo As Integer
         Dim objListViewItem As ListViewItem
         Dim i As Integer
@@ -764,7 +764,7 @@ Public Class MfpUserSetting
     ''' <summary>
     ''' Maps a collection index, as kept in row Tags, to the current user.
     ''' </summary>
-    Private Default Property [GetObject](ByVal intObjectIndex As Integer) As CUserInfo
+    Private Property [GetObject](ByVal intObjectIndex As Integer) As CUserInfo
         Get
             Return m_DeviceInfo.DeviceData.Authentication.UserCollection.Item(intObjectIndex)
         End Get
@@ -805,7 +805,7 @@ Public Class MfpUserSetting
 
 
     'Button Enabled
-    Public Sub SetButtonsEnabled()
+    Public Overrides Sub SetButtonsEnabled()
         Dim bolAllEdited, bolDeleted As Boolean
         Dim emptyStatus As CParameterInfo.DataEmptyStatus
         Dim existStatus As CParameterInfo.DataExistStatus
@@ -1030,7 +1030,7 @@ Public Class MfpUserSetting
     ''' カウンタークリア実行用
     ''' </summary>
     ''' <remarks></remarks>
-    Public Sub ClearCounterProcess()
+    Public Overrides Sub ClearCounterProcess()
         If Me.m_DeviceInfo.DeviceData.Authentication.UserCollection.Count = 0 Then
             Me.myMessageBox.ShowErrorMsg("Error_NoData", "")
             Return
@@ -1086,7 +1086,7 @@ Public Class MfpUserSetting
 #End Region
 
 #Region "制限設定"
-    Public Sub CounterLimitSettingProcess()
+    Public Overrides Sub CounterLimitSettingProcess()
         If Me.m_DeviceInfo.DeviceData.Authentication.UserCollection.Count = 0 Then
             Me.myMessageBox.ShowErrorMsg("Error_NoData", "")
             Return
@@ -1206,7 +1206,7 @@ Public Class MfpUserSetting
     End Sub
 
 #Region "貼付け"
-    Public Sub PasteProcess()
+    Public Overrides Sub PasteProcess()
         Dim listIndex As Integer
         Dim objStatus As CEnumDefine.EEditFlag
         Dim pasteIndex As Integer
@@ -1342,7 +1342,7 @@ Public Class MfpUserSetting
 #End Region
 
 #Region "コピー"
-    Public Sub CopyProcess()
+    Public Overrides Sub CopyProcess()
         Dim objUserInfo As CUserInfo
         Dim intListIndex As Integer
         Dim objInfoCollection As New CUserInfoCollection
@@ -1393,7 +1393,7 @@ Public Class MfpUserSetting
     Private Sub btnICCard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnICCard.Click
         Me.CardIdSerialRead()
     End Sub
-    Public Sub CardIdSerialRead()
+    Public Overrides Sub CardIdSerialRead()
         ' Nothing happens without card authentication, or when the reader component reports itself
         ' not installed.
         If Not m_DeviceInfo.DeviceDataB02.DeviceAdminSetting.PermanentSetting.AuthDeviceSetting.IsCardAuth Then

@@ -251,6 +251,8 @@ Namespace GUI.Setting.Authentication
 
             '数値範囲のチェック用に最大値を取得する
             myLimitMaxTotal = GetMax(objTrackSetting.TotalPrint.Limit)
+            myLimitMaxColor = GetMax(objTrackSetting.ColorPrint.Limit)
+            myLimitMaxBw = GetMax(objTrackSetting.BwPrint.Limit)
             ' The lower bound shown is 1 because VaridatorItem rejects any value below 1.
             objLabelTotal.Text = "(1-" + myLimitMaxTotal.ToString + ")"
             objLabelColor.Text = "(1-" + myLimitMaxColor.ToString + ")"
@@ -295,6 +297,8 @@ Namespace GUI.Setting.Authentication
 
             '数値範囲のチェック用に最大値を取得する
             myLimitMaxTotal = GetMax(objAuthUserSetting.TotalPrint.Limit)
+            myLimitMaxColor = GetMax(objAuthUserSetting.ColorPrint.Limit)
+            myLimitMaxBw = GetMax(objAuthUserSetting.BwPrint.Limit)
             objLabelTotal.Text = "(1-" + myLimitMaxTotal.ToString + ")"
             objLabelColor.Text = "(1-" + myLimitMaxColor.ToString + ")"
             objLabelbw.Text = "(1-" + myLimitMaxBw.ToString + ")"

@@ -1,0 +1,23 @@
+' Stand-in for the host program's SDK (see README): converts v3.1 data to the v3.0 format.
+Namespace DRADEVIO.bt.psa.v4.DataConvertV422.UnityToUnity.V31toV30
+    ''' <summary>
+    ''' Converts a v3.1 device and its settings to the v3.0 format; both hold the v4.22 XML.
+    ''' </summary>
+    Public Class CConvertDevice
+
+        Public Shared Function DeviceToV30(ByVal objDevice As DRADEVIO.bt.psa.v3.DataObjectV31.CDevice) As DRADEVIO.bt.psa.v3.DataObjectV30.CDevice
+            Dim objResult As New DRADEVIO.bt.psa.v3.DataObjectV30.CDevice
+            objResult.Data = objDevice.Data
+            objResult.DeviceDataB02 = DataDataToV30(objDevice.DeviceDataB02)
+            Return objResult
+        End Function
+
+        Public Shared Function DataDataToV30(ByVal objDeviceData As DRADEVIO.bt.psa.v3.DataObjectV31.CDeviceData) As DRADEVIO.bt.psa.v3.DataObjectV30.CDeviceData
+            If objDeviceData Is Nothing Then
+                Return Nothing
+            End If
+            Return New DRADEVIO.bt.psa.v3.DataObjectV30.CDeviceData With {.Data = objDeviceData.Data}
+        End Function
+
+    End Class
+End Namespace

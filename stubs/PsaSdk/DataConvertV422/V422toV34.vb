@@ -1,0 +1,25 @@
+' Stand-in for the host program's SDK (see README): converts v4.22 data to the v3.4 format.
+Imports DRADEVIO.bt.psa.v4.DataObjectV422
+
+Namespace DRADEVIO.bt.psa.v4.DataConvertV422.UnityToUnity.V422toV34
+    ''' <summary>
+    ''' Converts a v4.22 device and its settings to the v3.4 format.
+    ''' </summary>
+    Public Class CConvertDevice
+
+        Public Shared Function DeviceToV34(ByVal objDevice As CDevice) As DRADEVIO.bt.psa.v4.DataObjectV34.CDevice
+            Dim objResult As New DRADEVIO.bt.psa.v4.DataObjectV34.CDevice
+            objResult.Data = CConvertXml.ToXml(objDevice)
+            objResult.DeviceDataB02 = DataDataToV34(objDevice.DeviceDataB02)
+            Return objResult
+        End Function
+
+        Public Shared Function DataDataToV34(ByVal objDeviceData As Device.CDeviceData) As DRADEVIO.bt.psa.v4.DataObjectV34.CDeviceData
+            If objDeviceData Is Nothing Then
+                Return Nothing
+            End If
+            Return New DRADEVIO.bt.psa.v4.DataObjectV34.CDeviceData With {.Data = CConvertXml.ToXml(objDeviceData)}
+        End Function
+
+    End Class
+End Namespace

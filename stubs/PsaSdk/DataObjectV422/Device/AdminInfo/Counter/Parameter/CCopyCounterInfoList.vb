@@ -1,0 +1,32 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminInfo.Counter.Parameter
+    ''' <summary>
+    ''' Copy counters.
+    ''' </summary>
+    Public Class CCopyCounterInfoList
+        Inherits List(Of CCounterValue)
+
+        ''' <summary>Copy counter types (the names are the resource keys' last parts).</summary>
+        Public Enum ETotalCopyCounterType
+            Total
+            BwTotal
+            BwLarge
+            FullColorTotal
+            FullColorLarge
+            MonoColorTotal
+            MonoColorLarge
+            BiColorTotal
+            BiColorLarge
+        End Enum
+
+        ''' <summary>The count of a type, -1 when the device has none.</summary>
+        Public Function GetByType(ByVal enmType As ETotalCopyCounterType) As Long
+            Return CCounterValue.Find(Me, enmType.ToString())
+        End Function
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

@@ -1,0 +1,15 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Network
+    ''' <summary>
+    ''' NetWare settings.
+    ''' </summary>
+    Public Class CNetWare
+        Public Property PServerList As Parameter.CPServerList = New Parameter.CPServerList
+        Public Property NPrinterList As Parameter.CNPrinterList = New Parameter.CNPrinterList
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

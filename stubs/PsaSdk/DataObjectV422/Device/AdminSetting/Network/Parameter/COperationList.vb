@@ -1,0 +1,14 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Network.Parameter
+    ''' <summary>
+    ''' The IPP operations.
+    ''' </summary>
+    Public Class COperationList
+        Inherits List(Of COperation)
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

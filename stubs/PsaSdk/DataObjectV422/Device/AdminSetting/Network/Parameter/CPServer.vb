@@ -1,0 +1,14 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Network.Parameter
+    ''' <summary>
+    ''' One NetWare print server.
+    ''' </summary>
+    Public Class CPServer
+        Public Property Index As String = ""
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

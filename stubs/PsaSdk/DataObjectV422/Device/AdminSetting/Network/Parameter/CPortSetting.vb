@@ -1,0 +1,17 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Network.Parameter
+    ''' <summary>
+    ''' One RAW port.
+    ''' </summary>
+    Public Class CPortSetting
+        Public Property Index As String = ""
+        Public Property Enable As String = "false"
+        Public Property PortNo As String = ""
+        Public Property PrintSetting As CRawPrintSetting = New CRawPrintSetting
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

@@ -1,0 +1,15 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Network.Parameter
+    ''' <summary>
+    ''' One shared printer.
+    ''' </summary>
+    Public Class CSmbPrinter
+        Public Property Index As String = ""
+        Public Property Name As String = ""
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

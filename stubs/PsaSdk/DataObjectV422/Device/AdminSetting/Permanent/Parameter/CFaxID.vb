@@ -1,0 +1,14 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Permanent.Parameter
+    ''' <summary>
+    ''' The fax number of the device.
+    ''' </summary>
+    Public Class CFaxID
+        Public Property ID As String = ""
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

@@ -1,0 +1,16 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Permanent.Parameter
+    ''' <summary>
+    ''' One refer (licence) group.
+    ''' </summary>
+    Public Class CReferLicenceGroup
+        Public Property ReferGroupNo As String = ""
+        Public Property ReferGroupName As String = ""
+        Public Property ReferPossibleLevel As String = ""
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

@@ -1,0 +1,15 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Permanent.Parameter
+    ''' <summary>
+    ''' SIP fax adapter.
+    ''' </summary>
+    Public Class CSipFax
+        Public Property AdapterIPAddress As String = ""
+        Public Property AdapterPortNo As String = ""
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

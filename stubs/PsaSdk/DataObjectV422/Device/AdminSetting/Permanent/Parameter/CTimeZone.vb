@@ -1,0 +1,16 @@
+' Stand-in for the host program's SDK (see README).
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Permanent.Parameter
+    ''' <summary>
+    ''' Offset of the time zone from GMT.
+    ''' </summary>
+    Public Class CTimeZone
+        Public Property GmtDirection As String = ""
+        Public Property Hour As String = ""
+        Public Property Minute As String = ""
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+End Namespace

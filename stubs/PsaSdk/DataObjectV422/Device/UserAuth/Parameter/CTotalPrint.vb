@@ -1,0 +1,39 @@
+' Stand-in for the host program's SDK (see README).
+Imports System.Xml.Serialization
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
+
+Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
+
+    ''' <summary>
+    ''' The total print limit of a user or an account.
+    ''' </summary>
+    Public Class CTotalPrint
+        ''' <summary>"true"/"false"; IsLimitOn reads it as Boolean.</summary>
+        Public Property LimitOn As String = "false"
+        Public Property Limit As String = "0"
+
+        <XmlIgnore()> Public Property IsLimitOn As Boolean
+            Get
+                Return ToBoolean(LimitOn)
+            End Get
+            Set(ByVal value As Boolean)
+                LimitOn = ToText(value)
+            End Set
+        End Property
+
+        ''' <summary>The limit as a number (0 when it is not one).</summary>
+        <XmlIgnore()> Public ReadOnly Property LimitValue As Integer
+            Get
+                Dim intValue As Integer
+                Integer.TryParse(Limit, intValue)
+                Return intValue
+            End Get
+        End Property
+
+        ''' <summary>True when obj holds the same values.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return SameValues(Me, obj)
+        End Function
+    End Class
+
+End Namespace

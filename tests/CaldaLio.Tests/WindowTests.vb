@@ -1,0 +1,399 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine
+Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.DeviceManagement
+Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio
+Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.Main
+Imports DRADEVIO.bt.psa.v4.SdkLibV422
+Imports DataObjectV422 = DRADEVIO.bt.psa.v4.DataObjectV422
+Imports EEditFlag = DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common.CEnumDefine.EEditFlag
+Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTreeNodeType
+
+''' <summary>
+''' The device window (GUI.Main.FDeviceView) opened as the host opens it, on printers of the printer
+''' stand-in (device files in PSA_DEVICE_DIR) whose device the plug-in itself builds.
+''' </summary>
+<Collection("Validater")>
+Public Class WindowTests
+
+    Private Const KEY As String = "TestKey"
+    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ' Menu positions (File = 0, Edit = 1), as the resource keys GUI_Main_FDeviceView_MenuItem_* order them.
+    Private Shared ReadOnly MENU_LOAD As Integer() = {0, 0}
+    Private Shared ReadOnly MENU_WRITE As Integer() = {0, 1}
+    Private Shared ReadOnly MENU_IMPORT_ALL As Integer() = {0, 3, 8}
+    Private Shared ReadOnly MENU_EXPORT_ALL As Integer() = {0, 4, 4}
+    Private Shared ReadOnly MENU_AUTH_RESTORE As Integer() = {0, 6}
+    Private Shared ReadOnly MENU_COPY As Integer() = {1, 4}
+    Private Shared ReadOnly MENU_PASTE As Integer() = {1, 5}
+    Private Shared ReadOnly MENU_LIMIT_TRACK As Integer() = {1, 12, 0}
+    Private Shared ReadOnly MENU_LIMIT_USER As Integer() = {1, 12, 1}
+    Private Shared ReadOnly MENU_CLEAR_TRACK As Integer() = {1, 13, 0}
+    Private Shared ReadOnly MENU_AUTH_MODE As Integer() = {1, 14, 0}
+    Private Shared ReadOnly MENU_COUNTER_DIVISION As Integer() = {1, 14, 1}
+
+    Shared Sub New()
+        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("PSA_DEVICE_DIR")) Then
+            Environment.SetEnvironmentVariable("PSA_DEVICE_DIR", Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
+        End If
+    End Sub
+
+#Region "Helpers"
+    Private Shared Function NewRecord(ByVal strHost As String) As CDeviceManagementInfo
+        Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
+                                                         .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
+                                                         .FWVersion = "4.0", .MarketArea = "Japan"}
+        For Each enmFunction As CEnumDefine.EFunction In {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER, CEnumDefine.EFunction.ADDRESS,
+                                                          CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
+            objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
+        Next
+        Return objRecord
+    End Function
+
+    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
+        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
+                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
+    End Function
+
+    ''' <summary>
+    ''' A printer whose device the plug-in builds for a new local file (its dialogs answered with their
+    ''' defaults), with accounts and users set as given; its host address.
+    ''' </summary>
+    Private Shared Function NewPrinter(ByVal strAuthType As String, ByVal strTrackType As String, ParamArray strTrackNames As String()) As String
+        Dim strHost As String = "window-" & Guid.NewGuid().ToString("N")
+        Dim strFile As String = m_DataFolder & strHost & ".dat"
+        Dim objPlugin As CCaldaLio = NewPlugin(NewRecord(strHost))
+        Using objTimer As New Timer With {.Interval = 200}
+            AddHandler objTimer.Tick, Sub()
+                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
+                                                  objForm.AcceptButton.PerformClick()
+                                              End If
+                                          Next
+                                      End Sub
+            objTimer.Start()
+            Assert.True(objPlugin.SaveLocalFile("", "", strFile, KEY))
+        End Using
+
+        Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
+        With objDevice.DeviceDataB02.Authentication
+            .AuthSetting.AuthMode.AuthType = strAuthType
+            .AuthSetting.TrackMode.TrackType = strTrackType
+            For Each strName As String In strTrackNames
+                Dim objTrack As New DataObjectV422.Device.UserAuth.CTrackInfo With {.EditFlag = EEditFlag.None}
+                objTrack.TrackSetting.TrackName = strName
+                .TrackCollection.Add(objTrack)
+            Next
+        End With
+        CDeviceStore.Save(strHost, objDevice, "")
+        Return strHost
+    End Function
+
+    ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
+    Private Shared Function OpenWindow(ByVal objRecord As CDeviceManagementInfo) As FDeviceView
+        Dim objForm As FDeviceView = CType(NewPlugin(objRecord).GetDeviceInfoForm(), FDeviceView)
+        objForm.Show()
+        Return objForm
+    End Function
+
+    Private Shared Function FindControl(Of T As Control)(ByVal objForm As Form, ByVal strName As String) As T
+        Return CType(objForm.Controls.Find(strName, True)(0), T)
+    End Function
+
+    ''' <summary>The tree node of the function, Nothing when the tree has none.</summary>
+    Private Shared Function FindNode(ByVal objForm As Form, ByVal enmType As NodeType) As TreeNode
+        Dim colNodes As New List(Of TreeNode)
+        Dim objAdd As Action(Of TreeNodeCollection) = Nothing
+        objAdd = Sub(colChildren)
+                     For Each objNode As TreeNode In colChildren
+                         colNodes.Add(objNode)
+                         objAdd(objNode.Nodes)
+                     Next
+                 End Sub
+        objAdd(FindControl(Of TreeView)(objForm, "tvwFunction").Nodes)
+        Return colNodes.FirstOrDefault(Function(objNode) CType(objNode.Tag, NodeType) = enmType)
+    End Function
+
+    ''' <summary>Selects the function in the tree; the view it shows (Nothing when none).</summary>
+    Private Shared Function SelectNode(ByVal objForm As Form, ByVal enmType As NodeType) As Control
+        FindControl(Of TreeView)(objForm, "tvwFunction").SelectedNode = FindNode(objForm, enmType)
+        Return FindControl(Of Panel)(objForm, "pnlView").Controls.Cast(Of Control)().FirstOrDefault()
+    End Function
+
+    Private Shared Function MenuItem(ByVal objForm As Form, ByVal intPath As Integer()) As MenuItem
+        Dim colItems As Menu.MenuItemCollection = objForm.Menu.MenuItems
+        Dim objItem As MenuItem = Nothing
+        For Each intIndex As Integer In intPath
+            objItem = colItems(intIndex)
+            colItems = objItem.MenuItems
+        Next
+        Return objItem
+    End Function
+
+    ''' <summary>
+    ''' Runs the call while a timer answers the dialogs it opens, in turn: each answer is offered
+    ''' the topmost open form and returns True once it has answered it.
+    ''' </summary>
+    Private Shared Sub RunAnswered(ByVal objCall As Action, ByVal ParamArray arrAnswers() As Func(Of Form, Boolean))
+        Dim intNext As Integer = 0
+        Using objTimer As New Timer With {.Interval = 100}
+            AddHandler objTimer.Tick, Sub()
+                                          If intNext < arrAnswers.Length AndAlso arrAnswers(intNext)(Application.OpenForms(Application.OpenForms.Count - 1)) Then
+                                              intNext += 1
+                                          End If
+                                      End Sub
+            objTimer.Start()
+            objCall()
+        End Using
+    End Sub
+
+    ''' <summary>The file dialog: types the file name and accepts it.</summary>
+    Private Shared Function ChooseFile(ByVal strFile As String) As Func(Of Form, Boolean)
+        Return Function(objForm)
+                   Dim colAll As New List(Of Control)
+                   Dim objAdd As Action(Of Control) = Nothing
+                   objAdd = Sub(ctlParent)
+                                For Each ctlChild As Control In ctlParent.Controls
+                                    colAll.Add(ctlChild)
+                                    objAdd(ctlChild)
+                                Next
+                            End Sub
+                   objAdd(objForm)
+                   Dim colNames = colAll.OfType(Of ComboBox)().Where(Function(cmb) cmb.GetType() Is GetType(ComboBox) AndAlso cmb.DropDownStyle = ComboBoxStyle.DropDown).ToList()
+                   If colNames.Count <> 1 OrElse objForm.AcceptButton Is Nothing Then
+                       Return False
+                   End If
+                   colNames(0).Text = strFile
+                   objForm.AcceptButton.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>The crypto key dialog: types the key (twice) and confirms it.</summary>
+    Private Shared Function TypeKey(ByVal objForm As Form) As Boolean
+        If Not TypeOf objForm Is GUI.Main.FileIO.FInputCryptoKey Then
+            Return False
+        End If
+        FindControl(Of TextBox)(objForm, "txtPassword").Text = KEY
+        FindControl(Of TextBox)(objForm, "txtPasswordConfirm").Text = KEY
+        FindControl(Of Button)(objForm, "btnOK").PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>The auth restore wizard: Next whenever it is enabled, until it closes.</summary>
+    Private Shared Function ClickNext(ByVal objForm As Form) As Boolean
+        If TypeOf objForm Is GUI.Main.AuthRestore.AuthRestoreWizard AndAlso FindControl(Of Button)(objForm, "btnNext_Acs").Enabled Then
+            FindControl(Of Button)(objForm, "btnNext_Acs").PerformClick()
+        End If
+        Return False
+    End Function
+
+    ''' <summary>File > Export > All from the window, to a new file; the file.</summary>
+    Private Shared Function ExportAll(ByVal objForm As FDeviceView) As String
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".bin")
+        Assert.True(MenuItem(objForm, MENU_EXPORT_ALL).Enabled)
+        RunAnswered(AddressOf MenuItem(objForm, MENU_EXPORT_ALL).PerformClick, ChooseFile(strFile), AddressOf TypeKey)
+        Assert.True(File.Exists(strFile))
+        Return strFile
+    End Function
+
+    Private Shared Function IsWriteEnabled(ByVal objForm As Form) As Boolean
+        Dim blnButton As Boolean = FindControl(Of Button)(objForm, "btnWrite_AcsD").Enabled
+        Assert.Equal(blnButton, MenuItem(objForm, MENU_WRITE).Enabled)
+        Return blnButton
+    End Function
+#End Region
+
+    <Fact>
+    Public Sub OpensOnAPrinterAndShowsTheViewOfTheSelectedFunction()
+        Using objForm As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Sales")))
+            Assert.Equal("Sales", objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0).TrackSetting.TrackName)
+            Assert.IsType(Of GUI.MdiChild.DeviceInfo.MfpCounterInfo)(SelectNode(objForm, NodeType.DeviceCounterType))
+            Assert.IsType(Of GUI.MdiChild.AuthSetting.MfpTrackSetting)(SelectNode(objForm, NodeType.AuthAccountType))
+            ' A function whose view class the plug-in lacks shows nothing.
+            Assert.Null(SelectNode(objForm, NodeType.AddressSpeedDialType))
+            Assert.False(IsWriteEnabled(objForm))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTreeAndMenusFollowTheAuthSettingsAndTheSelectedFunction()
+        ' Users with accounts: both lists are in the tree, and the account list offers its own limit
+        ' and counter items and the restore of the auth settings.
+        Using objForm As FDeviceView = OpenWindow(NewRecord(NewPrinter("Device", "AccountPassword")))
+            Assert.NotNull(FindNode(objForm, NodeType.AuthUserType))
+            SelectNode(objForm, NodeType.AuthAccountType)
+            Assert.True(MenuItem(objForm, MENU_LIMIT_TRACK).Enabled)
+            Assert.False(MenuItem(objForm, MENU_LIMIT_USER).Enabled)
+            Assert.True(MenuItem(objForm, MENU_CLEAR_TRACK).Enabled)
+            Assert.True(MenuItem(objForm, MENU_AUTH_RESTORE).Enabled)
+            SelectNode(objForm, NodeType.AuthRootType)
+            Assert.True(MenuItem(objForm, MENU_COUNTER_DIVISION).Enabled)
+            SelectNode(objForm, NodeType.DeviceCounterType)
+            Assert.False(MenuItem(objForm, MENU_LIMIT_TRACK).Enabled)
+            Assert.False(MenuItem(objForm, MENU_AUTH_RESTORE).Enabled)
+            Assert.False(MenuItem(objForm, MENU_AUTH_MODE).Enabled)
+        End Using
+
+        ' No authentication: no lists, and only the mode can be changed.
+        Using objForm As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "None")))
+            Assert.Null(FindNode(objForm, NodeType.AuthAccountType))
+            Assert.Null(FindNode(objForm, NodeType.AuthUserType))
+            SelectNode(objForm, NodeType.AuthRootType)
+            Assert.True(MenuItem(objForm, MENU_AUTH_MODE).Enabled)
+            Assert.False(MenuItem(objForm, MENU_COUNTER_DIVISION).Enabled)
+        End Using
+
+        ' Auth not loaded: no auth branch at all.
+        Dim objRecord As CDeviceManagementInfo = NewRecord(NewPrinter("Device", "AccountPassword"))
+        objRecord.LoadConfigList.ItemByFunction(CEnumDefine.EFunction.AUTH).DoLoad = False
+        Using objForm As FDeviceView = OpenWindow(objRecord)
+            Assert.Null(FindNode(objForm, NodeType.AuthRootType))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEditMarksItsNodesAndEnablesWriteAndAnErrorDisablesIt()
+        Using objForm As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Sales")))
+            Dim objTrack As DataObjectV422.Device.UserAuth.CTrackInfo = objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0)
+            Dim strCaption As String = FindNode(objForm, NodeType.AuthAccountType).Text
+
+            objTrack.TrackSetting.TrackName = "Support"
+            objTrack.EditFlag = EEditFlag.Modified
+            objForm.DeviceData = objForm.TargetDevice
+            Assert.True(IsWriteEnabled(objForm))
+            Assert.NotEqual(strCaption, FindNode(objForm, NodeType.AuthAccountType).Text)
+            Assert.True(FindNode(objForm, NodeType.AuthRootType).NodeFont.Bold)
+
+            objTrack.EditFlag = EEditFlag.Error
+            objForm.DeviceData = objForm.TargetDevice
+            Assert.False(IsWriteEnabled(objForm))
+            Assert.True(FindNode(objForm, NodeType.AuthAccountType).NodeFont.Italic)
+
+            ' An admin setting with no view open is compared with the device as loaded.
+            objTrack.EditFlag = EEditFlag.None
+            objForm.TargetDevice.DeviceData.DeviceAdminSetting.NetworkSetting.TcpSocket.PortNo = "9999"
+            objForm.DeviceData = objForm.TargetDevice
+            Assert.True(IsWriteEnabled(objForm))
+            Assert.True(FindNode(objForm, NodeType.AdminTcpSocketType).NodeFont.Bold)
+            Assert.True(FindNode(objForm, NodeType.AdminRootType).NodeFont.Bold)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WriteSendsTheEditsToThePrinterAndLoadReadsItAgain()
+        Dim strHost As String = NewPrinter("None", "AccountPassword", "Sales")
+        Using objForm As FDeviceView = OpenWindow(NewRecord(strHost))
+            With objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0)
+                .TrackSetting.TrackName = "Support"
+                .EditFlag = EEditFlag.Modified
+            End With
+            objForm.DeviceData = objForm.TargetDevice
+
+            FindControl(Of Button)(objForm, "btnWrite_AcsD").PerformClick()
+
+            Dim objPrinter As DataObjectV422.CDevice = CDeviceStore.Load(strHost, "")
+            Assert.Equal("Support", objPrinter.DeviceDataB02.Authentication.TrackCollection(0).TrackSetting.TrackName)
+            Assert.False(IsWriteEnabled(objForm))
+
+            objPrinter.DeviceDataB02.Authentication.TrackCollection(0).TrackSetting.TrackName = "Service"
+            CDeviceStore.Save(strHost, objPrinter, "")
+            MenuItem(objForm, MENU_LOAD).PerformClick()
+            Assert.Equal("Service", objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0).TrackSetting.TrackName)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportAllBringsBackTheAddressBookOfAnExport()
+        Dim strHost As String = NewPrinter("None", "None")
+        Dim objPrinter As DataObjectV422.CDevice = CDeviceStore.Load(strHost, "")
+        With objPrinter.DeviceDataB02.Address.AbbrCollection(0)
+            .Name = "Alice"
+            .EditFlag = EEditFlag.Update
+        End With
+        CDeviceStore.Save(strHost, objPrinter, "")
+
+        Using objForm As FDeviceView = OpenWindow(NewRecord(strHost))
+            Dim strFile As String = ExportAll(objForm)
+            objForm.TargetDevice.DeviceData.Address.AbbrCollection(0).Name = "Bob"
+
+            SelectNode(objForm, NodeType.AddressRootType)
+            RunAnswered(AddressOf MenuItem(objForm, MENU_IMPORT_ALL).PerformClick, ChooseFile(strFile), AddressOf TypeKey)
+
+            Assert.Equal("Alice", objForm.TargetDevice.DeviceData.Address.AbbrCollection(0).Name)
+            Assert.True(IsWriteEnabled(objForm))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AuthRestoreWritesTheUsersOfAnExportToThePrinter()
+        Dim strHost As String = NewPrinter("Device", "None")
+        Dim objPrinter As DataObjectV422.CDevice = CDeviceStore.Load(strHost, "")
+        Dim objUser As New DataObjectV422.Device.UserAuth.CUserInfo With {.EditFlag = EEditFlag.Update}
+        objUser.AuthUserSetting.UserName = "carol"
+        objPrinter.DeviceDataB02.Authentication.UserCollection.Add(objUser)
+        CDeviceStore.Save(strHost, objPrinter, "")
+
+        Using objForm As FDeviceView = OpenWindow(NewRecord(strHost))
+            Dim strFile As String = ExportAll(objForm)
+            objPrinter.DeviceDataB02.Authentication.UserCollection(0).AuthUserSetting.UserName = "erin"
+            CDeviceStore.Save(strHost, objPrinter, "")
+
+            SelectNode(objForm, NodeType.AuthRootType)
+            Assert.True(MenuItem(objForm, MENU_AUTH_RESTORE).Enabled)
+            RunAnswered(AddressOf MenuItem(objForm, MENU_AUTH_RESTORE).PerformClick, ChooseFile(strFile), AddressOf TypeKey, AddressOf ClickNext)
+
+            Assert.Equal("carol", CDeviceStore.Load(strHost, "").DeviceDataB02.Authentication.UserCollection(0).AuthUserSetting.UserName)
+            Assert.Equal("carol", objForm.TargetDevice.DeviceData.Authentication.UserCollection(0).AuthUserSetting.UserName)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CopyAndPasteCarryAccountsFromOneWindowToAnother()
+        Using objSource As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Sales")))
+            Using objTarget As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Support")))
+                SelectNode(objSource, NodeType.AuthAccountType)
+                FindControl(Of ListView)(objSource, "lstTrack").Items(0).Selected = True
+                MenuItem(objSource, MENU_COPY).PerformClick()
+                Assert.Equal(1, objSource.ClipBoardCountTrack)
+
+                SelectNode(objTarget, NodeType.AuthAccountType)
+                ' With no row selected the copy is appended.
+                FindControl(Of ListView)(objTarget, "lstTrack").SelectedItems.Clear()
+                MenuItem(objTarget, MENU_PASTE).PerformClick()
+                Assert.Contains(objTarget.TargetDevice.DeviceData.Authentication.TrackCollection.Cast(Of DataObjectV422.Device.UserAuth.CTrackInfo)(), _
+                                Function(objTrack) objTrack.TrackSetting.TrackName = "Sales")
+                Assert.True(IsWriteEnabled(objTarget))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheColumnDialogShowsMovesAndHidesColumnsBehindTheFirst()
+        Dim objColumns As MainControl.CListView.CListColumnCollection = Utility.CTrack.CreateListColumns(False)
+        Dim strHidden As String = objColumns.First(Function(c) Not c.ColumnVisible).ColumnText
+        Dim strSecond As String = objColumns(1).ColumnText
+
+        Using objDialog As New GUI.Common.FListColumnSetting(objColumns, m_DataFolder)
+            objDialog.Show()
+            Dim lstHide As ListBox = FindControl(Of ListBox)(objDialog, "lstHide")
+            Dim lstShow As ListBox = FindControl(Of ListBox)(objDialog, "lstShow")
+            lstHide.SelectedIndex = 0
+            FindControl(Of Button)(objDialog, "btnSet").PerformClick()
+            lstShow.SelectedIndex = 0
+            FindControl(Of Button)(objDialog, "btnDown").PerformClick()
+            lstShow.SelectedIndex = lstShow.Items.Count - 2
+            FindControl(Of Button)(objDialog, "btnUnset").PerformClick()
+            FindControl(Of Button)(objDialog, "btnOK").PerformClick()
+
+            Dim colResult As MainControl.CListView.CListColumnCollection = objDialog.ListColumnCollection
+            Assert.Same(objColumns(0), colResult(0))
+            Assert.Equal(strSecond, colResult(2).ColumnText)
+            Assert.True(colResult.First(Function(c) c.ColumnText = strHidden).ColumnVisible)
+            Assert.Equal(objColumns.Count, colResult.Count)
+            Assert.False(colResult.Last().ColumnVisible)
+        End Using
+    End Sub
+
+End Class
