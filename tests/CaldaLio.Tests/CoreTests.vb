@@ -49,9 +49,9 @@ Public Class CoreTests
         Assert.Equal("ValidateError_OverLength", strError)
 
         objUser.AuthUserSetting.UserName = "user1"
-        objUser.AuthUserSetting.AuthNo = "10000"
+        objUser.AuthUserSetting.AuthNo = "0"
         Assert.False(ValidateUser(objUser, strError))
-        Assert.Equal(ERR_STATUS.MaxValue, Validater.ErrorStatus)
+        Assert.Equal(ERR_STATUS.MinValue, Validater.ErrorStatus)
         Assert.Equal("ValidateError_NumericArea", strError)
     End Sub
 

@@ -13,26 +13,35 @@ Imports DRADEVIO.bt.psa.v4.SdkLibV422
 ''' <summary>
 ''' File > Import and File > Auth restore of the device window: CFileImport with its file and key
 ''' dialogs, AuthRestoreControl with its wizard, CDeviceAccess with the device import. The dialogs
-''' are answered from a timer on the test's thread, as a user would answer them.
+''' are answered from a timer on the test's thread, as a user would answer them. The printers are
+''' device files of the printer stand-in (PSA_DEVICE_DIR).
 ''' </summary>
+<Collection("Validater")>
 Public Class ImportTests
     Implements IDisposable
 
     Private Const CRYPTO_KEY As String = "import-key"
-    Private Const HOST As String = "import-test"
-    Private Const OTHER_HOST As String = "import-other"
 
+    Private ReadOnly HOST As String = "import-" & Guid.NewGuid().ToString("N")
+    Private ReadOnly OTHER_HOST As String = "import-other-" & Guid.NewGuid().ToString("N")
     Private ReadOnly m_Folder As String = Path.Combine(Path.GetTempPath(), "ImportTests_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly m_Parent As New Form
 
+    Shared Sub New()
+        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE)) Then
+            Environment.SetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE, Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
+        End If
+    End Sub
+
     Public Sub New()
         Directory.CreateDirectory(m_Folder)
-        Environment.SetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE, m_Folder)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_Parent.Dispose()
         Directory.Delete(m_Folder, True)
+        File.Delete(CDeviceStore.GetFileName(HOST))
+        File.Delete(CDeviceStore.GetFileName(OTHER_HOST))
     End Sub
 
 #Region "Import all from file"
@@ -181,7 +190,13 @@ Public Class ImportTests
         CDeviceStore.Save(OTHER_HOST, objOther, "")
         Dim objDevice As CDevice = NewDevice("Alice")
         objDevice.DeviceData = objDevice.DeviceDataB02
-        objDevice.DeviceData.Authentication.TrackCollection.Add(NewTrack("sales"))
+        ' Accounts without user authentication, ten at most.
+        With objDevice.DeviceData.Authentication
+            .AuthSetting.AuthMode.AuthType = "None"
+            .AuthSetting.TrackMode.TrackType = "AccountPassword"
+            .AuthCapability.MaxEntry = "10"
+            .TrackCollection.Add(NewTrack("sales"))
+        End With
 
         Dim objAccess As New CDeviceAccess(m_Parent, NewParameterInfo(objDevice))
         Assert.Equal("", RunAnswered(Function() objAccess.LoadTrackFromOldDevice(objDevice), ChooseDevice(OTHER_HOST)))
@@ -206,7 +221,7 @@ Public Class ImportTests
 #Region "Devices and files"
 
     ''' <summary>The record of the device at HOST, its address book, users and admin settings loaded.</summary>
-    Private Shared Function NewManagementInfo() As CDeviceManagementInfo
+    Private Function NewManagementInfo() As CDeviceManagementInfo
         Dim objInfo As New CDeviceManagementInfo
         With objInfo
             .HostAddress = HOST

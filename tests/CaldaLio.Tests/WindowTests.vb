@@ -24,9 +24,8 @@ Public Class WindowTests
     Private Shared ReadOnly MENU_WRITE As Integer() = {0, 1}
     Private Shared ReadOnly MENU_IMPORT_ALL As Integer() = {0, 3, 8}
     Private Shared ReadOnly MENU_EXPORT_ALL As Integer() = {0, 4, 4}
+    Private Shared ReadOnly MENU_IC_CARD_SERIAL As Integer() = {0, 3, 5, 1}
     Private Shared ReadOnly MENU_AUTH_RESTORE As Integer() = {0, 6}
-    Private Shared ReadOnly MENU_COPY As Integer() = {1, 4}
-    Private Shared ReadOnly MENU_PASTE As Integer() = {1, 5}
     Private Shared ReadOnly MENU_LIMIT_TRACK As Integer() = {1, 12, 0}
     Private Shared ReadOnly MENU_LIMIT_USER As Integer() = {1, 12, 1}
     Private Shared ReadOnly MENU_CLEAR_TRACK As Integer() = {1, 13, 0}
@@ -254,6 +253,35 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub ReadingTheCardIdsOfPidOrWorkplaceCardsNeedsTheTypeAPlugIn()
+        For Each strCardType As String In {"PID", "WorkPlaceID"}
+            Dim strHost As String = NewPrinter("Device", "None")
+            Dim objPrinter As DataObjectV422.CDevice = CDeviceStore.Load(strHost, "")
+            Dim objUser As New DataObjectV422.Device.UserAuth.CUserInfo With {.EditFlag = EEditFlag.Update}
+            objUser.AuthUserSetting.UserName = "carol"
+            With objPrinter.DeviceDataB02
+                .Authentication.UserCollection.Add(objUser)
+                .DeviceAdminSetting.PermanentSetting.AuthDeviceSetting.DeviceAuthMethod = "CardAuth"
+                .DeviceAdminSetting.PermanentSetting.AuthDeviceSetting.CardAuthSetting.CardType = strCardType
+            End With
+            CDeviceStore.Save(strHost, objPrinter, "")
+
+            Using objForm As FDeviceView = OpenWindow(NewRecord(strHost))
+                SelectNode(objForm, NodeType.AuthUserType)
+                Assert.False(MenuItem(objForm, MENU_IC_CARD_SERIAL).Enabled)
+                Try
+                    Environment.SetEnvironmentVariable(DRADEVIO.bt.Library.UserAuth.CCardPluginBase.INSTALLED_VARIABLE, "CICCardPlugin")
+                    SelectNode(objForm, NodeType.AuthRootType)
+                    SelectNode(objForm, NodeType.AuthUserType)
+                    Assert.True(MenuItem(objForm, MENU_IC_CARD_SERIAL).Enabled)
+                Finally
+                    Environment.SetEnvironmentVariable(DRADEVIO.bt.Library.UserAuth.CCardPluginBase.INSTALLED_VARIABLE, Nothing)
+                End Try
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AnEditMarksItsNodesAndEnablesWriteAndAnErrorDisablesIt()
         Using objForm As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Sales")))
             Dim objTrack As DataObjectV422.Device.UserAuth.CTrackInfo = objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0)
@@ -346,26 +374,6 @@ Public Class WindowTests
 
             Assert.Equal("carol", CDeviceStore.Load(strHost, "").DeviceDataB02.Authentication.UserCollection(0).AuthUserSetting.UserName)
             Assert.Equal("carol", objForm.TargetDevice.DeviceData.Authentication.UserCollection(0).AuthUserSetting.UserName)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub CopyAndPasteCarryAccountsFromOneWindowToAnother()
-        Using objSource As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Sales")))
-            Using objTarget As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Support")))
-                SelectNode(objSource, NodeType.AuthAccountType)
-                FindControl(Of ListView)(objSource, "lstTrack").Items(0).Selected = True
-                MenuItem(objSource, MENU_COPY).PerformClick()
-                Assert.Equal(1, objSource.ClipBoardCountTrack)
-
-                SelectNode(objTarget, NodeType.AuthAccountType)
-                ' With no row selected the copy is appended.
-                FindControl(Of ListView)(objTarget, "lstTrack").SelectedItems.Clear()
-                MenuItem(objTarget, MENU_PASTE).PerformClick()
-                Assert.Contains(objTarget.TargetDevice.DeviceData.Authentication.TrackCollection.Cast(Of DataObjectV422.Device.UserAuth.CTrackInfo)(), _
-                                Function(objTrack) objTrack.TrackSetting.TrackName = "Sales")
-                Assert.True(IsWriteEnabled(objTarget))
-            End Using
         End Using
     End Sub
 

@@ -680,7 +680,7 @@ Namespace GUI.Main
                             ICCardPlugin = Nothing
                         End Try
                     End With
-                Case Device.AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.PID Or Device.AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.WorkPlaceID
+                Case Device.AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.PID, Device.AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.WorkPlaceID
                     ' PID or workplace-ID types depend only on the view's TypeA plug-in mode, with
                     ' no installation check.
                     Return frmDeviceView.IsTypeAPluginMode ' TypeA管理機能がある場合のみ使用可能

@@ -509,7 +509,7 @@ Namespace GUI.Main
                 Return
             End If
 
-            If Not MainControl.CLocalFileConctol.ExportToFile(m_TargetDevice, m_TargetDeviceManagementInfo, dlgSave.FileName, dlgKey.Key) Then
+            If Not MainControl.CLocalFileConctol.ExportToFile(m_TargetDevice, m_TargetDeviceManagementInfo.Copy(), dlgSave.FileName, dlgKey.Key) Then
                 Call New CMessageBox(m_CaldaLio.MessageBoxTitle).ShowErrorMsg("Error_FailedExport", "")
             End If
         End Sub

@@ -1,0 +1,22 @@
+Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.DeviceManagement
+Imports DRADEVIO.bt.psa.v4.DataObjectV422
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device
+
+Namespace GUI.MdiChild.AdminSetting
+
+    ''' <summary>
+    ''' 管理者設定：ネットワーク設定画面
+    ''' </summary>
+    Public Class MfpNetworkInfo
+        Inherits AbstractAdminView
+
+        ''' <summary>
+        ''' コンストラクタ
+        ''' </summary>
+        Public Sub New(ByVal _DeviceManagementInfo As CDeviceManagementInfo, ByVal _DeviceInfo As CDevice, ByVal _ParameterInfo As CParameterInfo)
+            MyBase.New(_DeviceManagementInfo, _DeviceInfo, _ParameterInfo)
+        End Sub
+
+    End Class
+
+End Namespace

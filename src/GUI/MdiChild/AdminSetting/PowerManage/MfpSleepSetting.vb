@@ -1,0 +1,29 @@
+Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.DeviceManagement
+Imports DRADEVIO.bt.psa.v4.DataObjectV422
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device
+
+Namespace GUI.MdiChild.AdminSetting.PowerManage
+
+    ''' <summary>
+    ''' 管理者設定：スリープ設定画面
+    ''' </summary>
+    Public Class MfpSleepSetting
+        Inherits AbstractAdminView
+
+        ''' <summary>
+        ''' コンストラクタ
+        ''' </summary>
+        Public Sub New(ByVal _DeviceManagementInfo As CDeviceManagementInfo, ByVal _DeviceInfo As CDevice, ByVal _ParameterInfo As CParameterInfo)
+            MyBase.New(_DeviceManagementInfo, _DeviceInfo, _ParameterInfo)
+        End Sub
+
+        ''' <summary>
+        ''' 画面が編集する設定を取得する
+        ''' </summary>
+        Protected Overrides Function GetSetting(ByVal objAdminSetting As CDeviceAdminSetting) As Object
+            Return objAdminSetting.PermanentSetting.Power
+        End Function
+
+    End Class
+
+End Namespace
