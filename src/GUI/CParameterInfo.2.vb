@@ -247,7 +247,7 @@ Namespace GUI
 
 
             '装置エラー一覧の初期化
-            myAdminErrorList = New MdiChild.AdminSetting.Common.ErrorList.CErrorItemCollection
+            myAdminErrorList = New MdiChild.AdminSetting.Common.ErrorList.CErrorItemCollection(_DeviceInfo)
 
             ' Index 0 is Sunday and 6 is Saturday, the same order as System.DayOfWeek.
             ' myWeekDayName needs an upper bound of at least 6.

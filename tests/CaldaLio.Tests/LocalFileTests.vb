@@ -5,8 +5,8 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
 Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.MainControl
 
 ''' <summary>
-''' The local file of a device (CLocalFileConctol): written with the edits applied, read back only
-''' with its crypto key.
+''' The local file of a device (CLocalFileConctol): written with the edits applied, read back equal
+''' only with its crypto key.
 ''' </summary>
 Public Class LocalFileTests
 
@@ -23,8 +23,9 @@ Public Class LocalFileTests
         Assert.True(CLocalFileConctol.WriteToLocalFile(objDevice, objRecord, strFolder, "Key", False))
 
         Dim objLoaded As DRADEVIO.bt.psa.v4.DataObjectV422.CDevice = CLocalFileConctol.LoadLocalFile(strFolder, objRecord, "Key")
-        Assert.Equal({CEnumDefine.EEditFlag.Update, CEnumDefine.EEditFlag.Ignore},
-                     objLoaded.DeviceDataB02.Address.AbbrCollection.Select(Function(objAbbr) objAbbr.EditFlag))
+        Assert.True(objDevice.Equals(objLoaded))
+        Assert.Equal(New CEnumDefine.EEditFlag() {CEnumDefine.EEditFlag.Update, CEnumDefine.EEditFlag.Ignore},
+                     objLoaded.DeviceDataB02.Address.AbbrCollection.Select(Function(objAbbr) objAbbr.EditFlag).ToArray())
         Assert.Equal("002", objLoaded.DeviceDataB02.Address.AbbrCollection(1).AbbrNo)
         Assert.Null(CLocalFileConctol.LoadLocalFile(strFolder, objRecord, "Wrong"))
     End Sub

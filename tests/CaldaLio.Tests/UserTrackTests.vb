@@ -225,17 +225,17 @@ Public Class UserTrackTests
             Assert.NotEqual(EEditFlag.Edited, objForm.TargetDevice.DeviceData.Authentication.UserCollection(1).EditFlag)
         End Using
 
-        ' The rule itself, with its message.
+        ' The rule itself, with its message: a name longer than the definition allows.
         Define.Validater.Init(m_DataFolder, "Japan", False, "")
         Dim objDevice As DataObjectV422.CDevice = CDeviceStore.Load(NewPrinter({"alice"}, {}), "")
         Dim objUser As New CUserInfo
         Dim strMessage As String = ""
-        objUser.AuthUserSetting.UserName = "admin"
+        objUser.AuthUserSetting.UserName = New String("u"c, 33)
         With objDevice.DeviceDataB02
             Assert.False(Utility.CUser.Validator(objUser, .DeviceAdminSetting.PermanentSetting.Security, .Authentication.AuthSetting, 1, .Authentication.UserCollection,
                                                  .Authentication.TrackCollection, False, strMessage, .DeviceAdminSetting.PermanentSetting.AuthDeviceSetting))
         End With
-        Assert.NotEqual("", strMessage)
+        Assert.Equal("ValidateError_OverLength", strMessage)
         Assert.Equal(EEditFlag.Error, objUser.EditFlag)
     End Sub
 
@@ -268,41 +268,55 @@ Public Class UserTrackTests
 
 #Region "Printers and the window"
     ''' <summary>
-    ''' A printer whose users and accounts are the ones named, each account and user with the given
-    ''' counter (colour pages); its host address.
+    ''' A printer with the device the plug-in builds for a new local file (its dialogs answered with
+    ''' their defaults), users and accounts on, with the users and accounts named, each with the
+    ''' given number of colour prints; its host address.
     ''' </summary>
     Private Shared Function NewPrinter(ByVal arrUsers As String(), ByVal arrTracks As String(), Optional ByVal intCounter As Integer = 0) As String
         Dim strHost As String = "usertrack-" & Guid.NewGuid().ToString("N")
-        Dim objDevice As New DataObjectV422.CDevice
+        Dim strFile As String = m_DataFolder & strHost & ".dat"
+        Using objTimer As New Timer With {.Interval = 100}
+            AddHandler objTimer.Tick, Sub()
+                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(frm) frm.Modal AndAlso frm.AcceptButton IsNot Nothing).ToArray()
+                                              objForm.AcceptButton.PerformClick()
+                                          Next
+                                      End Sub
+            objTimer.Start()
+            Assert.True(NewPlugin(strHost).SaveLocalFile("", "", strFile, KEY))
+        End Using
+
+        Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
         With objDevice.DeviceDataB02.Authentication
             .AuthSetting.AuthMode.AuthType = "Device"
             .AuthSetting.AuthMode.AssignedAuthUser = "100"
             .AuthSetting.TrackMode.TrackType = "AccountPassword"
             .AuthCapability.MaxEntry = "200"
+            .TrackCollection.Clear()
             For i As Integer = 0 To arrTracks.Length - 1
                 Dim objTrack As New CTrackInfo With {.EditFlag = EEditFlag.Update}
                 objTrack.TrackSetting.TrackID = (i + 1).ToString
                 objTrack.TrackSetting.TrackName = arrTracks(i)
                 objTrack.TrackCounter.TotalCounterList.Add(NewCounter(intCounter))
+                objTrack.TrackCounter.PrintCounterList.Add(NewCounter(intCounter))
                 .TrackCollection.Add(objTrack)
             Next
+            .UserCollection.Clear()
             For i As Integer = 0 To arrUsers.Length - 1
                 Dim objUser As New CUserInfo With {.EditFlag = EEditFlag.Update}
                 objUser.AuthUserSetting.AuthNo = (i + 1).ToString
                 objUser.AuthUserSetting.UserName = arrUsers(i)
                 objUser.AuthCounter.TotalCounterList.Add(NewCounter(intCounter))
+                objUser.AuthCounter.PrintCounterList.Add(NewCounter(intCounter))
                 Utility.CUser.InitReferGroupList(objUser)
                 .UserCollection.Add(objUser)
             Next
         End With
-        objDevice.DeviceData = objDevice.DeviceDataB02.Copy()
-        objDevice.DeviceDataB01 = objDevice.DeviceDataB02.Copy()
         CDeviceStore.Save(strHost, objDevice, "")
         Return strHost
     End Function
 
     Private Shared Function NewCounter(ByVal intCount As Integer) As Parameter.CTypeCounter
-        Return New Parameter.CTypeCounter With {.Count = intCount.ToString}
+        Return New Parameter.CTypeCounter With {.CounterType = "FullColor", .Count = intCount.ToString}
     End Function
 
     Private Shared Function PrinterUsers(ByVal strHost As String) As CUserInfoCollection
@@ -313,8 +327,8 @@ Public Class UserTrackTests
         Return CDeviceStore.Load(strHost, "").DeviceDataB02.Authentication.TrackCollection
     End Function
 
-    ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
-    Private Shared Function OpenWindow(ByVal strHost As String) As FDeviceView
+    ''' <summary>The plug-in as the host sets it up for the printer.</summary>
+    Private Shared Function NewPlugin(ByVal strHost As String) As CCaldaLio
         Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
                                                          .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
                                                          .FWVersion = "4.0", .MarketArea = "Japan"}
@@ -322,9 +336,13 @@ Public Class UserTrackTests
                                                           CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
             objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
         Next
-        Dim objPlugin As New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                             .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
-        Dim objForm As FDeviceView = CType(objPlugin.GetDeviceInfoForm(), FDeviceView)
+        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
+                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
+    End Function
+
+    ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
+    Private Shared Function OpenWindow(ByVal strHost As String) As FDeviceView
+        Dim objForm As FDeviceView = CType(NewPlugin(strHost).GetDeviceInfoForm(), FDeviceView)
         objForm.Show()
         Return objForm
     End Function
@@ -422,7 +440,8 @@ Public Class UserTrackTests
                    If objFill IsNot Nothing Then
                        objFill(frm)
                    End If
-                   frm.AcceptButton.PerformClick()
+                   ' Clicked after the tick: a message the click shows then gets ticks of its own.
+                   frm.BeginInvoke(New Action(AddressOf frm.AcceptButton.PerformClick))
                    Return True
                End Function
     End Function

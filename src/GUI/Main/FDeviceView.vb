@@ -1,6 +1,7 @@
 Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine
 Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.DeviceManagement
 Imports DRADEVIO.bt.psa.v4.DataObjectV422
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.Address
 Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth
 Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.Library
 Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.MdiChild
@@ -79,6 +80,7 @@ Namespace GUI.Main
         Private Shared m_ClipBoardDeviceManagementInfo As CDeviceManagementInfo
         Private Shared m_ClipBoardTrack As New CTrackInfoCollection
         Private Shared m_ClipBoardUser As New CUserInfoCollection
+        Private Shared m_ClipBoardProgramKey As New CProgramKeyCollection
 #End Region
 
 #Region "コンストラクタ"
@@ -184,6 +186,12 @@ Namespace GUI.Main
             End Get
         End Property
 
+        Public ReadOnly Property ClipBoardCountProgramKey() As Integer
+            Get
+                Return m_ClipBoardProgramKey.Count
+            End Get
+        End Property
+
         Public ReadOnly Property ClipBoardPasteTrack() As CTrackInfoCollection
             Get
                 Return m_ClipBoardTrack
@@ -193,6 +201,12 @@ Namespace GUI.Main
         Public ReadOnly Property ClipBoardPasteUser() As CUserInfoCollection
             Get
                 Return m_ClipBoardUser
+            End Get
+        End Property
+
+        Public ReadOnly Property ClipBoardPasteProgramKey() As CProgramKeyCollection
+            Get
+                Return m_ClipBoardProgramKey
             End Get
         End Property
 
@@ -209,6 +223,13 @@ Namespace GUI.Main
         ''' </summary>
         Public Sub ClipBoardCopyUser(ByVal objUserCollection As CUserInfoCollection)
             m_ClipBoardUser = objUserCollection
+            m_ClipBoardDeviceManagementInfo = m_TargetDeviceManagementInfo
+        End Sub
+        ''' <summary>
+        ''' プログラムキーをクリップボードへコピーする
+        ''' </summary>
+        Public Sub ClipBoardCopyProgramKey(ByVal objProgramKeyCollection As CProgramKeyCollection)
+            m_ClipBoardProgramKey = objProgramKeyCollection
             m_ClipBoardDeviceManagementInfo = m_TargetDeviceManagementInfo
         End Sub
 #End Region

@@ -120,6 +120,10 @@ Namespace GUI.UserComponent
             End Select
         End Sub
 
+        Private Sub txtInput_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtInput.TextChanged
+            Me.OnTextChanged(e)
+        End Sub
+
     End Class
 
 End Namespace

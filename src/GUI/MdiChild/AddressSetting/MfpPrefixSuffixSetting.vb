@@ -105,7 +105,7 @@ Public Class MfpPrefixSuffixSetting
     ''' データフラグプロパティ
     ''' </summary>
     ''' <value></value>
-    Default Private Property EditFlagData(ByVal intIndex As Integer) As EEditFlag
+    Private Property EditFlagData(ByVal intIndex As Integer) As EEditFlag
         Get
             ' Prefix and suffix each carry a flag, but the row shows one. Both NoEntry gives
             ' NoEntry, NoSetting paired with NoEntry gives NoSetting, and every other pair takes
@@ -247,7 +247,7 @@ Public Class MfpPrefixSuffixSetting
     ''' <summary>
     ''' リストデータ表示
     ''' </summary>
-    Public Sub DispListView()
+    Public Overrides Sub DispListView()
         Me.Cursor = Cursors.WaitCursor
 
         Dim intLoop As Integer
@@ -356,7 +356,7 @@ Public Class MfpPrefixSuffixSetting
     ''' ボタンの有効、無効設定
     ''' </summary>
     ''' <remarks></remarks>
-    Public Sub SetButtonsEnabled()
+    Public Overrides Sub SetButtonsEnabled()
         ' The edit and delete controls are the buttons, the context menu and the main window's
         ' Edit menu, all kept in step.
         Select Case lstData.SelectedItems.Count

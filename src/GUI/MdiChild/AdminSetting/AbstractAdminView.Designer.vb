@@ -13,7 +13,12 @@ Partial Class AbstractAdminView
     End Sub
 
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Acs As System.Windows.Forms.Label
+    Friend WithEvents pnlMode As System.Windows.Forms.Panel
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents pnlDetail As System.Windows.Forms.Panel
+    Friend WithEvents lblDetail As System.Windows.Forms.Label
+    Friend WithEvents grpSetting As System.Windows.Forms.GroupBox
     Friend WithEvents pgdSetting As System.Windows.Forms.PropertyGrid
 
     'Windows フォーム デザイナで必要です。
@@ -26,34 +31,91 @@ Partial Class AbstractAdminView
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.lblTitle = New System.Windows.Forms.Label
+        Me.lblTitle_Acs = New System.Windows.Forms.Label
+        Me.pnlMode = New System.Windows.Forms.Panel
+        Me.lblName = New System.Windows.Forms.Label
+        Me.pnlDetail = New System.Windows.Forms.Panel
+        Me.lblDetail = New System.Windows.Forms.Label
+        Me.grpSetting = New System.Windows.Forms.GroupBox
         Me.pgdSetting = New System.Windows.Forms.PropertyGrid
+        Me.pnlMode.SuspendLayout()
+        Me.pnlDetail.SuspendLayout()
+        Me.grpSetting.SuspendLayout()
         Me.SuspendLayout()
         '
-        'lblTitle
+        'lblTitle_Acs
         '
-        Me.lblTitle.Location = New System.Drawing.Point(8, 8)
-        Me.lblTitle.Name = "lblTitle"
-        Me.lblTitle.Size = New System.Drawing.Size(512, 23)
-        Me.lblTitle.TabIndex = 0
+        Me.lblTitle_Acs.Location = New System.Drawing.Point(8, 8)
+        Me.lblTitle_Acs.Name = "lblTitle_Acs"
+        Me.lblTitle_Acs.Size = New System.Drawing.Size(512, 20)
+        Me.lblTitle_Acs.TabIndex = 0
+        '
+        'pnlMode
+        '
+        Me.pnlMode.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.pnlMode.Controls.Add(Me.lblName)
+        Me.pnlMode.Location = New System.Drawing.Point(8, 30)
+        Me.pnlMode.Name = "pnlMode"
+        Me.pnlMode.Size = New System.Drawing.Size(512, 22)
+        Me.pnlMode.TabIndex = 1
+        '
+        'lblName
+        '
+        Me.lblName.Location = New System.Drawing.Point(0, 2)
+        Me.lblName.Name = "lblName"
+        Me.lblName.Size = New System.Drawing.Size(512, 18)
+        Me.lblName.TabIndex = 0
+        '
+        'pnlDetail
+        '
+        Me.pnlDetail.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.pnlDetail.AutoScroll = True
+        Me.pnlDetail.Controls.Add(Me.grpSetting)
+        Me.pnlDetail.Controls.Add(Me.lblDetail)
+        Me.pnlDetail.Location = New System.Drawing.Point(8, 54)
+        Me.pnlDetail.Name = "pnlDetail"
+        Me.pnlDetail.Size = New System.Drawing.Size(512, 368)
+        Me.pnlDetail.TabIndex = 2
+        '
+        'lblDetail
+        '
+        Me.lblDetail.Location = New System.Drawing.Point(0, 0)
+        Me.lblDetail.Name = "lblDetail"
+        Me.lblDetail.Size = New System.Drawing.Size(496, 20)
+        Me.lblDetail.TabIndex = 0
+        '
+        'grpSetting
+        '
+        Me.grpSetting.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpSetting.Controls.Add(Me.pgdSetting)
+        Me.grpSetting.Location = New System.Drawing.Point(0, 22)
+        Me.grpSetting.Name = "grpSetting"
+        Me.grpSetting.Size = New System.Drawing.Size(496, 346)
+        Me.grpSetting.TabIndex = 1
+        Me.grpSetting.TabStop = False
         '
         'pgdSetting
         '
-        Me.pgdSetting.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-                    Or System.Windows.Forms.AnchorStyles.Left) _
-                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.pgdSetting.Location = New System.Drawing.Point(8, 36)
+        Me.pgdSetting.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pgdSetting.Name = "pgdSetting"
-        Me.pgdSetting.Size = New System.Drawing.Size(512, 386)
-        Me.pgdSetting.TabIndex = 1
+        Me.pgdSetting.TabIndex = 0
         Me.pgdSetting.ToolbarVisible = False
         '
         'AbstractAdminView
         '
-        Me.Controls.Add(Me.pgdSetting)
-        Me.Controls.Add(Me.lblTitle)
+        Me.Controls.Add(Me.pnlDetail)
+        Me.Controls.Add(Me.pnlMode)
+        Me.Controls.Add(Me.lblTitle_Acs)
         Me.Name = "AbstractAdminView"
         Me.Size = New System.Drawing.Size(528, 430)
+        Me.pnlMode.ResumeLayout(False)
+        Me.pnlDetail.ResumeLayout(False)
+        Me.grpSetting.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

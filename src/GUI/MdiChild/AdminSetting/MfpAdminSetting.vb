@@ -15,7 +15,15 @@ Namespace GUI.MdiChild.AdminSetting
         ''' </summary>
         Public Sub New(ByVal _DeviceManagementInfo As CDeviceManagementInfo, ByVal _DeviceInfo As CDevice, ByVal _ParameterInfo As CParameterInfo)
             MyBase.New(_DeviceManagementInfo, _DeviceInfo, _ParameterInfo)
+            Call InitView()
         End Sub
+
+        ''' <summary>
+        ''' 画面が編集する設定を取得する
+        ''' </summary>
+        Protected Overrides Function GetSetting(ByVal objAdminSetting As CDeviceAdminSetting) As Object
+            Return objAdminSetting.PermanentSetting.Admin
+        End Function
 
     End Class
 

@@ -177,7 +177,7 @@ Namespace GUI.MdiChild.DeviceInfo
 		''' <summary>
 		''' 画面表示更新
 		''' </summary>
-		Public Sub Refrash()
+		Public Overrides Sub Refrash()
 			' updateDisplay only appends rows, so the list must be cleared first or every refresh
 			' would repeat all rows.
 			Me.lstCounter.Items.Clear()

@@ -1,6 +1,6 @@
 Namespace GUI.MdiChild.DeviceInfo
 Partial Class MfpDeviceInfo
-    Inherits DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.MdiChild.DeviceInfo.AbstractMfpView
+    Inherits DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.MdiChild.AbstractMfpView
 
     'UserControl はコンポーネント一覧をクリーンアップするために dispose をオーバーライドします。
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

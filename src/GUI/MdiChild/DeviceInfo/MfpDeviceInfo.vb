@@ -57,6 +57,61 @@ Namespace GUI.MdiChild.DeviceInfo
       End Sub
 
 #End Region
+
+      ''' <summary>
+      ''' 表示内容を更新する(基本情報・最終アクセス日時・プリンタ/スキャナのステータス)
+      ''' </summary>
+      Private Sub updateDisplay()
+         Dim lvi As ListViewItem
+         Dim objConfig As CLoadConfig
+
+         '基本情報
+         With m_DeviceManagementInfo
+            addItemValue(Me.lstDeviceBasicInfo, "Message_ModelName", .ModelName)
+            addItemValue(Me.lstDeviceBasicInfo, "Message_DeviceAddress", .HostAddress)
+            addItemValue(Me.lstDeviceBasicInfo, "Message_GroupName", .GroupName)
+            addItemValue(Me.lstDeviceBasicInfo, "Message_RegistName", .RegisterName)
+         End With
+
+         '最終アクセス日時(読み込み対象の機能ごと)
+         Dim astrFunction As String() = {"Message_LastAccess_AuthSetting", "Message_LastAccess_AddressSetting", "Message_LastAccess_AdminSetting"}
+         Dim aenmFunction As DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.CEnumDefine.EFunction() = { _
+            DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.CEnumDefine.EFunction.AUTH, _
+            DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.CEnumDefine.EFunction.ADDRESS, _
+            DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.CEnumDefine.EFunction.Admin}
+         For i As Integer = 0 To astrFunction.Length - 1
+            objConfig = m_DeviceManagementInfo.LoadConfigList.ItemByFunction(aenmFunction(i))
+            If objConfig IsNot Nothing AndAlso objConfig.DoLoad Then
+               lvi = Me.lstLastAccess.Items.Add(CResource.GetResource(astrFunction(i), "", ""))
+               SetAccessTime(lvi, objConfig)
+            End If
+         Next
+
+         'プリンタ・スキャナのステータス(状態名は状態コードの後の部分)
+         With m_DeviceInfo.AdminDeviceInfo
+            lvi = addItemValue(Me.lstDeviceStatus, "Message_DeviceStatus_Printer", getStatusName(.PrinterStatus.Status.ToString()))
+            lvi.StateImageIndex = getIconIndex(.PrinterStatus.Status)
+            lvi = addItemValue(Me.lstDeviceStatus, "Message_DeviceStatus_Scanner", getStatusName(.ScannerStatus.Status.ToString()))
+            lvi.StateImageIndex = getIconIndex(.ScannerStatus.Status)
+         End With
+      End Sub
+
+      ''' <summary>
+      ''' 項目名(リソース)と値の行を追加する
+      ''' </summary>
+      Private Function addItemValue(ByVal lstView As ListView, ByVal strItemResource As String, ByVal strValue As String) As ListViewItem
+         Dim lvi As ListViewItem = lstView.Items.Add(CResource.GetResource(strItemResource, "", ""))
+         lvi.SubItems.Add(strValue)
+         Return lvi
+      End Function
+
+      ''' <summary>
+      ''' ステータスの表示名("I02_左片面印刷可能" -> "左片面印刷可能")
+      ''' </summary>
+      Private Function getStatusName(ByVal strStatus As String) As String
+         Return strStatus.Substring(strStatus.IndexOf("_"c) + 1)
+      End Function
+
       ''' <summary>
       ''' Adds exactly one sub-item either way, so the access-time column stays aligned.
       ''' </summary>
@@ -121,7 +176,7 @@ Namespace GUI.MdiChild.DeviceInfo
          End Select
       End Function
 
-      Public Sub Refrash()
+      Public Overrides Sub Refrash()
 
          ' All three lists are cleared first; otherwise the rows from updateDisplay would be added
          ' after the old ones.

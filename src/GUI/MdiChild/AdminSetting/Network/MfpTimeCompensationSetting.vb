@@ -15,6 +15,7 @@ Namespace GUI.MdiChild.AdminSetting.Network
         ''' </summary>
         Public Sub New(ByVal _DeviceManagementInfo As CDeviceManagementInfo, ByVal _DeviceInfo As CDevice, ByVal _ParameterInfo As CParameterInfo)
             MyBase.New(_DeviceManagementInfo, _DeviceInfo, _ParameterInfo)
+            Call InitView()
         End Sub
 
         ''' <summary>

@@ -143,6 +143,59 @@ Public Class UCtlEmail
 
     End Sub
 
+    '-----------------------------------------------------------
+    '  S/MIME証明書の登録状態を表示する(登録中はアドレスを証明書のものに固定する)
+    '-----------------------------------------------------------
+    Private Sub dispSMimeStatus()
+        Dim blnExist As Boolean = mySmimeSetting.CertData IsNot Nothing AndAlso mySmimeSetting.CertData.Length > 0
+
+        If blnExist Then
+            lblSMimeStates.Text = CResource.GetResource("EditMode_Registered", "", "")
+        Else
+            lblSMimeStates.Text = CResource.GetResource("EditMode_Unregistered", "", "")
+        End If
+        btnSMimeDelete_AcsD.Enabled = blnExist
+        txtAddress.Enabled = Not blnExist
+    End Sub
+
+    '-----------------------------------------------------------
+    '  S/MIME証明書をファイルから登録する
+    '  (有効期限が装置の日時より前のもの、メールアドレスのないものは登録しない)
+    '-----------------------------------------------------------
+    Private Sub btnSMimeLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim objCert As System.Security.Cryptography.X509Certificates.X509Certificate
+        Dim strMailAddress As String
+
+        Using dlgOpen As New OpenFileDialog
+            dlgOpen.Filter = "*.cer;*.crt;*.der|*.cer;*.crt;*.der|*.*|*.*"
+            If dlgOpen.ShowDialog(Me) <> DialogResult.OK Then
+                Return
+            End If
+            Try
+                objCert = New System.Security.Cryptography.X509Certificates.X509Certificate(dlgOpen.FileName)
+                strMailAddress = GetMailAddressFromCertName(objCert.Subject)
+                If strMailAddress = "" OrElse CDate(objCert.GetExpirationDateString) < CDate(myDevDate) Then
+                    objCert = Nothing
+                End If
+            Catch ex As Exception
+                objCert = Nothing
+                strMailAddress = ""
+            End Try
+        End Using
+
+        If objCert Is Nothing Then
+            myMessageBox.ShowErrorMsg("Error_SMime_File", "")
+            Return
+        End If
+
+        txtAddress.Text = strMailAddress
+        mySmimeSetting.CertData = objCert.GetRawCertData()
+        mySmimeSetting.AddressNo = myAdrNo
+
+        'S/MIME状態表示
+        dispSMimeStatus()
+    End Sub
+
     Private Sub UCtlEmail_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         ' The message box is dropped on disposal and only recreated by a later InitControl.
         myMessageBox = Nothing

@@ -49,7 +49,7 @@ Partial Class FCounterClear
         Me.lblCounterClear.Name = "lblCounterClear"
         Me.lblCounterClear.Size = New System.Drawing.Size(340, 36)
         Me.lblCounterClear.TabIndex = 0
-        Me.lblCounterClear.Text = "カウンターをクリアします。"
+        Me.lblCounterClear.Text = "Clears the counters."
         '
         'grpClearTarget
         '
@@ -60,7 +60,7 @@ Partial Class FCounterClear
         Me.grpClearTarget.Size = New System.Drawing.Size(340, 76)
         Me.grpClearTarget.TabIndex = 1
         Me.grpClearTarget.TabStop = False
-        Me.grpClearTarget.Text = "対象"
+        Me.grpClearTarget.Text = "Target"
         '
         'rdoAllClear_Acs
         '
@@ -68,7 +68,7 @@ Partial Class FCounterClear
         Me.rdoAllClear_Acs.Name = "rdoAllClear_Acs"
         Me.rdoAllClear_Acs.Size = New System.Drawing.Size(310, 20)
         Me.rdoAllClear_Acs.TabIndex = 0
-        Me.rdoAllClear_Acs.Text = "すべて"
+        Me.rdoAllClear_Acs.Text = "All"
         '
         'rdoSelectClear_Acs
         '
@@ -76,7 +76,7 @@ Partial Class FCounterClear
         Me.rdoSelectClear_Acs.Name = "rdoSelectClear_Acs"
         Me.rdoSelectClear_Acs.Size = New System.Drawing.Size(310, 20)
         Me.rdoSelectClear_Acs.TabIndex = 1
-        Me.rdoSelectClear_Acs.Text = "選択した項目"
+        Me.rdoSelectClear_Acs.Text = "Selected"
         '
         'pnlButtons
         '
@@ -96,7 +96,7 @@ Partial Class FCounterClear
         Me.lnkHelp.Size = New System.Drawing.Size(100, 18)
         Me.lnkHelp.TabIndex = 0
         Me.lnkHelp.TabStop = True
-        Me.lnkHelp.Text = "ヘルプ"
+        Me.lnkHelp.Text = "Help"
         '
         'btnOK
         '
@@ -113,7 +113,7 @@ Partial Class FCounterClear
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(76, 26)
         Me.btnCancel.TabIndex = 2
-        Me.btnCancel.Text = "キャンセル"
+        Me.btnCancel.Text = "Cancel"
         '
         'FCounterClear
         '
@@ -129,7 +129,7 @@ Partial Class FCounterClear
         Me.Name = "FCounterClear"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "カウンタークリア"
+        Me.Text = "Counter clear"
         Me.grpClearTarget.ResumeLayout(False)
         Me.pnlButtons.ResumeLayout(False)
         Me.ResumeLayout(False)

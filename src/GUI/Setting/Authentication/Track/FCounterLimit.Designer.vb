@@ -79,7 +79,7 @@ Partial Class FCounterLimit
         Me.lblCntLmtSetting_No.Name = "lblCntLmtSetting_No"
         Me.lblCntLmtSetting_No.Size = New System.Drawing.Size(440, 36)
         Me.lblCntLmtSetting_No.TabIndex = 0
-        Me.lblCntLmtSetting_No.Text = "カウンターの上限を設定します。"
+        Me.lblCntLmtSetting_No.Text = "Sets the counter limits."
         '
         'grpLmtTarget_No
         '
@@ -90,7 +90,7 @@ Partial Class FCounterLimit
         Me.grpLmtTarget_No.Size = New System.Drawing.Size(440, 50)
         Me.grpLmtTarget_No.TabIndex = 1
         Me.grpLmtTarget_No.TabStop = False
-        Me.grpLmtTarget_No.Text = "対象"
+        Me.grpLmtTarget_No.Text = "Target"
         '
         'rdoAllLimit_Acs
         '
@@ -98,7 +98,7 @@ Partial Class FCounterLimit
         Me.rdoAllLimit_Acs.Name = "rdoAllLimit_Acs"
         Me.rdoAllLimit_Acs.Size = New System.Drawing.Size(200, 20)
         Me.rdoAllLimit_Acs.TabIndex = 0
-        Me.rdoAllLimit_Acs.Text = "すべて"
+        Me.rdoAllLimit_Acs.Text = "All"
         '
         'rdoSelectLimit_Acs
         '
@@ -106,7 +106,7 @@ Partial Class FCounterLimit
         Me.rdoSelectLimit_Acs.Name = "rdoSelectLimit_Acs"
         Me.rdoSelectLimit_Acs.Size = New System.Drawing.Size(200, 20)
         Me.rdoSelectLimit_Acs.TabIndex = 1
-        Me.rdoSelectLimit_Acs.Text = "選択した項目"
+        Me.rdoSelectLimit_Acs.Text = "Selected"
         '
         'grpSetMethod
         '
@@ -117,7 +117,7 @@ Partial Class FCounterLimit
         Me.grpSetMethod.Size = New System.Drawing.Size(440, 50)
         Me.grpSetMethod.TabIndex = 2
         Me.grpSetMethod.TabStop = False
-        Me.grpSetMethod.Text = "設定方法"
+        Me.grpSetMethod.Text = "Method"
         '
         'rdoAddToCounter_Acs
         '
@@ -125,7 +125,7 @@ Partial Class FCounterLimit
         Me.rdoAddToCounter_Acs.Name = "rdoAddToCounter_Acs"
         Me.rdoAddToCounter_Acs.Size = New System.Drawing.Size(200, 20)
         Me.rdoAddToCounter_Acs.TabIndex = 0
-        Me.rdoAddToCounter_Acs.Text = "カウンター値に加える"
+        Me.rdoAddToCounter_Acs.Text = "Add to the counter"
         '
         'rdoAddToLimit_Acs
         '
@@ -133,7 +133,7 @@ Partial Class FCounterLimit
         Me.rdoAddToLimit_Acs.Name = "rdoAddToLimit_Acs"
         Me.rdoAddToLimit_Acs.Size = New System.Drawing.Size(200, 20)
         Me.rdoAddToLimit_Acs.TabIndex = 1
-        Me.rdoAddToLimit_Acs.Text = "上限値に加える"
+        Me.rdoAddToLimit_Acs.Text = "Add to the limit"
         '
         'grpAddValue
         '
@@ -151,7 +151,7 @@ Partial Class FCounterLimit
         Me.grpAddValue.Size = New System.Drawing.Size(440, 102)
         Me.grpAddValue.TabIndex = 3
         Me.grpAddValue.TabStop = False
-        Me.grpAddValue.Text = "加える値"
+        Me.grpAddValue.Text = "Value to add"
         '
         'chkLimitTotal_Acs
         '
@@ -159,7 +159,7 @@ Partial Class FCounterLimit
         Me.chkLimitTotal_Acs.Name = "chkLimitTotal_Acs"
         Me.chkLimitTotal_Acs.Size = New System.Drawing.Size(160, 20)
         Me.chkLimitTotal_Acs.TabIndex = 0
-        Me.chkLimitTotal_Acs.Text = "合計"
+        Me.chkLimitTotal_Acs.Text = "Total"
         '
         'cmbLimitTotal
         '
@@ -181,7 +181,7 @@ Partial Class FCounterLimit
         Me.chkLimitColor_Acs.Name = "chkLimitColor_Acs"
         Me.chkLimitColor_Acs.Size = New System.Drawing.Size(160, 20)
         Me.chkLimitColor_Acs.TabIndex = 3
-        Me.chkLimitColor_Acs.Text = "カラー"
+        Me.chkLimitColor_Acs.Text = "Colour"
         '
         'cmbLimitColor
         '
@@ -203,7 +203,7 @@ Partial Class FCounterLimit
         Me.chkLimitBw_Acs.Name = "chkLimitBw_Acs"
         Me.chkLimitBw_Acs.Size = New System.Drawing.Size(160, 20)
         Me.chkLimitBw_Acs.TabIndex = 6
-        Me.chkLimitBw_Acs.Text = "白黒"
+        Me.chkLimitBw_Acs.Text = "Black and white"
         '
         'cmbLimitBw
         '
@@ -225,7 +225,7 @@ Partial Class FCounterLimit
         Me.chkForceUpdateSetting_Acs.Name = "chkForceUpdateSetting_Acs"
         Me.chkForceUpdateSetting_Acs.Size = New System.Drawing.Size(440, 20)
         Me.chkForceUpdateSetting_Acs.TabIndex = 4
-        Me.chkForceUpdateSetting_Acs.Text = "上限なしの項目にも設定する"
+        Me.chkForceUpdateSetting_Acs.Text = "Also set where there is no limit"
         '
         'pnlButtons
         '
@@ -245,7 +245,7 @@ Partial Class FCounterLimit
         Me.lnkHelp.Size = New System.Drawing.Size(100, 18)
         Me.lnkHelp.TabIndex = 0
         Me.lnkHelp.TabStop = True
-        Me.lnkHelp.Text = "ヘルプ"
+        Me.lnkHelp.Text = "Help"
         '
         'btnOK
         '
@@ -262,7 +262,7 @@ Partial Class FCounterLimit
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(76, 26)
         Me.btnCancel.TabIndex = 2
-        Me.btnCancel.Text = "キャンセル"
+        Me.btnCancel.Text = "Cancel"
         '
         'FCounterLimit
         '
@@ -281,7 +281,7 @@ Partial Class FCounterLimit
         Me.Name = "FCounterLimit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "カウンター上限設定"
+        Me.Text = "Counter limit"
         Me.grpLmtTarget_No.ResumeLayout(False)
         Me.grpSetMethod.ResumeLayout(False)
         Me.grpAddValue.ResumeLayout(False)

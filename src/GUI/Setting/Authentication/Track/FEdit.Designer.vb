@@ -72,17 +72,17 @@ Partial Class FEdit
         '
         'lblTrackName_Acs
         '
-        Me.lblTrackName_Acs.Location = New System.Drawing.Point(34, 14)
+        Me.lblTrackName_Acs.Location = New System.Drawing.Point(70, 14)
         Me.lblTrackName_Acs.Name = "lblTrackName_Acs"
-        Me.lblTrackName_Acs.Size = New System.Drawing.Size(120, 18)
+        Me.lblTrackName_Acs.Size = New System.Drawing.Size(110, 18)
         Me.lblTrackName_Acs.TabIndex = 0
-        Me.lblTrackName_Acs.Text = "部門名"
+        Me.lblTrackName_Acs.Text = "Account name"
         '
         'txtTrackName
         '
-        Me.txtTrackName.Location = New System.Drawing.Point(158, 12)
+        Me.txtTrackName.Location = New System.Drawing.Point(182, 12)
         Me.txtTrackName.Name = "txtTrackName"
-        Me.txtTrackName.Size = New System.Drawing.Size(260, 20)
+        Me.txtTrackName.Size = New System.Drawing.Size(236, 20)
         Me.txtTrackName.TabIndex = 1
         '
         'txtPassword
@@ -92,7 +92,7 @@ Partial Class FEdit
         Me.txtPassword.Name = "txtPassword"
         Me.txtPassword.Size = New System.Drawing.Size(410, 24)
         Me.txtPassword.TabIndex = 2
-        Me.txtPassword.lblTitle_Acs.Text = "パスワード"
+        Me.txtPassword.lblTitle_Acs.Text = "Password"
         '
         'txtTrackInfo
         '
@@ -101,7 +101,7 @@ Partial Class FEdit
         Me.txtTrackInfo.Name = "txtTrackInfo"
         Me.txtTrackInfo.Size = New System.Drawing.Size(410, 24)
         Me.txtTrackInfo.TabIndex = 3
-        Me.txtTrackInfo.lblTitle_Acs.Text = "部門情報"
+        Me.txtTrackInfo.lblTitle_Acs.Text = "Account information"
         '
         'lblSetByFunc
         '
@@ -109,7 +109,7 @@ Partial Class FEdit
         Me.lblSetByFunc.Name = "lblSetByFunc"
         Me.lblSetByFunc.Size = New System.Drawing.Size(400, 18)
         Me.lblSetByFunc.TabIndex = 4
-        Me.lblSetByFunc.Text = "機能別設定"
+        Me.lblSetByFunc.Text = "Functions"
         '
         'chkColorPrint
         '
@@ -117,7 +117,7 @@ Partial Class FEdit
         Me.chkColorPrint.Name = "chkColorPrint"
         Me.chkColorPrint.Size = New System.Drawing.Size(200, 20)
         Me.chkColorPrint.TabIndex = 5
-        Me.chkColorPrint.Text = "フルカラー"
+        Me.chkColorPrint.Text = "Full colour"
         '
         'chkBwPrint
         '
@@ -125,7 +125,7 @@ Partial Class FEdit
         Me.chkBwPrint.Name = "chkBwPrint"
         Me.chkBwPrint.Size = New System.Drawing.Size(200, 20)
         Me.chkBwPrint.TabIndex = 6
-        Me.chkBwPrint.Text = "白黒"
+        Me.chkBwPrint.Text = "Black and white"
         '
         'chkColorSend
         '
@@ -133,7 +133,7 @@ Partial Class FEdit
         Me.chkColorSend.Name = "chkColorSend"
         Me.chkColorSend.Size = New System.Drawing.Size(200, 20)
         Me.chkColorSend.TabIndex = 7
-        Me.chkColorSend.Text = "スキャン"
+        Me.chkColorSend.Text = "Scan"
         '
         'tbFuncLimit
         '
@@ -142,9 +142,9 @@ Partial Class FEdit
         Me.tbFuncLimit.Controls.Add(Me.tabAccountStop)
         Me.tbFuncLimit.Location = New System.Drawing.Point(12, 190)
         Me.tbFuncLimit.Name = "tbFuncLimit"
-        Me.tbFuncLimit.SelectedIndex = 0
         Me.tbFuncLimit.Size = New System.Drawing.Size(464, 190)
         Me.tbFuncLimit.TabIndex = 8
+        Me.tbFuncLimit.SelectedIndex = 0
         '
         'tabCounterLimit
         '
@@ -153,13 +153,13 @@ Partial Class FEdit
         Me.tabCounterLimit.Name = "tabCounterLimit"
         Me.tabCounterLimit.Size = New System.Drawing.Size(456, 164)
         Me.tabCounterLimit.TabIndex = 0
-        Me.tabCounterLimit.Text = "カウンター上限"
+        Me.tabCounterLimit.Text = "Counter limit"
         '
         'ctlLimit
         '
-        Me.ctlLimit.Location = New System.Drawing.Point(6, 6)
+        Me.ctlLimit.Location = New System.Drawing.Point(4, 6)
         Me.ctlLimit.Name = "ctlLimit"
-        Me.ctlLimit.Size = New System.Drawing.Size(440, 152)
+        Me.ctlLimit.Size = New System.Drawing.Size(446, 152)
         Me.ctlLimit.TabIndex = 0
         '
         'tabBoxLimit
@@ -169,13 +169,13 @@ Partial Class FEdit
         Me.tabBoxLimit.Name = "tabBoxLimit"
         Me.tabBoxLimit.Size = New System.Drawing.Size(456, 164)
         Me.tabBoxLimit.TabIndex = 1
-        Me.tabBoxLimit.Text = "ボックス上限"
+        Me.tabBoxLimit.Text = "Box limit"
         '
         'ctlBoxLimit
         '
-        Me.ctlBoxLimit.Location = New System.Drawing.Point(6, 6)
+        Me.ctlBoxLimit.Location = New System.Drawing.Point(4, 6)
         Me.ctlBoxLimit.Name = "ctlBoxLimit"
-        Me.ctlBoxLimit.Size = New System.Drawing.Size(440, 72)
+        Me.ctlBoxLimit.Size = New System.Drawing.Size(446, 72)
         Me.ctlBoxLimit.TabIndex = 0
         '
         'tabAccountStop
@@ -185,16 +185,16 @@ Partial Class FEdit
         Me.tabAccountStop.Name = "tabAccountStop"
         Me.tabAccountStop.Size = New System.Drawing.Size(456, 164)
         Me.tabAccountStop.TabIndex = 2
-        Me.tabAccountStop.Text = "アカウント停止"
+        Me.tabAccountStop.Text = "Account stop"
         '
         'ctlAccountStop
         '
         Me.ctlAccountStop.DataType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.Setting.Authentication.UserControl.UCtlEditItem.ItemType.Check
-        Me.ctlAccountStop.Location = New System.Drawing.Point(6, 6)
+        Me.ctlAccountStop.Location = New System.Drawing.Point(4, 6)
         Me.ctlAccountStop.Name = "ctlAccountStop"
         Me.ctlAccountStop.Size = New System.Drawing.Size(410, 24)
         Me.ctlAccountStop.TabIndex = 0
-        Me.ctlAccountStop.chkData_Acs.Text = "アカウントを停止する"
+        Me.ctlAccountStop.chkData_Acs.Text = "Stop the account"
         '
         'pnlFooter
         '
@@ -222,7 +222,7 @@ Partial Class FEdit
         Me.lnkHelp.Size = New System.Drawing.Size(120, 18)
         Me.lnkHelp.TabIndex = 1
         Me.lnkHelp.TabStop = True
-        Me.lnkHelp.Text = "ヘルプ"
+        Me.lnkHelp.Text = "Help"
         '
         'btnOK
         '
@@ -239,7 +239,7 @@ Partial Class FEdit
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(76, 26)
         Me.btnCancel.TabIndex = 3
-        Me.btnCancel.Text = "キャンセル"
+        Me.btnCancel.Text = "Cancel"
         '
         'FEdit
         '
@@ -262,7 +262,7 @@ Partial Class FEdit
         Me.Name = "FEdit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "部門の編集"
+        Me.Text = "Account"
         Me.tbFuncLimit.ResumeLayout(False)
         Me.tabCounterLimit.ResumeLayout(False)
         Me.tabBoxLimit.ResumeLayout(False)

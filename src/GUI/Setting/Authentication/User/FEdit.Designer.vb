@@ -127,32 +127,32 @@ Partial Class FEdit
         '
         'lblUserName_Acs
         '
-        Me.lblUserName_Acs.Location = New System.Drawing.Point(34, 14)
+        Me.lblUserName_Acs.Location = New System.Drawing.Point(70, 14)
         Me.lblUserName_Acs.Name = "lblUserName_Acs"
-        Me.lblUserName_Acs.Size = New System.Drawing.Size(120, 18)
+        Me.lblUserName_Acs.Size = New System.Drawing.Size(110, 18)
         Me.lblUserName_Acs.TabIndex = 0
-        Me.lblUserName_Acs.Text = "ユーザー名"
+        Me.lblUserName_Acs.Text = "User name"
         '
         'txtName
         '
-        Me.txtName.Location = New System.Drawing.Point(158, 12)
+        Me.txtName.Location = New System.Drawing.Point(182, 12)
         Me.txtName.Name = "txtName"
-        Me.txtName.Size = New System.Drawing.Size(260, 20)
+        Me.txtName.Size = New System.Drawing.Size(236, 20)
         Me.txtName.TabIndex = 1
         '
         'lblServerName
         '
-        Me.lblServerName.Location = New System.Drawing.Point(34, 40)
+        Me.lblServerName.Location = New System.Drawing.Point(70, 40)
         Me.lblServerName.Name = "lblServerName"
-        Me.lblServerName.Size = New System.Drawing.Size(120, 18)
+        Me.lblServerName.Size = New System.Drawing.Size(110, 18)
         Me.lblServerName.TabIndex = 2
-        Me.lblServerName.Text = "サーバー名"
+        Me.lblServerName.Text = "Server"
         '
         'txtDispUserName
         '
-        Me.txtDispUserName.Location = New System.Drawing.Point(158, 38)
+        Me.txtDispUserName.Location = New System.Drawing.Point(182, 38)
         Me.txtDispUserName.Name = "txtDispUserName"
-        Me.txtDispUserName.Size = New System.Drawing.Size(260, 20)
+        Me.txtDispUserName.Size = New System.Drawing.Size(236, 20)
         Me.txtDispUserName.TabIndex = 3
         Me.txtDispUserName.ReadOnly = True
         '
@@ -163,7 +163,7 @@ Partial Class FEdit
         Me.txtPassword.Name = "txtPassword"
         Me.txtPassword.Size = New System.Drawing.Size(410, 24)
         Me.txtPassword.TabIndex = 4
-        Me.txtPassword.lblTitle_Acs.Text = "パスワード"
+        Me.txtPassword.lblTitle_Acs.Text = "Password"
         '
         'txtMailAddress
         '
@@ -172,7 +172,7 @@ Partial Class FEdit
         Me.txtMailAddress.Name = "txtMailAddress"
         Me.txtMailAddress.Size = New System.Drawing.Size(410, 24)
         Me.txtMailAddress.TabIndex = 5
-        Me.txtMailAddress.lblTitle_Acs.Text = "メールアドレス"
+        Me.txtMailAddress.lblTitle_Acs.Text = "Mail address"
         '
         'cmbTrackName
         '
@@ -181,7 +181,7 @@ Partial Class FEdit
         Me.cmbTrackName.Name = "cmbTrackName"
         Me.cmbTrackName.Size = New System.Drawing.Size(410, 24)
         Me.cmbTrackName.TabIndex = 6
-        Me.cmbTrackName.lblTitle_Acs.Text = "部門名"
+        Me.cmbTrackName.lblTitle_Acs.Text = "Account"
         '
         'tbFuncLimit
         '
@@ -219,7 +219,7 @@ Partial Class FEdit
         Me.tabBasicInformation.Name = "tabBasicInformation"
         Me.tabBasicInformation.Size = New System.Drawing.Size(456, 200)
         Me.tabBasicInformation.TabIndex = 0
-        Me.tabBasicInformation.Text = "基本情報"
+        Me.tabBasicInformation.Text = "Basic"
         '
         'lblSetPerFunc
         '
@@ -227,7 +227,7 @@ Partial Class FEdit
         Me.lblSetPerFunc.Name = "lblSetPerFunc"
         Me.lblSetPerFunc.Size = New System.Drawing.Size(440, 18)
         Me.lblSetPerFunc.TabIndex = 0
-        Me.lblSetPerFunc.Text = "機能別設定"
+        Me.lblSetPerFunc.Text = "Functions"
         '
         'chkColorPrint
         '
@@ -235,7 +235,7 @@ Partial Class FEdit
         Me.chkColorPrint.Name = "chkColorPrint"
         Me.chkColorPrint.Size = New System.Drawing.Size(210, 20)
         Me.chkColorPrint.TabIndex = 1
-        Me.chkColorPrint.Text = "フルカラー"
+        Me.chkColorPrint.Text = "Full colour"
         '
         'chkBwPrint
         '
@@ -243,7 +243,7 @@ Partial Class FEdit
         Me.chkBwPrint.Name = "chkBwPrint"
         Me.chkBwPrint.Size = New System.Drawing.Size(210, 20)
         Me.chkBwPrint.TabIndex = 2
-        Me.chkBwPrint.Text = "白黒"
+        Me.chkBwPrint.Text = "Black and white"
         '
         'chkCopy
         '
@@ -251,7 +251,7 @@ Partial Class FEdit
         Me.chkCopy.Name = "chkCopy"
         Me.chkCopy.Size = New System.Drawing.Size(210, 20)
         Me.chkCopy.TabIndex = 3
-        Me.chkCopy.Text = "コピー"
+        Me.chkCopy.Text = "Copy"
         '
         'chkScan
         '
@@ -259,7 +259,7 @@ Partial Class FEdit
         Me.chkScan.Name = "chkScan"
         Me.chkScan.Size = New System.Drawing.Size(210, 20)
         Me.chkScan.TabIndex = 4
-        Me.chkScan.Text = "スキャン"
+        Me.chkScan.Text = "Scan"
         '
         'chkFaxSend
         '
@@ -267,7 +267,7 @@ Partial Class FEdit
         Me.chkFaxSend.Name = "chkFaxSend"
         Me.chkFaxSend.Size = New System.Drawing.Size(210, 20)
         Me.chkFaxSend.TabIndex = 5
-        Me.chkFaxSend.Text = "ファクス送信"
+        Me.chkFaxSend.Text = "Fax send"
         '
         'chkBox
         '
@@ -275,7 +275,7 @@ Partial Class FEdit
         Me.chkBox.Name = "chkBox"
         Me.chkBox.Size = New System.Drawing.Size(210, 20)
         Me.chkBox.TabIndex = 6
-        Me.chkBox.Text = "ボックス"
+        Me.chkBox.Text = "Box"
         '
         'chkPrint
         '
@@ -283,7 +283,7 @@ Partial Class FEdit
         Me.chkPrint.Name = "chkPrint"
         Me.chkPrint.Size = New System.Drawing.Size(210, 20)
         Me.chkPrint.TabIndex = 7
-        Me.chkPrint.Text = "プリント"
+        Me.chkPrint.Text = "Print"
         '
         'chkPrintSend
         '
@@ -291,7 +291,7 @@ Partial Class FEdit
         Me.chkPrintSend.Name = "chkPrintSend"
         Me.chkPrintSend.Size = New System.Drawing.Size(210, 20)
         Me.chkPrintSend.TabIndex = 8
-        Me.chkPrintSend.Text = "プリント実行"
+        Me.chkPrintSend.Text = "Print release"
         '
         'chkColorSend
         '
@@ -299,7 +299,7 @@ Partial Class FEdit
         Me.chkColorSend.Name = "chkColorSend"
         Me.chkColorSend.Size = New System.Drawing.Size(210, 20)
         Me.chkColorSend.TabIndex = 9
-        Me.chkColorSend.Text = "カラー送信"
+        Me.chkColorSend.Text = "Colour send"
         '
         'chkScanToUsb
         '
@@ -307,7 +307,7 @@ Partial Class FEdit
         Me.chkScanToUsb.Name = "chkScanToUsb"
         Me.chkScanToUsb.Size = New System.Drawing.Size(210, 20)
         Me.chkScanToUsb.TabIndex = 10
-        Me.chkScanToUsb.Text = "USBメモリスキャン"
+        Me.chkScanToUsb.Text = "Scan to USB"
         '
         'chkAuthDevice
         '
@@ -315,7 +315,7 @@ Partial Class FEdit
         Me.chkAuthDevice.Name = "chkAuthDevice"
         Me.chkAuthDevice.Size = New System.Drawing.Size(210, 20)
         Me.chkAuthDevice.TabIndex = 11
-        Me.chkAuthDevice.Text = "認証デバイス"
+        Me.chkAuthDevice.Text = "Authentication device"
         '
         'chkMobilePrint
         '
@@ -323,7 +323,7 @@ Partial Class FEdit
         Me.chkMobilePrint.Name = "chkMobilePrint"
         Me.chkMobilePrint.Size = New System.Drawing.Size(210, 20)
         Me.chkMobilePrint.TabIndex = 12
-        Me.chkMobilePrint.Text = "モバイル印刷"
+        Me.chkMobilePrint.Text = "Mobile print"
         '
         'chkWebBrowser
         '
@@ -331,7 +331,7 @@ Partial Class FEdit
         Me.chkWebBrowser.Name = "chkWebBrowser"
         Me.chkWebBrowser.Size = New System.Drawing.Size(210, 20)
         Me.chkWebBrowser.TabIndex = 13
-        Me.chkWebBrowser.Text = "Webブラウザー"
+        Me.chkWebBrowser.Text = "Web browser"
         '
         'chkUsbRead
         '
@@ -339,7 +339,7 @@ Partial Class FEdit
         Me.chkUsbRead.Name = "chkUsbRead"
         Me.chkUsbRead.Size = New System.Drawing.Size(210, 20)
         Me.chkUsbRead.TabIndex = 14
-        Me.chkUsbRead.Text = "USBメモリ読込み"
+        Me.chkUsbRead.Text = "USB read"
         '
         'lblAddressManualInput
         '
@@ -347,7 +347,7 @@ Partial Class FEdit
         Me.lblAddressManualInput.Name = "lblAddressManualInput"
         Me.lblAddressManualInput.Size = New System.Drawing.Size(200, 18)
         Me.lblAddressManualInput.TabIndex = 15
-        Me.lblAddressManualInput.Text = "宛先の手入力"
+        Me.lblAddressManualInput.Text = "Manual address input"
         '
         'cmbAddressManualInput
         '
@@ -364,13 +364,13 @@ Partial Class FEdit
         Me.tabCounterLimit.Name = "tabCounterLimit"
         Me.tabCounterLimit.Size = New System.Drawing.Size(456, 200)
         Me.tabCounterLimit.TabIndex = 1
-        Me.tabCounterLimit.Text = "カウンター上限"
+        Me.tabCounterLimit.Text = "Counter limit"
         '
         'ctlLimit
         '
-        Me.ctlLimit.Location = New System.Drawing.Point(6, 6)
+        Me.ctlLimit.Location = New System.Drawing.Point(4, 6)
         Me.ctlLimit.Name = "ctlLimit"
-        Me.ctlLimit.Size = New System.Drawing.Size(440, 152)
+        Me.ctlLimit.Size = New System.Drawing.Size(446, 152)
         Me.ctlLimit.TabIndex = 0
         '
         'tabNumberLimit
@@ -380,13 +380,13 @@ Partial Class FEdit
         Me.tabNumberLimit.Name = "tabNumberLimit"
         Me.tabNumberLimit.Size = New System.Drawing.Size(456, 200)
         Me.tabNumberLimit.TabIndex = 2
-        Me.tabNumberLimit.Text = "ボックス上限"
+        Me.tabNumberLimit.Text = "Box limit"
         '
         'ctlBoxLimit
         '
-        Me.ctlBoxLimit.Location = New System.Drawing.Point(6, 6)
+        Me.ctlBoxLimit.Location = New System.Drawing.Point(4, 6)
         Me.ctlBoxLimit.Name = "ctlBoxLimit"
-        Me.ctlBoxLimit.Size = New System.Drawing.Size(440, 72)
+        Me.ctlBoxLimit.Size = New System.Drawing.Size(446, 72)
         Me.ctlBoxLimit.TabIndex = 0
         '
         'tabReference
@@ -396,7 +396,7 @@ Partial Class FEdit
         Me.tabReference.Name = "tabReference"
         Me.tabReference.Size = New System.Drawing.Size(456, 200)
         Me.tabReference.TabIndex = 3
-        Me.tabReference.Text = "参照権限"
+        Me.tabReference.Text = "Reference"
         '
         'ctlRefer
         '
@@ -418,7 +418,7 @@ Partial Class FEdit
         Me.chkReferLevelEnable_Acs.Name = "chkReferLevelEnable_Acs"
         Me.chkReferLevelEnable_Acs.Size = New System.Drawing.Size(300, 20)
         Me.chkReferLevelEnable_Acs.TabIndex = 0
-        Me.chkReferLevelEnable_Acs.Text = "参照レベルを使う"
+        Me.chkReferLevelEnable_Acs.Text = "Use the reference level"
         '
         'lblReferLevel_Acs
         '
@@ -426,7 +426,7 @@ Partial Class FEdit
         Me.lblReferLevel_Acs.Name = "lblReferLevel_Acs"
         Me.lblReferLevel_Acs.Size = New System.Drawing.Size(120, 18)
         Me.lblReferLevel_Acs.TabIndex = 1
-        Me.lblReferLevel_Acs.Text = "参照レベル"
+        Me.lblReferLevel_Acs.Text = "Reference level"
         '
         'cmbReferLevel
         '
@@ -442,7 +442,7 @@ Partial Class FEdit
         Me.chkReferGroupEnable_Acs.Name = "chkReferGroupEnable_Acs"
         Me.chkReferGroupEnable_Acs.Size = New System.Drawing.Size(300, 20)
         Me.chkReferGroupEnable_Acs.TabIndex = 3
-        Me.chkReferGroupEnable_Acs.Text = "参照グループを使う"
+        Me.chkReferGroupEnable_Acs.Text = "Use the reference groups"
         '
         'lblReferGroup_Acs
         '
@@ -450,7 +450,7 @@ Partial Class FEdit
         Me.lblReferGroup_Acs.Name = "lblReferGroup_Acs"
         Me.lblReferGroup_Acs.Size = New System.Drawing.Size(120, 18)
         Me.lblReferGroup_Acs.TabIndex = 4
-        Me.lblReferGroup_Acs.Text = "参照グループ"
+        Me.lblReferGroup_Acs.Text = "Reference groups"
         '
         'clbReferGroup
         '
@@ -474,7 +474,7 @@ Partial Class FEdit
         Me.tabAccountStop.Name = "tabAccountStop"
         Me.tabAccountStop.Size = New System.Drawing.Size(456, 200)
         Me.tabAccountStop.TabIndex = 4
-        Me.tabAccountStop.Text = "アカウント停止"
+        Me.tabAccountStop.Text = "Account stop"
         '
         'ctlAccountStop
         '
@@ -483,7 +483,7 @@ Partial Class FEdit
         Me.ctlAccountStop.Name = "ctlAccountStop"
         Me.ctlAccountStop.Size = New System.Drawing.Size(410, 24)
         Me.ctlAccountStop.TabIndex = 0
-        Me.ctlAccountStop.chkData_Acs.Text = "アカウントを停止する"
+        Me.ctlAccountStop.chkData_Acs.Text = "Stop the account"
         '
         'pnlFooter
         '
@@ -511,7 +511,7 @@ Partial Class FEdit
         Me.lnkHelp.Size = New System.Drawing.Size(120, 18)
         Me.lnkHelp.TabIndex = 1
         Me.lnkHelp.TabStop = True
-        Me.lnkHelp.Text = "ヘルプ"
+        Me.lnkHelp.Text = "Help"
         '
         'btnOK
         '
@@ -528,7 +528,7 @@ Partial Class FEdit
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(76, 26)
         Me.btnCancel.TabIndex = 3
-        Me.btnCancel.Text = "キャンセル"
+        Me.btnCancel.Text = "Cancel"
         '
         'FEdit
         '
@@ -550,7 +550,7 @@ Partial Class FEdit
         Me.Name = "FEdit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "ユーザーの編集"
+        Me.Text = "User"
         Me.tbFuncLimit.ResumeLayout(False)
         Me.tabBasicInformation.ResumeLayout(False)
         Me.tabCounterLimit.ResumeLayout(False)

@@ -293,7 +293,10 @@ Namespace GUI.Setting.Authentication.User
                 .FunctionLimit.IsEnableMobilePrint = chkMobilePrint.Checked
                 .FunctionLimit.IsEnableWebBrowser = chkWebBrowser.Checked
                 .FunctionLimit.IsEnableUsbRead = chkUsbRead.Checked
-                .FunctionLimit.EnableAddressManualInput = getValue(cmbAddressManualInput)
+                ' 選択肢にない値(選ばれていない)はそのまま
+                If getValue(cmbAddressManualInput) <> "" Then
+                    .FunctionLimit.EnableAddressManualInput = getValue(cmbAddressManualInput)
+                End If
                 .TotalPrint.IsLimitOn = (ctlLimit.ctlTotal.LimitState = CheckState.Checked)
                 .TotalPrint.Limit = ctlLimit.ctlTotal.Limit
                 .ColorPrint.IsLimitOn = (ctlLimit.ctlColor.LimitState = CheckState.Checked)

@@ -35,30 +35,30 @@ Partial Class UCtlBoxLimit
         Me.chkEdit_Acs.Name = "chkEdit_Acs"
         Me.chkEdit_Acs.Size = New System.Drawing.Size(240, 20)
         Me.chkEdit_Acs.TabIndex = 0
-        Me.chkEdit_Acs.Text = "変更する"
+        Me.chkEdit_Acs.Text = "Change"
         Me.chkEdit_Acs.Visible = False
         '
         'lblCurrentValue
         '
-        Me.lblCurrentValue.Location = New System.Drawing.Point(124, 24)
+        Me.lblCurrentValue.Location = New System.Drawing.Point(152, 24)
         Me.lblCurrentValue.Name = "lblCurrentValue"
-        Me.lblCurrentValue.Size = New System.Drawing.Size(70, 18)
+        Me.lblCurrentValue.Size = New System.Drawing.Size(60, 18)
         Me.lblCurrentValue.TabIndex = 1
-        Me.lblCurrentValue.Text = "登録数"
+        Me.lblCurrentValue.Text = "Boxes"
         '
         'lblMaxValue
         '
-        Me.lblMaxValue.Location = New System.Drawing.Point(274, 24)
+        Me.lblMaxValue.Location = New System.Drawing.Point(288, 24)
         Me.lblMaxValue.Name = "lblMaxValue"
-        Me.lblMaxValue.Size = New System.Drawing.Size(160, 18)
+        Me.lblMaxValue.Size = New System.Drawing.Size(150, 18)
         Me.lblMaxValue.TabIndex = 2
-        Me.lblMaxValue.Text = "上限"
+        Me.lblMaxValue.Text = "Limit"
         '
         'ctlBox
         '
         Me.ctlBox.Location = New System.Drawing.Point(0, 46)
         Me.ctlBox.Name = "ctlBox"
-        Me.ctlBox.Size = New System.Drawing.Size(440, 24)
+        Me.ctlBox.Size = New System.Drawing.Size(446, 24)
         Me.ctlBox.TabIndex = 3
         '
         'UCtlBoxLimit
@@ -68,7 +68,7 @@ Partial Class UCtlBoxLimit
         Me.Controls.Add(Me.lblMaxValue)
         Me.Controls.Add(Me.ctlBox)
         Me.Name = "UCtlBoxLimit"
-        Me.Size = New System.Drawing.Size(440, 72)
+        Me.Size = New System.Drawing.Size(446, 72)
         Me.ResumeLayout(False)
 
     End Sub

@@ -8,7 +8,6 @@ Public Class UCtlBoxLimit
 
     Public Sub New()
         InitializeComponent()
-        ctlBox.lblName.Text = "ボックス"
     End Sub
 
     ''' <summary>複数編集か(「変更する」チェックを表示する)</summary>

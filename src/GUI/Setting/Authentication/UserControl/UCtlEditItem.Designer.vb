@@ -35,38 +35,39 @@ Partial Class UCtlEditItem
         '
         Me.chkEdit_Acs.Location = New System.Drawing.Point(0, 2)
         Me.chkEdit_Acs.Name = "chkEdit_Acs"
-        Me.chkEdit_Acs.Size = New System.Drawing.Size(20, 20)
+        Me.chkEdit_Acs.Size = New System.Drawing.Size(56, 20)
         Me.chkEdit_Acs.TabIndex = 0
+        Me.chkEdit_Acs.Text = "Change"
         Me.chkEdit_Acs.Visible = False
         '
         'lblTitle_Acs
         '
-        Me.lblTitle_Acs.Location = New System.Drawing.Point(22, 4)
+        Me.lblTitle_Acs.Location = New System.Drawing.Point(58, 4)
         Me.lblTitle_Acs.Name = "lblTitle_Acs"
-        Me.lblTitle_Acs.Size = New System.Drawing.Size(120, 18)
+        Me.lblTitle_Acs.Size = New System.Drawing.Size(110, 18)
         Me.lblTitle_Acs.TabIndex = 1
         '
         'txtData
         '
-        Me.txtData.Location = New System.Drawing.Point(146, 1)
+        Me.txtData.Location = New System.Drawing.Point(170, 1)
         Me.txtData.Name = "txtData"
-        Me.txtData.Size = New System.Drawing.Size(260, 20)
+        Me.txtData.Size = New System.Drawing.Size(236, 20)
         Me.txtData.TabIndex = 2
         '
         'cmbData
         '
         Me.cmbData.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbData.Location = New System.Drawing.Point(146, 1)
+        Me.cmbData.Location = New System.Drawing.Point(170, 1)
         Me.cmbData.Name = "cmbData"
-        Me.cmbData.Size = New System.Drawing.Size(260, 21)
+        Me.cmbData.Size = New System.Drawing.Size(236, 21)
         Me.cmbData.TabIndex = 3
         Me.cmbData.Visible = False
         '
         'chkData_Acs
         '
-        Me.chkData_Acs.Location = New System.Drawing.Point(22, 2)
+        Me.chkData_Acs.Location = New System.Drawing.Point(58, 2)
         Me.chkData_Acs.Name = "chkData_Acs"
-        Me.chkData_Acs.Size = New System.Drawing.Size(384, 20)
+        Me.chkData_Acs.Size = New System.Drawing.Size(348, 20)
         Me.chkData_Acs.TabIndex = 4
         Me.chkData_Acs.Visible = False
         '

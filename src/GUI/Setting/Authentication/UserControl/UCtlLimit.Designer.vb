@@ -43,52 +43,52 @@ Partial Class UCtlLimit
         Me.chkEdit_Acs.Name = "chkEdit_Acs"
         Me.chkEdit_Acs.Size = New System.Drawing.Size(240, 20)
         Me.chkEdit_Acs.TabIndex = 0
-        Me.chkEdit_Acs.Text = "変更する"
+        Me.chkEdit_Acs.Text = "Change"
         Me.chkEdit_Acs.Visible = False
         '
         'lblCounterValue
         '
-        Me.lblCounterValue.Location = New System.Drawing.Point(124, 24)
+        Me.lblCounterValue.Location = New System.Drawing.Point(152, 24)
         Me.lblCounterValue.Name = "lblCounterValue"
-        Me.lblCounterValue.Size = New System.Drawing.Size(70, 18)
+        Me.lblCounterValue.Size = New System.Drawing.Size(60, 18)
         Me.lblCounterValue.TabIndex = 1
-        Me.lblCounterValue.Text = "カウンター"
+        Me.lblCounterValue.Text = "Counter"
         '
         'lblCurrentMaxValue
         '
-        Me.lblCurrentMaxValue.Location = New System.Drawing.Point(198, 24)
+        Me.lblCurrentMaxValue.Location = New System.Drawing.Point(214, 24)
         Me.lblCurrentMaxValue.Name = "lblCurrentMaxValue"
         Me.lblCurrentMaxValue.Size = New System.Drawing.Size(70, 18)
         Me.lblCurrentMaxValue.TabIndex = 2
-        Me.lblCurrentMaxValue.Text = "現在の上限"
+        Me.lblCurrentMaxValue.Text = "Current limit"
         '
         'lblMaxValue
         '
-        Me.lblMaxValue.Location = New System.Drawing.Point(274, 24)
+        Me.lblMaxValue.Location = New System.Drawing.Point(288, 24)
         Me.lblMaxValue.Name = "lblMaxValue"
-        Me.lblMaxValue.Size = New System.Drawing.Size(160, 18)
+        Me.lblMaxValue.Size = New System.Drawing.Size(150, 18)
         Me.lblMaxValue.TabIndex = 3
-        Me.lblMaxValue.Text = "上限"
+        Me.lblMaxValue.Text = "Limit"
         '
         'ctlTotal
         '
         Me.ctlTotal.Location = New System.Drawing.Point(0, 46)
         Me.ctlTotal.Name = "ctlTotal"
-        Me.ctlTotal.Size = New System.Drawing.Size(440, 24)
+        Me.ctlTotal.Size = New System.Drawing.Size(446, 24)
         Me.ctlTotal.TabIndex = 4
         '
         'ctlColor
         '
         Me.ctlColor.Location = New System.Drawing.Point(0, 72)
         Me.ctlColor.Name = "ctlColor"
-        Me.ctlColor.Size = New System.Drawing.Size(440, 24)
+        Me.ctlColor.Size = New System.Drawing.Size(446, 24)
         Me.ctlColor.TabIndex = 5
         '
         'ctlBw
         '
         Me.ctlBw.Location = New System.Drawing.Point(0, 98)
         Me.ctlBw.Name = "ctlBw"
-        Me.ctlBw.Size = New System.Drawing.Size(440, 24)
+        Me.ctlBw.Size = New System.Drawing.Size(446, 24)
         Me.ctlBw.TabIndex = 6
         '
         'chkClearCounter_Acs
@@ -97,7 +97,7 @@ Partial Class UCtlLimit
         Me.chkClearCounter_Acs.Name = "chkClearCounter_Acs"
         Me.chkClearCounter_Acs.Size = New System.Drawing.Size(300, 20)
         Me.chkClearCounter_Acs.TabIndex = 7
-        Me.chkClearCounter_Acs.Text = "カウンターをクリアする"
+        Me.chkClearCounter_Acs.Text = "Clear the counters"
         '
         'UCtlLimit
         '
@@ -110,7 +110,7 @@ Partial Class UCtlLimit
         Me.Controls.Add(Me.ctlBw)
         Me.Controls.Add(Me.chkClearCounter_Acs)
         Me.Name = "UCtlLimit"
-        Me.Size = New System.Drawing.Size(440, 152)
+        Me.Size = New System.Drawing.Size(446, 152)
         Me.ResumeLayout(False)
 
     End Sub

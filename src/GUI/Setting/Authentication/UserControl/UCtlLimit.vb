@@ -9,8 +9,6 @@ Public Class UCtlLimit
 
     Public Sub New()
         InitializeComponent()
-        ctlColor.lblName.Text = "カラー"
-        ctlBw.lblName.Text = "白黒"
     End Sub
 
     ''' <summary>複数編集か(「変更する」チェックを表示する)</summary>

@@ -35,30 +35,30 @@ Partial Class UCtlLimitItem
         '
         'chkSetting_Acs
         '
-        Me.chkSetting_Acs.Location = New System.Drawing.Point(0, 2)
+        Me.chkSetting_Acs.Location = New System.Drawing.Point(78, 2)
         Me.chkSetting_Acs.Name = "chkSetting_Acs"
-        Me.chkSetting_Acs.Size = New System.Drawing.Size(20, 20)
+        Me.chkSetting_Acs.Size = New System.Drawing.Size(72, 20)
         Me.chkSetting_Acs.TabIndex = 0
         '
         'lblName
         '
-        Me.lblName.Location = New System.Drawing.Point(22, 4)
+        Me.lblName.Location = New System.Drawing.Point(0, 4)
         Me.lblName.Name = "lblName"
-        Me.lblName.Size = New System.Drawing.Size(100, 18)
+        Me.lblName.Size = New System.Drawing.Size(76, 18)
         Me.lblName.TabIndex = 1
-        Me.lblName.Text = "合計"
+        Me.lblName.Text = "Total"
         '
         'lblCounterValue
         '
-        Me.lblCounterValue.Location = New System.Drawing.Point(124, 4)
+        Me.lblCounterValue.Location = New System.Drawing.Point(152, 4)
         Me.lblCounterValue.Name = "lblCounterValue"
-        Me.lblCounterValue.Size = New System.Drawing.Size(70, 18)
+        Me.lblCounterValue.Size = New System.Drawing.Size(60, 18)
         Me.lblCounterValue.TabIndex = 2
         Me.lblCounterValue.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'lblLimitValue
         '
-        Me.lblLimitValue.Location = New System.Drawing.Point(198, 4)
+        Me.lblLimitValue.Location = New System.Drawing.Point(214, 4)
         Me.lblLimitValue.Name = "lblLimitValue"
         Me.lblLimitValue.Size = New System.Drawing.Size(70, 18)
         Me.lblLimitValue.TabIndex = 3
@@ -66,14 +66,14 @@ Partial Class UCtlLimitItem
         '
         'txtLimit
         '
-        Me.txtLimit.Location = New System.Drawing.Point(274, 1)
+        Me.txtLimit.Location = New System.Drawing.Point(288, 1)
         Me.txtLimit.Name = "txtLimit"
-        Me.txtLimit.Size = New System.Drawing.Size(70, 20)
+        Me.txtLimit.Size = New System.Drawing.Size(64, 20)
         Me.txtLimit.TabIndex = 4
         '
         'lblMaxValue
         '
-        Me.lblMaxValue.Location = New System.Drawing.Point(348, 4)
+        Me.lblMaxValue.Location = New System.Drawing.Point(356, 4)
         Me.lblMaxValue.Name = "lblMaxValue"
         Me.lblMaxValue.Size = New System.Drawing.Size(90, 18)
         Me.lblMaxValue.TabIndex = 5
@@ -87,7 +87,7 @@ Partial Class UCtlLimitItem
         Me.Controls.Add(Me.txtLimit)
         Me.Controls.Add(Me.lblMaxValue)
         Me.Name = "UCtlLimitItem"
-        Me.Size = New System.Drawing.Size(440, 24)
+        Me.Size = New System.Drawing.Size(446, 24)
         Me.ResumeLayout(False)
 
     End Sub

@@ -404,7 +404,7 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process
             ' The level list is read once here and cloned per control rather than read twenty
             ' times. Passing objItem itself instead of a clone would let all controls edit one
             ' list.
-            Dim objItem As ArrayList = CAdmin.GetReferLevelItemList
+            Dim objItem As ArrayList = Utility.CAdmin.GetReferLevelItemList
 
             ' Each control gets its own shallow Clone of the shared level list. Adding, removing
             ' or reordering items in one combo box then leaves the other nineteen and the list

@@ -30,9 +30,7 @@ Namespace GUI.MdiChild.AdminSetting.Network.LDAP
                     m_ServerIndex = intIndex
                 End If
             End If
-            If m_DeviceInfo IsNot Nothing Then
-                Call ResetObjectToGUI(m_DeviceInfo.DeviceData.DeviceAdminSetting)
-            End If
+            Call InitView()
         End Sub
 
         ''' <summary>

@@ -48,7 +48,7 @@ Partial Class FList
         Me.lblExplain.Name = "lblExplain"
         Me.lblExplain.Size = New System.Drawing.Size(360, 36)
         Me.lblExplain.TabIndex = 0
-        Me.lblExplain.Text = "追加するユーザーのテンプレートを選んでください。"
+        Me.lblExplain.Text = "Choose the template of the new user."
         '
         'rdoUseDefault
         '
@@ -56,7 +56,7 @@ Partial Class FList
         Me.rdoUseDefault.Name = "rdoUseDefault"
         Me.rdoUseDefault.Size = New System.Drawing.Size(360, 20)
         Me.rdoUseDefault.TabIndex = 1
-        Me.rdoUseDefault.Text = "既定のテンプレートを使う"
+        Me.rdoUseDefault.Text = "Use the default template"
         '
         'rdoUseTemplate
         '
@@ -64,7 +64,7 @@ Partial Class FList
         Me.rdoUseTemplate.Name = "rdoUseTemplate"
         Me.rdoUseTemplate.Size = New System.Drawing.Size(360, 20)
         Me.rdoUseTemplate.TabIndex = 2
-        Me.rdoUseTemplate.Text = "テンプレートを選ぶ"
+        Me.rdoUseTemplate.Text = "Choose a template"
         '
         'lstTemplate
         '
@@ -91,7 +91,7 @@ Partial Class FList
         Me.lnkHelp.Size = New System.Drawing.Size(100, 18)
         Me.lnkHelp.TabIndex = 0
         Me.lnkHelp.TabStop = True
-        Me.lnkHelp.Text = "ヘルプ"
+        Me.lnkHelp.Text = "Help"
         '
         'btnOK
         '
@@ -108,7 +108,7 @@ Partial Class FList
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(76, 26)
         Me.btnCancel.TabIndex = 2
-        Me.btnCancel.Text = "キャンセル"
+        Me.btnCancel.Text = "Cancel"
         '
         'FList
         '
@@ -126,7 +126,7 @@ Partial Class FList
         Me.Name = "FList"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "テンプレート"
+        Me.Text = "Template"
         Me.Panel1.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -22,8 +22,8 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
         Public Property EnableBox As String = "true"
         ''' <summary>"true"/"false"; IsEnableScanToUsb reads it as Boolean.</summary>
         Public Property EnableScanToUsb As String = "true"
-        ''' <summary>"true"/"false"; IsEnableAddressManualInput reads it as Boolean.</summary>
-        Public Property EnableAddressManualInput As String = "true"
+        ''' <summary>"On", "FaxOnly" or "Off"; IsEnableAddressManualInput is True unless "Off".</summary>
+        Public Property EnableAddressManualInput As String = "On"
         ''' <summary>"true"/"false"; IsEnableAuthDevice reads it as Boolean.</summary>
         Public Property EnableAuthDevice As String = "true"
         ''' <summary>"true"/"false"; IsEnableMobilePrint reads it as Boolean.</summary>
@@ -98,10 +98,10 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
 
         <XmlIgnore()> Public Property IsEnableAddressManualInput As Boolean
             Get
-                Return ToBoolean(EnableAddressManualInput)
+                Return EnableAddressManualInput <> "Off"
             End Get
             Set(ByVal value As Boolean)
-                EnableAddressManualInput = ToText(value)
+                EnableAddressManualInput = If(value, "On", "Off")
             End Set
         End Property
 

@@ -1,0 +1,396 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine
+Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.DeviceManagement
+Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio
+Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.Main
+Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio.GUI.Setting.Address.PrefixSuffix
+Imports DRADEVIO.bt.psa.v4.SdkLibV422
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.Address
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminInfo.Counter.Parameter
+Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminInfo.Status
+Imports DataObjectV422 = DRADEVIO.bt.psa.v4.DataObjectV422
+Imports EEditFlag = DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common.CEnumDefine.EEditFlag
+Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTreeNodeType
+
+''' <summary>
+''' The device info, counter and address-book views (GUI.MdiChild.DeviceInfo, GUI.MdiChild.AddressSetting)
+''' in the device window opened as the host opens it, on a printer of the printer stand-in whose
+''' device the test makes. The dialogs the views open are answered from a timer, through their own
+''' controls.
+''' </summary>
+<Collection("Validater")>
+Public Class InfoAddressViewTests
+
+    Private Const KEY As String = "TestKey"
+    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
+
+    Shared Sub New()
+        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE)) Then
+            Environment.SetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE, Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
+        End If
+    End Sub
+
+#Region "Jobs"
+    <Fact>
+    Public Sub DeviceInfoShowsTheDeviceAndThePrinterAndScannerStatus()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter())
+            SelectNode(objForm, NodeType.DeviceInfoRootType)
+            Assert.Contains("Model 652", ListTexts(objForm, "lstDeviceBasicInfo", 1))
+            Assert.Equal({"ビジー", "片面読可能"}, ListTexts(objForm, "lstDeviceStatus", 1))
+            Assert.Equal({1, 2}, FindControl(Of ListView)(objForm, "lstDeviceStatus").Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.StateImageIndex).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CounterInfoListsTheCountersByTypeAndByKnownPaperSize()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter())
+            SelectNode(objForm, NodeType.DeviceCounterType)
+            Dim arrCounts As String() = ListTexts(objForm, "lstCounter", 3)
+            Assert.Equal("1234", arrCounts(0))
+            Assert.Contains("56", arrCounts)
+            ' A paper size the resources do not name is left out.
+            Assert.DoesNotContain("78", arrCounts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditingAPrefixMarksTheTreeAndWriteStoresIt()
+        Dim strHost As String = NewPrinter()
+        Using objForm As FDeviceView = OpenWindow(strHost)
+            SelectNode(objForm, NodeType.AddressPrefixSuffixType)
+            SelectRows(objForm, 1)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnEdit_AcsD").PerformClick(),
+                        Accept(Of FSingleEdit)(Sub(frm)
+                                                   SetText(frm, "txtPrefix", "SCAN_")
+                                                   SetText(frm, "txtSuffix", "_END")
+                                               End Sub))
+
+            Assert.Equal({"", "SCAN_"}, ListTexts(objForm, "lstData", 2))
+            Assert.True(FindNode(objForm, NodeType.AddressPrefixSuffixType).NodeFont.Bold)
+            Write(objForm)
+        End Using
+        With Printer(strHost).DeviceAdminSetting.PermanentSetting.Scan
+            Assert.Equal("SCAN_", .PrefixSettingList(1).Prefix)
+            Assert.Equal("_END", .SuffixSettingList(1).Suffix)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub ABadPrefixIsRefusedAndTheDialogStaysOpen()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter())
+            SelectNode(objForm, NodeType.AddressPrefixSuffixType)
+            SelectRows(objForm, 0)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnEdit_AcsD").PerformClick(),
+                        Accept(Of FSingleEdit)(Sub(frm) SetText(frm, "txtPrefix", "ＰＲＥ")),
+                        AddressOf AnswerMessage,
+                        Function(frm) TypeOf frm Is FSingleEdit AndAlso Click(frm, "btnCancel"))
+
+            Assert.Equal("PRE", objForm.TargetDevice.DeviceData.DeviceAdminSetting.PermanentSetting.Scan.PrefixSettingList(0).Prefix)
+            Assert.False(FindNode(objForm, NodeType.AddressPrefixSuffixType).NodeFont.Bold)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddressInfoCountsTheSpeedDialsGroupsAndProgramKeys()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter())
+            SelectNode(objForm, NodeType.AddressRootType)
+            Assert.Equal({"1", "3", "0"}, {"lblEntryAbbr", "lblMaxAbbr", "lblErrorAbbr"}.Select(Function(strName) FindControl(Of Label)(objForm, strName).Text))
+            Assert.Equal("1", FindControl(Of Label)(objForm, "lblEntryGroup").Text)
+            Assert.Equal("2", FindControl(Of Label)(objForm, "lblEntryProgram").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAGroupDeletesItsProgramKeyMarksTheTreeAndWriteStoresIt()
+        Dim strHost As String = NewPrinter()
+        Using objForm As FDeviceView = OpenWindow(strHost)
+            SelectNode(objForm, NodeType.AddressGroupType)
+            Assert.Equal({"Team", "", ""}, ListTexts(objForm, "lstData", 2))
+            SelectRows(objForm, 0)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnDelete_Acs").PerformClick(), AddressOf AnswerMessage)
+
+            Assert.Equal({"", "", ""}, ListTexts(objForm, "lstData", 2))
+            Assert.Equal("0/3", FindControl(Of Label)(objForm, "lblGroupItemCount").Text)
+            Assert.True(FindNode(objForm, NodeType.AddressGroupType).NodeFont.Bold)
+            SelectNode(objForm, NodeType.AddressProgramType)
+            Assert.Equal({"", "ToOffice", ""}, ListTexts(objForm, "lstData", 2))
+            Write(objForm)
+        End Using
+        With Printer(strHost).Address
+            Assert.False(.GroupAbbrCollection(0).IsEntry())
+            Assert.False(.ProgramKeyCollection(0).IsEntry())
+            Assert.True(.ProgramKeyCollection(1).IsEntry())
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAProgramKeyMarksTheTreeAndWriteStoresIt()
+        Dim strHost As String = NewPrinter()
+        Using objForm As FDeviceView = OpenWindow(strHost)
+            SelectNode(objForm, NodeType.AddressProgramType)
+            SelectRows(objForm, 1)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnDelete_Acs").PerformClick(), AddressOf AnswerMessage)
+
+            Assert.Equal({"ToTeam", "", ""}, ListTexts(objForm, "lstData", 2))
+            Assert.True(FindNode(objForm, NodeType.AddressProgramType).NodeFont.Bold)
+            Write(objForm)
+        End Using
+        With Printer(strHost).Address
+            Assert.True(.ProgramKeyCollection(0).IsEntry())
+            Assert.False(.ProgramKeyCollection(1).IsEntry())
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub APastedProgramKeyTakesTheNextEmptyKey()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter())
+            SelectNode(objForm, NodeType.AddressProgramType)
+            SelectRows(objForm, 1)
+            FindControl(Of Button)(objForm, "btnCopy_Acs").PerformClick()
+            SelectRows(objForm, 0)
+            FindControl(Of Button)(objForm, "btnPaste_Acs").PerformClick()
+
+            Assert.Equal({"ToTeam", "ToOffice", "ToOffice"}, ListTexts(objForm, "lstData", 2))
+            Assert.Equal("3", objForm.TargetDevice.DeviceData.Address.ProgramKeyCollection(2).KeyNo)
+            Assert.True(FindNode(objForm, NodeType.AddressProgramType).NodeFont.Bold)
+        End Using
+    End Sub
+#End Region
+
+#Region "Rules"
+    <Fact>
+    Public Sub APrefixOutsideAsciiIsRefusedWithItsMessage()
+        Define.Validater.Init(m_DataFolder, "Japan", False, "")
+        Dim objScan As New DataObjectV422.Device.AdminSetting.Permanent.CScan
+        objScan.PrefixSettingList.Add(New DataObjectV422.Device.AdminSetting.Permanent.Parameter.CPrefixSetting With {.Index = "1", .Prefix = "ＰＲＥ"})
+        Dim strError As String = ""
+
+        Assert.False(Utility.CPrefixSuffix.Validator(objScan, strError))
+        Assert.Equal("ValidateError_NotAscii", strError)
+        objScan.PrefixSettingList(0).Prefix = "PRE"
+        Assert.True(Utility.CPrefixSuffix.Validator(objScan, strError))
+    End Sub
+
+    <Fact>
+    Public Sub DeletingASpeedDialUnlinksItFromItsGroupAndItsProgramKey()
+        Dim objAddress As DataObjectV422.Device.CAddress = NewAddress()
+
+        Utility.CGroupAbbr.RemoveAbbrData(objAddress.GroupAbbrCollection, New ArrayList From {"001"}, objAddress.ProgramKeyCollection,
+                                          New DataObjectV422.Device.AdminSetting.Permanent.CTsi)
+        Utility.CProgramKey.RemoveAbbrData(objAddress.ProgramKeyCollection, "001")
+
+        ' The group lost its only member, so it goes, with the program key sending to it.
+        Assert.Equal(EEditFlag.Delete, objAddress.GroupAbbrCollection(0).EditFlag)
+        Assert.Empty(objAddress.GroupAbbrCollection(0).AbbrNoList)
+        Assert.False(objAddress.ProgramKeyCollection(0).IsExist())
+        Assert.False(objAddress.ProgramKeyCollection(1).IsExist())
+    End Sub
+#End Region
+
+#Region "Helpers"
+    ''' <summary>
+    ''' Three slots each of speed dials, groups and program keys: speed dial 1 (e-mail) in group 1,
+    ''' program key 1 sending to the group and program key 2 to the speed dial.
+    ''' </summary>
+    Private Shared Function NewAddress() As DataObjectV422.Device.CAddress
+        Dim objAddress As New DataObjectV422.Device.CAddress
+        With objAddress
+            For i As Integer = 1 To 3
+                .AbbrCollection.Add(New CAbbr With {.AbbrNo = i.ToString("000")})
+                .GroupAbbrCollection.Add(New CGroupAbbr With {.GroupAbbrNo = i.ToString("000")})
+                .ProgramKeyCollection.Add(New CProgramKey With {.KeyNo = i.ToString()})
+            Next
+            With .AbbrCollection(0)
+                .Name = "Office"
+                .EditFlag = EEditFlag.Update
+                .SendConfiguration.AddressInfo.SendMode = "Email"
+                .SendConfiguration.AddressInfo.EmailMode.ToInfo = "office@example.com"
+            End With
+            With .GroupAbbrCollection(0)
+                .Name = "Team"
+                .EditFlag = EEditFlag.Update
+                .AbbrNoList.Add("001")
+            End With
+            With .ProgramKeyCollection(0)
+                .Name = "ToTeam"
+                .EditFlag = EEditFlag.Update
+                .SendConfiguration.AddressInfo.SendMode = "GroupAbbr"
+                .SendConfiguration.AddressInfo.GroupAbbrNo = "001"
+            End With
+            With .ProgramKeyCollection(1)
+                .Name = "ToOffice"
+                .EditFlag = EEditFlag.Update
+                .SendConfiguration.AddressInfo.SendMode = "Abbr"
+                .SendConfiguration.AddressInfo.AbbrNo = "001"
+            End With
+        End With
+        Return objAddress
+    End Function
+
+    ''' <summary>
+    ''' A printer of the printer stand-in (its device built by the plug-in for a new local file, the
+    ''' dialogs answered with their defaults) holding NewAddress, prefix 1 "PRE" and an empty prefix 2,
+    ''' counters and a busy printer; its host address.
+    ''' </summary>
+    Private Shared Function NewPrinter() As String
+        Dim strHost As String = "infoaddress-" & Guid.NewGuid().ToString("N")
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), strHost & ".dat")
+        Using objTimer As New Timer With {.Interval = 200}
+            AddHandler objTimer.Tick, Sub()
+                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
+                                                  objForm.AcceptButton.PerformClick()
+                                              End If
+                                          Next
+                                      End Sub
+            objTimer.Start()
+            Assert.True(NewPlugin(NewRecord(strHost)).SaveLocalFile("", "", strFile, KEY))
+        End Using
+
+        Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
+        objDevice.DeviceDataB02.Address = NewAddress()
+        With objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Scan
+            .PrefixSettingList.Clear()
+            .SuffixSettingList.Clear()
+            .PrefixSettingList.Add(New DataObjectV422.Device.AdminSetting.Permanent.Parameter.CPrefixSetting With {.Index = "1", .Prefix = "PRE", .EditFlag = EEditFlag.NoSetting})
+            .PrefixSettingList.Add(New DataObjectV422.Device.AdminSetting.Permanent.Parameter.CPrefixSetting With {.Index = "2"})
+            .SuffixSettingList.Add(New DataObjectV422.Device.AdminSetting.Permanent.Parameter.CSuffixSetting With {.Index = "1", .EditFlag = EEditFlag.NoSetting})
+            .SuffixSettingList.Add(New DataObjectV422.Device.AdminSetting.Permanent.Parameter.CSuffixSetting With {.Index = "2"})
+        End With
+        With objDevice.AdminDeviceInfo
+            .PrinterStatus.Status = CPrinterStatus.EDevicePrinterStatus.E91_ビジー
+            .ScannerStatus.Status = CScannerStatus.EDeviceScannerStatus.I02_片面読可能
+            .CounterInfo.TotalCounterInfoList.Add(New CCounterValue With {.CounterType = "TotalType", .Value = 1234})
+            .CounterInfo.DetailCounterInfo.BySizeCounterInfoList.Add(New CBySizeCounterInfo With {.SizeCode = "A4", .PaperType = "General", .Count = 56})
+            .CounterInfo.DetailCounterInfo.BySizeCounterInfoList.Add(New CBySizeCounterInfo With {.SizeCode = "Z9", .PaperType = "General", .Count = 78})
+        End With
+        objDevice.DeviceData = objDevice.DeviceDataB02.Copy()
+        objDevice.DeviceDataB01 = objDevice.DeviceDataB02.Copy()
+        CDeviceStore.Save(strHost, objDevice, "")
+        Return strHost
+    End Function
+
+    ''' <summary>What the printer holds.</summary>
+    Private Shared Function Printer(ByVal strHost As String) As DataObjectV422.Device.CDeviceData
+        Return CDeviceStore.Load(strHost, "").DeviceDataB02
+    End Function
+
+    Private Shared Function NewRecord(ByVal strHost As String) As CDeviceManagementInfo
+        Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
+                                                         .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
+                                                         .FWVersion = "4.0", .MarketArea = "Japan"}
+        For Each enmFunction As CEnumDefine.EFunction In {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER, CEnumDefine.EFunction.ADDRESS,
+                                                          CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
+            objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
+        Next
+        Return objRecord
+    End Function
+
+    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
+        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
+                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
+    End Function
+
+    ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
+    Private Shared Function OpenWindow(ByVal strHost As String) As FDeviceView
+        Dim objForm As FDeviceView = CType(NewPlugin(NewRecord(strHost)).GetDeviceInfoForm(), FDeviceView)
+        objForm.Show()
+        Return objForm
+    End Function
+
+    Private Shared Function FindNode(ByVal objForm As Form, ByVal enmType As NodeType) As TreeNode
+        Dim colNodes As New Stack(Of TreeNode)(FindControl(Of TreeView)(objForm, "tvwFunction").Nodes.Cast(Of TreeNode)())
+        While colNodes.Count > 0
+            Dim objNode As TreeNode = colNodes.Pop()
+            If CType(objNode.Tag, NodeType) = enmType Then
+                Return objNode
+            End If
+            For Each objChild As TreeNode In objNode.Nodes
+                colNodes.Push(objChild)
+            Next
+        End While
+        Return Nothing
+    End Function
+
+    ''' <summary>Selects the function in the tree, which shows its view.</summary>
+    Private Shared Sub SelectNode(ByVal objForm As Form, ByVal enmType As NodeType)
+        FindControl(Of TreeView)(objForm, "tvwFunction").SelectedNode = FindNode(objForm, enmType)
+    End Sub
+
+    ''' <summary>Selects the rows of the shown list, as a click does.</summary>
+    Private Shared Sub SelectRows(ByVal objForm As Form, ParamArray arrRows As Integer())
+        For Each objItem As ListViewItem In FindControl(Of ListView)(objForm, "lstData").Items
+            objItem.Selected = arrRows.Contains(objItem.Index)
+        Next
+        CType(objForm, FDeviceView).SetButtonsEnabled()
+    End Sub
+
+    Private Shared Function ListTexts(ByVal objForm As Form, ByVal strList As String, ByVal intColumn As Integer) As String()
+        Return FindControl(Of ListView)(objForm, strList).Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.SubItems(intColumn).Text).ToArray()
+    End Function
+
+    Private Shared Sub Write(ByVal objForm As Form)
+        FindControl(Of Button)(objForm, "btnWrite_AcsD").PerformClick()
+    End Sub
+
+    Private Shared Function FindControl(Of T As Control)(ByVal ctlParent As Control, ByVal strName As String) As T
+        Return CType(ctlParent.Controls.Find(strName, True)(0), T)
+    End Function
+
+    Private Shared Sub SetText(ByVal ctlParent As Control, ByVal strName As String, ByVal strText As String)
+        FindControl(Of Control)(ctlParent, strName).Text = strText
+    End Sub
+
+    Private Shared Function Click(ByVal ctlParent As Control, ByVal strName As String) As Boolean
+        FindControl(Of Button)(ctlParent, strName).PerformClick()
+        Return True
+    End Function
+#End Region
+
+#Region "Answering the dialogs"
+    ''' <summary>
+    ''' Runs the call while a timer answers the dialogs it opens: each answer is offered the newest
+    ''' open form and returns True once it is done with it; the answers are used in turn, and all of
+    ''' them must have been used.
+    ''' </summary>
+    Private Shared Sub RunAnswered(ByVal objCall As Action, ByVal ParamArray arrAnswers() As Func(Of Form, Boolean))
+        Dim intNext As Integer = 0
+        Using objTimer As New Timer With {.Interval = 100}
+            AddHandler objTimer.Tick, Sub()
+                                          If intNext < arrAnswers.Length AndAlso Application.OpenForms.Count > 0 Then
+                                              Dim objForm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                              If objForm.Modal AndAlso objForm.Visible AndAlso arrAnswers(intNext)(objForm) Then
+                                                  intNext += 1
+                                              End If
+                                          End If
+                                      End Sub
+            objTimer.Start()
+            objCall()
+        End Using
+        Assert.Equal(arrAnswers.Length, intNext)
+    End Sub
+
+    ''' <summary>The dialog of type T: filled by the action, then confirmed with its accept button.</summary>
+    Private Shared Function Accept(Of T As Form)(ByVal objFill As Action(Of Form)) As Func(Of Form, Boolean)
+        Return Function(frm)
+                   If Not TypeOf frm Is T Then
+                       Return False
+                   End If
+                   objFill(frm)
+                   frm.AcceptButton.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>A message box: its first button (Yes, OK).</summary>
+    Private Shared Function AnswerMessage(ByVal frm As Form) As Boolean
+        If frm.GetType().Assembly IsNot GetType(Form).Assembly Then
+            Return False
+        End If
+        frm.AcceptButton.PerformClick()
+        Return True
+    End Function
+#End Region
+
+End Class
