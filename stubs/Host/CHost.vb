@@ -20,8 +20,8 @@ Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio
 Module CHost
 
     Private ReadOnly m_Settings As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-    Private ReadOnly m_Functions As CEnumDefine.EFunction() = {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER,
-                                                               CEnumDefine.EFunction.ADDRESS, CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
+    ''' <summary>The functions of a device record, by the names the settings use.</summary>
+    Private ReadOnly m_Functions As String() = {"SYSTEM", "COUNTER", "ADDRESS", "AUTH", "ADMIN"}
 
     <STAThread()>
     Function Main(ByVal args As String()) As Integer
@@ -78,7 +78,7 @@ Module CHost
             Case "all"
                 Dim objDevices As DRADEVIO.bt.psa.v2.DataObject.IDevice() = objPlugin.ConvertToAllDataFormat(strFile, strKey)
                 For intIndex As Integer = 0 To objDevices.Length - 1
-                    Console.WriteLine(intIndex & ": " & If(objDevices(intIndex) Is Nothing, "Nothing", objDevices(intIndex).GetType().FullName & " " & describe(objDevices(intIndex))))
+                    Console.WriteLine(intIndex & ": " & If(objDevices(intIndex) Is Nothing, "Nothing", objDevices(intIndex).GetType().FullName))
                 Next
             Case "confirm"
                 Console.WriteLine("admin: " & objPlugin.ConfirmAdmin(GetSetting("password", ""), Nothing))
@@ -88,7 +88,7 @@ Module CHost
                 AddHandler objPlugin.ChangeDeviceManagement, Sub(sender, objChanged) Console.WriteLine("host told of the changed record")
                 objPlugin.NotifyLastAccessDate(objRecord)
                 For Each objConfig As CLoadConfig In objRecord.LoadConfigList
-                    Console.WriteLine(objConfig.FunctionKind.ToString() & ": " & If(objConfig.IsNoAccess(), "never", objConfig.LastAccessDate.ToString("s")))
+                    Console.WriteLine(m_Functions(objConfig.FunctionKind) & ": " & If(objConfig.IsNoAccess(), "never", objConfig.LastAccessDate.ToString("s")))
                 Next
             Case "bulkload"
                 Dim objTask As IExecutableTask = objPlugin.GetBulkCopySourceDeviceLoadTask(GetSetting("logfile", "BulkCopy.log"))
@@ -156,9 +156,9 @@ Module CHost
             .MarketArea = GetSetting("market", "Japan")
             .LocalFileName = GetSetting("local", "")
             .IsLocalFileManagement = .LocalFileName <> ""
-            For Each enmFunction As CEnumDefine.EFunction In m_Functions
-                .LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = strLoad.Contains(enmFunction.ToString()),
-                                    .LoadOption = If(strOnDemand.Contains(enmFunction.ToString()), CEnumDefine.ELoadOption.OnDemand, CEnumDefine.ELoadOption.Always)})
+            For intFunction As Integer = 0 To m_Functions.Length - 1
+                .LoadConfigList.Add(New CLoadConfig With {.FunctionKind = CType(intFunction, CEnumDefine.EFunction), .DoLoad = strLoad.Contains(m_Functions(intFunction)),
+                                    .LoadOption = If(strOnDemand.Contains(m_Functions(intFunction)), CEnumDefine.ELoadOption.OnDemand, CEnumDefine.ELoadOption.Always)})
             Next
             .SuperRestoreInfo.FileName = GetSetting("restore", "")
             .SuperRestoreInfo.Enable = .SuperRestoreInfo.FileName <> ""

@@ -24,7 +24,9 @@ Public Class ImportTests
 
     Private ReadOnly HOST As String = "import-" & Guid.NewGuid().ToString("N")
     Private ReadOnly OTHER_HOST As String = "import-other-" & Guid.NewGuid().ToString("N")
-    Private ReadOnly m_Folder As String = Path.Combine(Path.GetTempPath(), "ImportTests_" & Guid.NewGuid().ToString("N"))
+    ' One folder for every run: Mono's file dialog reopens the last folder it used and hangs when
+    ' that folder is gone, so it is never deleted.
+    Private ReadOnly m_Folder As String = Path.Combine(Path.GetTempPath(), "CaldaLioTests.Import")
     Private ReadOnly m_Parent As New Form
 
     Shared Sub New()
@@ -39,7 +41,6 @@ Public Class ImportTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_Parent.Dispose()
-        Directory.Delete(m_Folder, True)
         File.Delete(CDeviceStore.GetFileName(HOST))
         File.Delete(CDeviceStore.GetFileName(OTHER_HOST))
     End Sub

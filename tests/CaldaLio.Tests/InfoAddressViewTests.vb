@@ -66,7 +66,7 @@ Public Class InfoAddressViewTests
                                                    SetText(frm, "txtSuffix", "_END")
                                                End Sub))
 
-            Assert.Equal({"", "SCAN_"}, ListTexts(objForm, "lstData", 2))
+            Assert.Equal({"PRE", "SCAN_"}, ListTexts(objForm, "lstData", 2))
             Assert.True(FindNode(objForm, NodeType.AddressPrefixSuffixType).NodeFont.Bold)
             Write(objForm)
         End Using
@@ -111,6 +111,8 @@ Public Class InfoAddressViewTests
             RunAnswered(Sub() FindControl(Of Button)(objForm, "btnDelete_Acs").PerformClick(), AddressOf AnswerMessage)
 
             Assert.Equal({"", "", ""}, ListTexts(objForm, "lstData", 2))
+            ' The row shows the deleted icon of the send-mode icon list.
+            Assert.Equal(11, FindControl(Of ListView)(objForm, "lstData").Items(0).ImageIndex)
             Assert.Equal("0/3", FindControl(Of Label)(objForm, "lblGroupItemCount").Text)
             Assert.True(FindNode(objForm, NodeType.AddressGroupType).NodeFont.Bold)
             SelectNode(objForm, NodeType.AddressProgramType)
@@ -371,14 +373,17 @@ Public Class InfoAddressViewTests
         Assert.Equal(arrAnswers.Length, intNext)
     End Sub
 
-    ''' <summary>The dialog of type T: filled by the action, then confirmed with its accept button.</summary>
+    ''' <summary>
+    ''' The dialog of type T: filled by the action, then confirmed with its accept button (posted, so
+    ''' that a message box it opens is answered in turn).
+    ''' </summary>
     Private Shared Function Accept(Of T As Form)(ByVal objFill As Action(Of Form)) As Func(Of Form, Boolean)
         Return Function(frm)
                    If Not TypeOf frm Is T Then
                        Return False
                    End If
                    objFill(frm)
-                   frm.AcceptButton.PerformClick()
+                   frm.BeginInvoke(New Action(AddressOf frm.AcceptButton.PerformClick))
                    Return True
                End Function
     End Function

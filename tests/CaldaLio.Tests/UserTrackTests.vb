@@ -22,7 +22,7 @@ Public Class UserTrackTests
     Private Const KEY As String = "TestKey"
     Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
 
-    ' Menu positions (Edit = 1), as the resource keys GUI_Main_FDeviceView_MenuItem_* order them.
+    ' Menu positions (File = 0, Edit = 1), as the resource keys GUI_Main_FDeviceView_MenuItem_* order them.
     Private Shared ReadOnly MENU_IC_CARD_SERIAL As Integer() = {0, 3, 5, 1}
     Private Shared ReadOnly MENU_COPY As Integer() = {1, 4}
     Private Shared ReadOnly MENU_PASTE As Integer() = {1, 5}

@@ -16,6 +16,8 @@ Namespace GUI.MdiChild.AddressSetting
 
 #Region "変数定義"
         Private myMessageBox As CMessageBox
+        ' 行のアイコン(送信モード・状態ごと)
+        Private myIconList As Setting.Address.UserControl.UCtlIconListAddress
 #End Region
 
 #Region "コンストラクタ"
@@ -41,7 +43,9 @@ Namespace GUI.MdiChild.AddressSetting
         Private Sub myInit()
             myMessageBox = New CMessageBox(m_ParameterInfo.MessageBoxTitle)
             CFormUtility.SetControlStyle(Me, ToolTip1)
-            CFormUtility.SetListViewStyle(lstData, EditContextMenu, Nothing, True)
+            myIconList = New Setting.Address.UserControl.UCtlIconListAddress
+            components.Add(myIconList)
+            CFormUtility.SetListViewStyle(lstData, EditContextMenu, myIconList.Items, True)
             Utility.CProgramKey.ResetListColumns(m_ParameterInfo.ProgramKeyListColumn, lstData)
             AddHandler lstData.MouseUp, AddressOf lstData_MouseUp
             AddHandler lstData.KeyUp, AddressOf lstData_KeyUp
@@ -93,7 +97,8 @@ Namespace GUI.MdiChild.AddressSetting
                 .BeginUpdate()
                 .Items.Clear()
                 For intLoop As Integer = 0 To ProgramKeyCollection.Count - 1
-                    lstItem = .Items.Add(GetItemData(intLoop, Utility.CProgramKey.SUBITEM_EDIT_MODE))
+                    lstItem = .Items.Add(GetItemData(intLoop, Utility.CProgramKey.SUBITEM_EDIT_MODE), _
+                                           Setting.Address.UserControl.UCtlIconListAddress.GetImageIndex(ProgramKeyCollection(intLoop)))
                     For intColumn As Integer = 1 To m_ParameterInfo.ProgramKeyListColumn.Count - 1
                         If m_ParameterInfo.ProgramKeyListColumn(intColumn).ColumnVisible Then
                             lstItem.SubItems.Add(GetItemData(intLoop, m_ParameterInfo.ProgramKeyListColumn(intColumn).ItemNo))

@@ -153,14 +153,14 @@ Namespace GUI.MdiChild.AdminSetting
             If Not AdminControls().Any(Function(ctlAdmin) Not ctlAdmin.IsValidValue()) Then
                 Call StoreSetting()
             End If
-            m_ParameterInfo.UpdateTree_Admin(m_DeviceInfo)
+            m_ParameterInfo.UpdateTree(m_DeviceInfo, False, False)
         End Sub
 
         ''' <summary>
         ''' 設定値が変わったら機能ツリーと書込ボタンの状態を更新する
         ''' </summary>
         Private Sub pgdSetting_PropertyValueChanged(ByVal s As Object, ByVal e As PropertyValueChangedEventArgs) Handles pgdSetting.PropertyValueChanged
-            m_ParameterInfo.UpdateTree_Admin(m_DeviceInfo)
+            m_ParameterInfo.UpdateTree(m_DeviceInfo, False, False)
         End Sub
 #End Region
 
