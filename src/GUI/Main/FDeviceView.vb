@@ -264,7 +264,8 @@ Namespace GUI.Main
             If m_TargetDevice IsNot Nothing Then
                 Call DispDevice()
             ElseIf Not LoadDevice(False) Then
-                Me.Close()
+                ' 読込が終わってから閉じる(Load の中で閉じると表示処理が続けられない)
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             End If
         End Sub
 

@@ -24,6 +24,8 @@ Namespace GUI.UserComponent
 
         Public Sub New()
             MyBase.New()
+            txtInput.Name = "txtInput"
+            lblSupplement.Name = "lblSupplement"
             txtInput.Dock = DockStyle.Fill
             lblSupplement.Dock = DockStyle.Right
             lblSupplement.AutoSize = True

@@ -56,8 +56,15 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422
             Return CXmlCopy.FromXml(Of CDevice)(objDocument.DocumentElement.FirstChild.OuterXml)
         End Function
 
-        ''' <summary>Stores the device and its admin password as the printer at the host address.</summary>
+        ''' <summary>
+        ''' Stores the device and its admin password as the printer at the host address. A printer holds
+        ''' its entries as registered: the edits its data still carry are applied as a write does.
+        ''' </summary>
         Public Shared Sub Save(ByVal strHostAddress As String, ByVal objDevice As CDevice, ByVal strAdminPassword As String)
+            objDevice = CXmlCopy.DeepCopy(objDevice)
+            For Each objData As DataObjectV422.Device.CDeviceData In New DataObjectV422.Device.CDeviceData() {objDevice.DeviceData, objDevice.DeviceDataB01, objDevice.DeviceDataB02}
+                If objData IsNot Nothing Then PublicInterface.CWriteController.applyEdits(objData)
+            Next
             Dim objDevicePart As New XmlDocument
             objDevicePart.LoadXml(CXmlCopy.ToXml(objDevice))
             Dim objDocument As New XmlDocument

@@ -8,8 +8,8 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth
 Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
     ''' <summary>
     ''' Writes the edited settings (DeviceData) of a device to the record's printer, which applies
-    ''' them and keeps them as its settings: list entries added or changed become registered
-    ''' (Update), deleted ones become blank slots (users and accounts are removed), and the counters
+    ''' them and keeps them as its settings: list entries added, changed or sent become as loaded
+    ''' (None), deleted ones become blank slots (users and accounts are removed), and the counters
     ''' of users and accounts marked for clearing are zeroed. Device is the device as the printer
     ''' then answers it.
     ''' </summary>
@@ -45,7 +45,7 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
         End Sub
 
         ''' <summary>Applies the edits of every list under the object.</summary>
-        Private Shared Sub applyEdits(ByVal obj As Object)
+        Friend Shared Sub applyEdits(ByVal obj As Object)
             For Each objProperty As Reflection.PropertyInfo In obj.GetType().GetProperties()
                 If objProperty.CanWrite AndAlso objProperty.GetIndexParameters().Length = 0 _
                    AndAlso Not objProperty.PropertyType.IsValueType AndAlso objProperty.PropertyType IsNot GetType(String) Then
@@ -68,8 +68,8 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
                 Dim objFlag As Reflection.PropertyInfo = objItem.GetType().GetProperty("EditFlag")
                 If objFlag IsNot Nothing AndAlso objFlag.PropertyType Is GetType(CEnumDefine.EEditFlag) Then
                     Select Case CType(objFlag.GetValue(objItem, Nothing), CEnumDefine.EEditFlag)
-                        Case CEnumDefine.EEditFlag.Add, CEnumDefine.EEditFlag.Modify
-                            objFlag.SetValue(objItem, CEnumDefine.EEditFlag.Update, Nothing)
+                        Case CEnumDefine.EEditFlag.Add, CEnumDefine.EEditFlag.Modify, CEnumDefine.EEditFlag.Update
+                            objFlag.SetValue(objItem, CEnumDefine.EEditFlag.None, Nothing)
                         Case CEnumDefine.EEditFlag.Delete
                             If TypeOf objItem Is CUserInfo OrElse TypeOf objItem Is CTrackInfo Then
                                 objList.RemoveAt(intIndex)

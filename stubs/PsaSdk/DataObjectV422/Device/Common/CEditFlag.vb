@@ -27,18 +27,16 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
         End Function
 
         ''' <summary>
-        ''' True when the entry differs from the device: added, changed, moved or deleted. An
-        ''' entry as registered (Update) counts as edited only for users and accounts
-        ''' (blnUpdateIsEdited), whose checks mark a changed entry Update.
+        ''' True when the entry differs from the device: added, changed, moved, deleted or to be
+        ''' sent again (Update).
         ''' </summary>
-        Public Function IsEdited(ByVal enmFlag As CEnumDefine.EEditFlag, Optional ByVal blnUpdateIsEdited As Boolean = False) As Boolean
+        Public Function IsEdited(ByVal enmFlag As CEnumDefine.EEditFlag) As Boolean
             Select Case enmFlag
                 Case CEnumDefine.EEditFlag.Modify, CEnumDefine.EEditFlag.Add, CEnumDefine.EEditFlag.Delete, _
                      CEnumDefine.EEditFlag.Change, CEnumDefine.EEditFlag.Move, CEnumDefine.EEditFlag.Copy, _
-                     CEnumDefine.EEditFlag.NoSettingEdited, CEnumDefine.EEditFlag.OnlySrc, CEnumDefine.EEditFlag.OnlyDst
+                     CEnumDefine.EEditFlag.NoSettingEdited, CEnumDefine.EEditFlag.OnlySrc, CEnumDefine.EEditFlag.OnlyDst, _
+                     CEnumDefine.EEditFlag.Update
                     Return True
-                Case CEnumDefine.EEditFlag.Update
-                    Return blnUpdateIsEdited
             End Select
             Return False
         End Function

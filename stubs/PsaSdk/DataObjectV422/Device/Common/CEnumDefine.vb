@@ -8,10 +8,10 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
         ''' Edit state of a setting, an entry of a list or a node of the function tree. The plug-in
         ''' names the same state in several vocabularies; names of one state share a value:
         ''' 0 no entry (an empty slot, and a node with no state: the default of every object),
-        ''' 1 an entry equal to the one loaded, 2 a changed entry (and an edited node),
-        ''' 3 an entry as registered on the device (as loaded or saved; for users and accounts a
-        ''' changed entry, see CEditFlag), 4 a new entry, 5 a deleted entry, 6 an entry in error
-        ''' (and a node in error), 7 a node not edited. The other names stand alone.
+        ''' 2 a changed entry (and an edited node), 3 an entry as registered on the device
+        ''' (as loaded, or equal to the one loaded), 4 a new entry, 5 a deleted entry, 6 an entry
+        ''' in error (and a node in error), 7 a node not edited. The other names stand alone; Update
+        ''' is an entry to be sent to the device as it is (imported, saved to a local file).
         ''' </summary>
         Public Enum EEditFlag
             [Nothing] = 0
@@ -21,13 +21,17 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
             Ignore = 0
             Empty = 0
 
-            None = 1
-            NoEdit = 1
-            [Equals] = 1
-            Original = 1
-            NOCHANGE = 1
+            None = 3
+            NoEdit = 3
+            [Equals] = 3
+            Original = 3
+            NOCHANGE = 3
             ' The counter dialogs turn an entry that was not changed into a changed one.
-            EditModify = 1
+            EditModify = 3
+            NoModify = 3
+            Normal = 3
+            Entried = 3
+            NoSetting = 3
 
             Modify = 2
             Modifided = 2
@@ -38,12 +42,6 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
             Both = 2
             EditNothing = 2
             NoEntryEdited = 2
-
-            Update = 3
-            NoModify = 3
-            Normal = 3
-            Entried = 3
-            NoSetting = 3
 
             Add = 4
             Added = 4
@@ -82,6 +80,7 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
             ZERODATA = 19
             NoSettingRegister = 20
             NoSettingEdited = 21
+            Update = 22
         End Enum
 
         ''' <summary>

@@ -47,7 +47,7 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth
 
         ''' <summary>True when the entry differs from the device: edited, or its counters to be cleared.</summary>
         Public Function IsEdited() As Boolean
-            Return CEditFlag.IsEdited(EditFlag, True) OrElse IsExecuteCounterClear
+            Return CEditFlag.IsEdited(EditFlag) OrElse IsExecuteCounterClear
         End Function
 
         ''' <summary>Sets the settings of a new entry; the edit flag stays.</summary>
