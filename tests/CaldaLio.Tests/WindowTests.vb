@@ -210,8 +210,7 @@ Public Class WindowTests
             Assert.Equal("Sales", objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0).TrackSetting.TrackName)
             Assert.IsType(Of GUI.MdiChild.DeviceInfo.MfpCounterInfo)(SelectNode(objForm, NodeType.DeviceCounterType))
             Assert.IsType(Of GUI.MdiChild.AuthSetting.MfpTrackSetting)(SelectNode(objForm, NodeType.AuthAccountType))
-            ' A function whose view class the plug-in lacks shows nothing.
-            Assert.Null(SelectNode(objForm, NodeType.AddressSpeedDialType))
+            Assert.IsType(Of GUI.MdiChild.AddressSetting.MfpAbbrSetting)(SelectNode(objForm, NodeType.AddressSpeedDialType))
             Assert.False(IsWriteEnabled(objForm))
         End Using
     End Sub

@@ -39,7 +39,7 @@ Namespace GUI.Main
         Private Shared ReadOnly VIEW_CLASS_NAME As String() = { _
             "DeviceInfo.MfpDeviceInfo", "DeviceInfo.MfpSystemInfo", "DeviceInfo.MfpSystemInOutDevInfo", "DeviceInfo.MfpCounterInfo", _
             "AuthSetting.MfpAuthSetting", "AuthSetting.MfpTrackSetting", "AuthSetting.MfpUserSetting", _
-            "AddressSetting.MfpAddressInfo", "", "AddressSetting.MfpGroupSetting", "AddressSetting.MfpProgramKeySetting", _
+            "AddressSetting.MfpAddressInfo", "AddressSetting.MfpAbbrSetting", "AddressSetting.MfpGroupSetting", "AddressSetting.MfpProgramKeySetting", _
             "AddressSetting.MfpTitleSetting", "AddressSetting.MfpTextSetting", "AddressSetting.MfpPrefixSuffixSetting", _
             "BoxInfo.MfpBoxInfo", "AdminSetting.MfpAdminSetting", "AdminSetting.MfpOnlineSupportSetting", _
             "AdminSetting.MfpScannerSetting", "AdminSetting.MfpFaxSetting", "AdminSetting.Fax.MfpMultiLineSetting", _
@@ -81,6 +81,7 @@ Namespace GUI.Main
         Private Shared m_ClipBoardTrack As New CTrackInfoCollection
         Private Shared m_ClipBoardUser As New CUserInfoCollection
         Private Shared m_ClipBoardProgramKey As New CProgramKeyCollection
+        Private Shared m_ClipBoardAbbr As New CAbbrCollection
 #End Region
 
 #Region "コンストラクタ"
@@ -203,6 +204,23 @@ Namespace GUI.Main
                 Return m_ClipBoardUser
             End Get
         End Property
+
+        Public ReadOnly Property ClipBoardCountAbbr() As Integer
+            Get
+                Return m_ClipBoardAbbr.Count
+            End Get
+        End Property
+
+        Public ReadOnly Property ClipBoardPasteAbbr() As CAbbrCollection
+            Get
+                Return m_ClipBoardAbbr
+            End Get
+        End Property
+
+        Public Sub ClipBoardCopyAbbr(ByVal objAbbrCollection As CAbbrCollection)
+            m_ClipBoardAbbr = objAbbrCollection
+            m_ClipBoardDeviceManagementInfo = m_TargetDeviceManagementInfo
+        End Sub
 
         Public ReadOnly Property ClipBoardPasteProgramKey() As CProgramKeyCollection
             Get
@@ -555,6 +573,10 @@ Namespace GUI.Main
 
         Private Sub mnuEditRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEditRemove.Click
             Call PerformViewButton("btnDelete_Acs")
+        End Sub
+
+        Private Sub mnuEditSetDefault_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEditSetDefault.Click
+            Call PerformViewButton("btnDefaultSetting_Acs")
         End Sub
 
         Private Sub mnuListColumnSetting_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuListColumnSetting.Click

@@ -46,6 +46,16 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
 
         ''' <summary>Applies the edits of every list under the object.</summary>
         Friend Shared Sub applyEdits(ByVal obj As Object)
+            Dim objOwnFlag As Reflection.PropertyInfo = obj.GetType().GetProperty("EditFlag")
+            If objOwnFlag IsNot Nothing AndAlso objOwnFlag.PropertyType Is GetType(CEnumDefine.EEditFlag) AndAlso Not TypeOf obj Is IList Then
+                Select Case CType(objOwnFlag.GetValue(obj, Nothing), CEnumDefine.EEditFlag)
+                    Case CEnumDefine.EEditFlag.Add, CEnumDefine.EEditFlag.Modify, CEnumDefine.EEditFlag.Update
+                        objOwnFlag.SetValue(obj, CEnumDefine.EEditFlag.None, Nothing)
+                End Select
+            End If
+            If TypeOf obj Is Device.UserAuth.Parameter.CServerSetting Then
+                DirectCast(obj, Device.UserAuth.Parameter.CServerSetting).DefaultServerModifyFlag = False
+            End If
             For Each objProperty As Reflection.PropertyInfo In obj.GetType().GetProperties()
                 If objProperty.CanWrite AndAlso objProperty.GetIndexParameters().Length = 0 _
                    AndAlso Not objProperty.PropertyType.IsValueType AndAlso objProperty.PropertyType IsNot GetType(String) Then

@@ -11,6 +11,7 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Address
         Public Property AbbrNo As String = ""
         Public Property Name As String = ""
         Public Property SearchKey As String = ""
+        Public Property WellUse As Boolean
         Public Property SendConfiguration As Parameter.CSendConfiguration = New Parameter.CSendConfiguration
         Public Property FaxConfiguration As Parameter.CFaxConfiguration = New Parameter.CFaxConfiguration
         Public Property ReferLicence As Parameter.CReferLicence = New Parameter.CReferLicence

@@ -5,6 +5,12 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.AdminSetting.Permanent
     ''' </summary>
     Public Class COperationLevel
         Public Property FromAddressLock2 As String = ""
+        Public Property PriorityJobChangeLock As String = "False"
+        Public Property DeleteJobLock As String = "False"
+        Public Property AddressLock As String = "False"
+        Public Property MagnificationLock As String = "False"
+        Public Property OverlayLock As String = "False"
+        Public Property AuthDataRegisterLock As String = "False"
         Public Property DirectEditAddressLock2 As String = ""
         Public Property EditFlag As Common.CEnumDefine.EEditFlag
 

@@ -10,6 +10,9 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
     Public Class CAuthAndPrintSetting
         ''' <summary>"true"/"false"; IsAuthAndPrintEnable reads it as Boolean.</summary>
         Public Property AuthAndPrintEnable As String = "false"
+        Public Property AuthAndPrintAction As String = "All"
+        Public Property AuthDefaultAction As String = "PrintStart"
+        Public Property PublicUserJob As String = "Print"
 
         <XmlIgnore()> Public Property IsAuthAndPrintEnable As Boolean
             Get

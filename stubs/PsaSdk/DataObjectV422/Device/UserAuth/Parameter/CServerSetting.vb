@@ -9,6 +9,7 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
     ''' </summary>
     Public Class CServerSetting
         Public Property DefaultServer As String = ""
+        Public Property ServerType As String = ""
         Public Property DefaultServerModifyFlag As Boolean
         Public Property NtlmDomain As String = ""
         Public Property ActiveDirectoryTicket As CActiveDirectoryTicket = New CActiveDirectoryTicket

@@ -8,6 +8,7 @@ Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.UserAuth.Parameter
     ''' How users and accounts are counted together.
     ''' </summary>
     Public Class CUserAndTrack
+        Public Property ColorManage As String = "Color"
         ''' <summary>True when obj holds the same values.</summary>
         Public Overrides Function Equals(ByVal obj As Object) As Boolean
             Return SameValues(Me, obj)
