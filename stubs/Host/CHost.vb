@@ -5,7 +5,7 @@
 ' command line; the one other argument is the verb (default "open"):
 '   open        GetDeviceInfoForm and runs the window it returns
 '   models      GetTargetKeyCollection          market    SetMarketAreaDataSource
-'   newlocal    SaveLocalFile of a new device   rekey     SaveLocalFile of a file under a new key
+'   newlocal    SaveLocalFile of a new device   rekey     SaveLocalFile of the file "from" under a new key
 '   v2, all     ConvertToV2DataFormat, ConvertToAllDataFormat
 '   confirm     ConfirmAdmin                    lastaccess  NotifyLastAccessDate
 '   bulkload    GetBulkCopySourceDeviceLoadTask and runs the task
@@ -72,7 +72,7 @@ Module CHost
             Case "newlocal"
                 Console.WriteLine("saved: " & objPlugin.SaveLocalFile("", "", strFile, strKey))
             Case "rekey"
-                Console.WriteLine("saved: " & objPlugin.SaveLocalFile(GetSetting("load", ""), GetSetting("loadkey", objPlugin.CryptoKey), strFile, strKey))
+                Console.WriteLine("saved: " & objPlugin.SaveLocalFile(GetSetting("from", ""), GetSetting("fromkey", objPlugin.CryptoKey), strFile, strKey))
             Case "v2"
                 Console.WriteLine("v2.0: " & describe(objPlugin.ConvertToV2DataFormat(strFile, strKey)))
             Case "all"

@@ -208,6 +208,8 @@ Public Class WindowTests
     Public Sub OpensOnAPrinterAndShowsTheViewOfTheSelectedFunction()
         Using objForm As FDeviceView = OpenWindow(NewRecord(NewPrinter("None", "AccountPassword", "Sales")))
             Assert.Equal("Sales", objForm.TargetDevice.DeviceData.Authentication.TrackCollection(0).TrackSetting.TrackName)
+            ' It opens on the first function, the device information.
+            Assert.IsType(Of GUI.MdiChild.DeviceInfo.MfpDeviceInfo)(FindControl(Of Panel)(objForm, "pnlView").Controls.Cast(Of Control)().FirstOrDefault())
             Assert.IsType(Of GUI.MdiChild.DeviceInfo.MfpCounterInfo)(SelectNode(objForm, NodeType.DeviceCounterType))
             Assert.IsType(Of GUI.MdiChild.AuthSetting.MfpTrackSetting)(SelectNode(objForm, NodeType.AuthAccountType))
             Assert.IsType(Of GUI.MdiChild.AddressSetting.MfpAbbrSetting)(SelectNode(objForm, NodeType.AddressSpeedDialType))

@@ -309,10 +309,15 @@ Namespace GUI.Main
             m_ParameterInfo.AbstractMfpView = m_AbstractMfpView
             m_ParameterInfo.FDeviceView = Me
 
+            ' ツリーを展開すると選択が変わることがあるので、作る前の選択を覚えておく
+            Dim enmSelected As CCaldaLioTypes.FunctionTreeNodeType = m_SelectedFunction
             Call CreateTree()
             m_ParameterInfo.UpdateTree(m_TargetDevice)
 
-            intIndex = Array.IndexOf(m_ParameterInfo.FunctionValueArray, m_SelectedFunction)
+            intIndex = -1
+            If enmSelected <> CCaldaLioTypes.FunctionTreeNodeType.PanelTypeNone Then
+                intIndex = Array.IndexOf(m_ParameterInfo.FunctionValueArray, enmSelected)
+            End If
             If intIndex >= 0 AndAlso m_ParameterInfo.FunctionNodeArray(intIndex) IsNot Nothing Then
                 tvwFunction.SelectedNode = m_ParameterInfo.FunctionNodeArray(intIndex)
             ElseIf tvwFunction.Nodes.Count > 0 Then
