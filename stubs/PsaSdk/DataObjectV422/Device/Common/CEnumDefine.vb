@@ -1,8 +1,8 @@
 ' Stand-in for the host program's SDK (see README): the enums of the data model. The enums that
-' only admin settings, counters and status use are in CEnumDefine.Admin.vb.
+' only admin settings, counters and status use are nested in their classes.
 Namespace DRADEVIO.bt.psa.v4.DataObjectV422.Device.Common
 
-    Partial Public Class CEnumDefine
+    Public Class CEnumDefine
 
         ''' <summary>
         ''' Edit state of a setting, an entry of a list or a node of the function tree. The plug-in
