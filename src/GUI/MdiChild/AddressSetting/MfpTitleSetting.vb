@@ -11,6 +11,7 @@ Namespace GUI.MdiChild.AddressSetting
     ''' </summary>
     ''' <remarks>
     ''' スキャン送信メールの件名の一覧(状態・番号・件名)と削除、既定の件名(送信設定の件名番号)の設定。編集はない。
+    ''' 本文一覧画面(MfpTextSetting)は一覧・列・既定の番号を差し替えてこの画面を使う。
     ''' </remarks>
     Public Class MfpTitleSetting
         Inherits AbstractMfpView
@@ -39,22 +40,53 @@ Namespace GUI.MdiChild.AddressSetting
             CFormUtility.SetControlStyle(Me, ToolTip1)
             myDefaultCaption = lblTextDefault.Text
             CFormUtility.SetListViewStyle(lstData, EditContextMenu, Nothing, True)
-            Utility.CSubjectContent.ResetListColumns(m_ParameterInfo.SubjectListColumn, lstData)
+            Utility.CSubjectContent.ResetListColumns(ListColumn, lstData)
             AddHandler lstData.MouseUp, AddressOf lstData_MouseUp
             AddHandler lstData.KeyUp, AddressOf lstData_KeyUp
         End Sub
 #End Region
 
 #Region "データ"
-        ''' <summary>件名(編集中)</summary>
-        Private ReadOnly Property SubjectSettingList() As CSubjectSettingCollection
+        ''' <summary>件名の一覧(装置データの)</summary>
+        Protected Overridable Function SettingList(ByVal objDeviceData As Device.CDeviceData) As IList
+            Return objDeviceData.DeviceAdminSetting.PermanentSetting.Scan.SubjectSettingList
+        End Function
+
+        ''' <summary>一覧の列</summary>
+        Protected Overridable ReadOnly Property ListColumn() As MainControl.CListView.CListColumnCollection
             Get
-                Return m_DeviceInfo.DeviceData.DeviceAdminSetting.PermanentSetting.Scan.SubjectSettingList
+                Return m_ParameterInfo.SubjectListColumn
             End Get
         End Property
 
+        ''' <summary>件名の番号と文字列</summary>
+        Protected Overridable Function EntryNo(ByVal objEntry As Object) As String
+            Return objEntry.SubjectNo
+        End Function
+
+        Protected Overridable Function EntryText(ByVal objEntry As Object) As String
+            Return objEntry.Subject
+        End Function
+
         ''' <summary>既定の件名の番号(編集中)</summary>
-        Private ReadOnly Property EmailSetting() As CSendDetailEmail
+        Protected Overridable Property DefaultNo() As String
+            Get
+                Return EmailSetting.SubjectNo
+            End Get
+            Set(ByVal value As String)
+                EmailSetting.SubjectNo = value
+            End Set
+        End Property
+
+        ''' <summary>一覧(編集中)</summary>
+        Private ReadOnly Property EntryList() As IList
+            Get
+                Return SettingList(m_DeviceInfo.DeviceData)
+            End Get
+        End Property
+
+        ''' <summary>スキャン送信メールの設定(編集中)</summary>
+        Protected ReadOnly Property EmailSetting() As CSendDetailEmail
             Get
                 Return m_DeviceInfo.DeviceData.DeviceAdminSetting.PermanentSetting.Scan.ScanDefault.SendDetailMode.Email
             End Get
@@ -64,7 +96,7 @@ Namespace GUI.MdiChild.AddressSetting
         ''' 登録されている件名か(空き・削除でない)
         ''' </summary>
         Private Function IsExist(ByVal intIndex As Integer) As Boolean
-            Return SubjectSettingList(intIndex).EditFlag <> EEditFlag.NoEntry AndAlso SubjectSettingList(intIndex).EditFlag <> EEditFlag.Delete
+            Return EntryList(intIndex).EditFlag <> EEditFlag.NoEntry AndAlso EntryList(intIndex).EditFlag <> EEditFlag.Delete
         End Function
 
         ''' <summary>
@@ -73,14 +105,14 @@ Namespace GUI.MdiChild.AddressSetting
         ''' <param name="intIndex">データインデックス</param>
         ''' <param name="intItemNo">項目番号(CSubjectContent.SUBITEM_*)</param>
         Private Function GetItemData(ByVal intIndex As Integer, ByVal intItemNo As Integer) As String
-            With SubjectSettingList(intIndex)
+            With EntryList(intIndex)
                 Select Case intItemNo
                     Case Utility.CSubjectContent.SUBITEM_EDIT_MODE
                         Return m_ParameterInfo.GetStatusMessage(.EditFlag)
                     Case Utility.CSubjectContent.SUBITEM_NUMBER
-                        Return .SubjectNo
+                        Return EntryNo(EntryList(intIndex))
                     Case Utility.CSubjectContent.SUBITEM_NAME
-                        Return .Subject
+                        Return EntryText(EntryList(intIndex))
                     Case Else
                         Return ""
                 End Select
@@ -98,16 +130,16 @@ Namespace GUI.MdiChild.AddressSetting
             With lstData
                 .BeginUpdate()
                 .Items.Clear()
-                For intLoop As Integer = 0 To SubjectSettingList.Count - 1
+                For intLoop As Integer = 0 To EntryList.Count - 1
                     lstItem = .Items.Add(GetItemData(intLoop, Utility.CSubjectContent.SUBITEM_EDIT_MODE))
-                    For intColumn As Integer = 1 To m_ParameterInfo.SubjectListColumn.Count - 1
-                        lstItem.SubItems.Add(GetItemData(intLoop, m_ParameterInfo.SubjectListColumn(intColumn).ItemNo))
+                    For intColumn As Integer = 1 To ListColumn.Count - 1
+                        lstItem.SubItems.Add(GetItemData(intLoop, ListColumn(intColumn).ItemNo))
                     Next intColumn
                 Next intLoop
                 .EndUpdate()
             End With
 
-            lblTextDefault.Text = myDefaultCaption & " " & EmailSetting.SubjectNo
+            lblTextDefault.Text = myDefaultCaption & " " & DefaultNo
             SetButtonsEnabled()
         End Sub
 
@@ -162,11 +194,11 @@ Namespace GUI.MdiChild.AddressSetting
 
             For Each intIndex As Integer In lstData.SelectedIndices
                 If IsExist(intIndex) Then
-                    If m_DeviceInfo.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Scan.SubjectSettingList(intIndex).EditFlag <> EEditFlag.NoEntry Then
-                        SubjectSettingList(intIndex).EditFlag = EEditFlag.Delete
+                    If SettingList(m_DeviceInfo.DeviceDataB02)(intIndex).EditFlag <> EEditFlag.NoEntry Then
+                        EntryList(intIndex).EditFlag = EEditFlag.Delete
                     Else
-                        SubjectSettingList(intIndex).ClearData()
-                        SubjectSettingList(intIndex).EditFlag = EEditFlag.NoEntry
+                        EntryList(intIndex).ClearData()
+                        EntryList(intIndex).EditFlag = EEditFlag.NoEntry
                     End If
                 End If
             Next
@@ -179,7 +211,7 @@ Namespace GUI.MdiChild.AddressSetting
         ''' 選択した件名をスキャン送信メールの既定の件名にする
         ''' </summary>
         Private Sub btnDefaultSetting_Acs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDefaultSetting_Acs.Click
-            EmailSetting.SubjectNo = SubjectSettingList(lstData.SelectedIndices(0)).SubjectNo
+            DefaultNo = EntryNo(EntryList(lstData.SelectedIndices(0)))
             DispListView()
             m_ParameterInfo.UpdateTree(m_DeviceInfo, False, False)
         End Sub
