@@ -69,25 +69,6 @@ Public Class AdminViewTests
         Return objForm
     End Function
 
-    Private Shared Function FindNode(ByVal objForm As FDeviceView, ByVal enmType As NodeType) As TreeNode
-        Dim objFound As TreeNode = Nothing
-        Dim objFind As Action(Of TreeNodeCollection) = Nothing
-        objFind = Sub(colNodes)
-                      For Each objNode As TreeNode In colNodes
-                          If CType(objNode.Tag, NodeType) = enmType Then
-                              objFound = objNode
-                          End If
-                          objFind(objNode.Nodes)
-                      Next
-                  End Sub
-        objFind(FindControl(Of TreeView)(objForm, "tvwFunction").Nodes)
-        Return objFound
-    End Function
-
-    Private Shared Function FindControl(Of T As Control)(ByVal ctlParent As Control, ByVal strName As String) As T
-        Return CType(ctlParent.Controls.Find(strName, True)(0), T)
-    End Function
-
     ''' <summary>Selects the function in the tree; the view the window shows for it.</summary>
     Private Shared Function SelectNode(Of T As Control)(ByVal objForm As FDeviceView, ByVal enmType As NodeType) As T
         FindControl(Of TreeView)(objForm, "tvwFunction").SelectedNode = FindNode(objForm, enmType)

@@ -221,15 +221,8 @@ Public Class AuthViewTests
 
     ''' <summary>The plug-in as the host sets it up for the printer.</summary>
     Private Shared Function NewPlugin(ByVal strHost As String) As CCaldaLio
-        Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
-                                                         .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
-                                                         .FWVersion = "4.0", .MarketArea = "Japan"}
-        For Each enmFunction As CEnumDefine.EFunction In {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER, CEnumDefine.EFunction.ADDRESS,
-                                                          CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
-            objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
-        Next
         Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
+                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = NewRecord(strHost)}
     End Function
 
     ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
@@ -237,20 +230,6 @@ Public Class AuthViewTests
         Dim objForm As FDeviceView = CType(NewPlugin(strHost).GetDeviceInfoForm(), FDeviceView)
         objForm.Show()
         Return objForm
-    End Function
-
-    Private Shared Function FindNode(ByVal objForm As Form, ByVal enmType As NodeType) As TreeNode
-        Dim colNodes As New Stack(Of TreeNode)(FindControl(Of TreeView)(objForm, "tvwFunction").Nodes.Cast(Of TreeNode)())
-        While colNodes.Count > 0
-            Dim objNode As TreeNode = colNodes.Pop()
-            If CType(objNode.Tag, NodeType) = enmType Then
-                Return objNode
-            End If
-            For Each objChild As TreeNode In objNode.Nodes
-                colNodes.Push(objChild)
-            Next
-        End While
-        Return Nothing
     End Function
 
     ''' <summary>Selects the function in the tree, which shows its view.</summary>
@@ -279,9 +258,6 @@ Public Class AuthViewTests
         FindControl(Of Button)(objForm, "btnWrite_AcsD").PerformClick()
     End Sub
 
-    Private Shared Function FindControl(Of T As Control)(ByVal ctlParent As Control, ByVal strName As String) As T
-        Return CType(ctlParent.Controls.Find(strName, True)(0), T)
-    End Function
 #End Region
 
 End Class

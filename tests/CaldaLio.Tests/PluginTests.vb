@@ -24,19 +24,6 @@ Public Class PluginTests
     End Sub
 
 #Region "Helpers"
-    ''' <summary>The record of a device: a local file when strLocalFile is given, else the printer at strHost.</summary>
-    Private Shared Function NewRecord(ByVal strHost As String, Optional ByVal strLocalFile As String = "") As CDeviceManagementInfo
-        Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
-                                                         .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
-                                                         .FWVersion = "4.0", .MarketArea = "Japan",
-                                                         .LocalFileName = strLocalFile, .IsLocalFileManagement = strLocalFile <> ""}
-        For Each enmFunction As CEnumDefine.EFunction In {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER, CEnumDefine.EFunction.ADDRESS,
-                                                          CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
-            objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
-        Next
-        Return objRecord
-    End Function
-
     ''' <summary>The plug-in as the host sets it up for the record.</summary>
     Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
         Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,

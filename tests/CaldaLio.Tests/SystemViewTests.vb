@@ -119,17 +119,6 @@ Public Class SystemViewTests
         Return objBox
     End Function
 
-    Private Shared Function NewRecord(ByVal strHost As String) As CDeviceManagementInfo
-        Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
-                                                         .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
-                                                         .FWVersion = "4.0", .MarketArea = "Japan"}
-        For Each enmFunction As CEnumDefine.EFunction In {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER, CEnumDefine.EFunction.ADDRESS,
-                                                          CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
-            objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
-        Next
-        Return objRecord
-    End Function
-
     Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
         Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
                                    .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
@@ -166,9 +155,6 @@ Public Class SystemViewTests
         Return FindControl(Of ListView)(objForm, strList).Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.SubItems(intColumn).Text).ToArray()
     End Function
 
-    Private Shared Function FindControl(Of T As Control)(ByVal ctlParent As Control, ByVal strName As String) As T
-        Return CType(ctlParent.Controls.Find(strName, True)(0), T)
-    End Function
 #End Region
 
 End Class

@@ -39,17 +39,6 @@ Public Class WindowTests
     End Sub
 
 #Region "Helpers"
-    Private Shared Function NewRecord(ByVal strHost As String) As CDeviceManagementInfo
-        Dim objRecord As New CDeviceManagementInfo With {.GroupName = "G", .RegisterName = "R", .HostAddress = strHost,
-                                                         .SysObjectId = "1.3.6.1.4.1.18334.1.1.1.2.1.70.2.1", .ModelName = "Model 652",
-                                                         .FWVersion = "4.0", .MarketArea = "Japan"}
-        For Each enmFunction As CEnumDefine.EFunction In {CEnumDefine.EFunction.SYSTEM, CEnumDefine.EFunction.COUNTER, CEnumDefine.EFunction.ADDRESS,
-                                                          CEnumDefine.EFunction.AUTH, CEnumDefine.EFunction.ADMIN}
-            objRecord.LoadConfigList.Add(New CLoadConfig With {.FunctionKind = enmFunction, .DoLoad = True})
-        Next
-        Return objRecord
-    End Function
-
     Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
         Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
                                    .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
@@ -94,24 +83,6 @@ Public Class WindowTests
         Dim objForm As FDeviceView = CType(NewPlugin(objRecord).GetDeviceInfoForm(), FDeviceView)
         objForm.Show()
         Return objForm
-    End Function
-
-    Private Shared Function FindControl(Of T As Control)(ByVal objForm As Form, ByVal strName As String) As T
-        Return CType(objForm.Controls.Find(strName, True)(0), T)
-    End Function
-
-    ''' <summary>The tree node of the function, Nothing when the tree has none.</summary>
-    Private Shared Function FindNode(ByVal objForm As Form, ByVal enmType As NodeType) As TreeNode
-        Dim colNodes As New List(Of TreeNode)
-        Dim objAdd As Action(Of TreeNodeCollection) = Nothing
-        objAdd = Sub(colChildren)
-                     For Each objNode As TreeNode In colChildren
-                         colNodes.Add(objNode)
-                         objAdd(objNode.Nodes)
-                     Next
-                 End Sub
-        objAdd(FindControl(Of TreeView)(objForm, "tvwFunction").Nodes)
-        Return colNodes.FirstOrDefault(Function(objNode) CType(objNode.Tag, NodeType) = enmType)
     End Function
 
     ''' <summary>Selects the function in the tree; the view it shows (Nothing when none).</summary>
