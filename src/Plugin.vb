@@ -286,8 +286,7 @@ Public Class CCaldaLio
         _v23Device = DataConvertV422.UnityToUnity.V30toV23.CConvertDevice.DeviceToV23(_v30Device)
         _v23Device.DeviceDataB02 = DataConvertV422.UnityToUnity.V30toV23.CConvertDevice.DataDataToV23(_v30Device.DeviceDataB02)
 
-        ' Dim result(13) declares indices 0 through 13, so the array has 14 elements. Only 0 to 12
-        ' are filled below, and the last element stays Nothing.
+        ' Dim result(13) declares indices 0 through 13, so the array has 14 elements.
         Dim result(13) As DataObjectV2.IDevice
         ' Index 0 is the object read from the file itself, not a converted one. The order is not
         ' strictly by version: V322 at 7 comes before V40 at 8.
@@ -304,6 +303,7 @@ Public Class CCaldaLio
         result(10) = _v30Device
         result(11) = _v23Device
         result(12) = _v20Device
+        result(13) = _v32Device
 
         Return result
 
@@ -349,6 +349,7 @@ Public Class CCaldaLio
                 Or (objDeviceManagementInfo.IsLocalFileManagement = True) Then
                     objDeviceManagementInfo.LoadConfigList.ItemByFunction(
                     CEnumDefine.EFunction.ADDRESS).LastAccessDate = _LastAccessDate
+                    _IsChangeList = True
                 End If
             End If
         End With
@@ -359,12 +360,12 @@ Public Class CCaldaLio
                 Or (objDeviceManagementInfo.IsLocalFileManagement = True) Then
                     objDeviceManagementInfo.LoadConfigList.ItemByFunction(
                     CEnumDefine.EFunction.AUTH).LastAccessDate = _LastAccessDate
+                    _IsChangeList = True
                 End If
             End If
         End With
-        ' Only the SYSTEM and COUNTER updates set _IsChangeList, so a change to ADDRESS or AUTH
-        ' alone sends no notification. The entries have already been changed on the caller's
-        ' object; the notification receives the result of Copy().
+        ' The entries have already been changed on the caller's object; the notification
+        ' receives the result of Copy().
         If _IsChangeList = True Then
             'プラグイン独自のキーの情報が存在する場合にキャッシュしておく
             NotifyChangeDeviceManagement(

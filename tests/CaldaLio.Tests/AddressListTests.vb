@@ -67,6 +67,19 @@ Public Class AddressListTests
             Assert.False(.ProgramKeyCollection(0).IsEntry())
             Assert.False(.ProgramKeyCollection(1).IsEntry())
         End With
+
+        ' Edit > clear all blanks the whole address book; once written, the printer holds nothing edited.
+        strHost = NewPrinter()
+        Using objForm As FDeviceView = OpenWindow(strHost)
+            RunAnswered(AddressOf objForm.Menu.MenuItems(1).MenuItems(15).MenuItems(0).PerformClick, AddressOf AnswerMessage)
+            Assert.True(FindNode(objForm, NodeType.AddressSpeedDialType).NodeFont.Bold)
+            Write(objForm)
+        End Using
+        Using objForm As FDeviceView = OpenWindow(strHost)
+            Assert.False(FindNode(objForm, NodeType.AddressSpeedDialType).NodeFont.Bold)
+            Assert.False(FindControl(Of Button)(objForm, "btnWrite_AcsD").Enabled)
+        End Using
+        Assert.False(Printer(strHost).Address.AbbrCollection(0).IsEntry())
     End Sub
 
     <Fact>

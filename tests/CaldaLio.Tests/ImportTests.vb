@@ -171,16 +171,21 @@ Public Class ImportTests
 
     <Fact>
     Public Sub LoadAbbrFromOldDeviceAddsTheSpeedDialsOfTheOtherDevice()
-        CDeviceStore.Save(OTHER_HOST, NewDevice("Bob"), "")
+        Dim objOther As CDevice = NewDevice("Bob")
+        objOther.DeviceDataB02.Address.AbbrCollection.Add(New Device.Address.CAbbr With {.AbbrNo = "2"})
+        CDeviceStore.Save(OTHER_HOST, objOther, "")
         Dim objDevice As CDevice = NewDevice("Alice")
         objDevice.DeviceData = objDevice.DeviceDataB02
         objDevice.DeviceData.Address.AbbrCollection.Add(New Device.Address.CAbbr With {.AbbrNo = "2"})
+        objDevice.DeviceData.Address.AbbrCollection.Add(New Device.Address.CAbbr With {.AbbrNo = "3"})
 
         Dim objAccess As New CDeviceAccess(m_Parent, NewParameterInfo(objDevice))
         Assert.Equal("", RunAnswered(Function() objAccess.LoadAbbrFromOldDevice(0, 0, objDevice, 0), ChooseDevice(OTHER_HOST)))
 
         Assert.Equal("Bob", objDevice.DeviceData.Address.AbbrCollection(1).Name)
         Assert.Equal("2", objDevice.DeviceData.Address.AbbrCollection(1).AbbrNo)
+        ' The other device's empty slot is not brought over.
+        Assert.Equal(Device.Common.CEnumDefine.EEditFlag.NoEntry, objDevice.DeviceData.Address.AbbrCollection(2).EditFlag)
     End Sub
 
     <Fact>

@@ -4,6 +4,7 @@ Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine
 Imports DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.DeviceManagement
 Imports DRADEVIO.bt.psa.v4.Plugin.CaldaLio
 Imports DataObjectV2 = DRADEVIO.bt.psa.v2.DataObject
+Imports DataObjectV32 = DRADEVIO.bt.psa.v3.DataObjectV32
 Imports DataObjectV422 = DRADEVIO.bt.psa.v4.DataObjectV422
 
 ''' <summary>
@@ -123,8 +124,8 @@ Public Class PluginTests
         Assert.Equal(14, objAll.Length)
         Assert.IsType(Of DataObjectV422.CDevice)(objAll(0))
         Assert.IsType(Of DataObjectV2.CDevice)(objAll(12))
-        Assert.All(objAll.Take(13), Sub(objDevice) Assert.NotNull(objDevice))
-        Assert.Null(objAll(13))
+        Assert.IsType(Of DataObjectV32.CDevice)(objAll(13))
+        Assert.All(objAll, Sub(objDevice) Assert.NotNull(objDevice))
     End Sub
 
     <Fact>
@@ -184,7 +185,7 @@ Public Class PluginTests
     End Sub
 
     <Fact>
-    Public Sub StampsALocalFileWithoutItsSystemAndTellsTheHostOfNoAddressOrAuthChange()
+    Public Sub StampsALocalFileWithoutItsSystemAndTellsTheHostOfItsAddressAndAuthChange()
         Dim objRecord As CDeviceManagementInfo = NewRecord("access-local", "access.dat")
         Dim objPlugin As CCaldaLio = NewPlugin(objRecord)
         Dim intNotified As Integer = 0
@@ -194,7 +195,7 @@ Public Class PluginTests
         objPlugin.NotifyLastAccessDate(objRecord)
 
         Assert.Equal({True, True, False, False, True}, objRecord.LoadConfigList.Select(Function(c) c.IsNoAccess()))
-        Assert.Equal(0, intNotified)
+        Assert.Equal(1, intNotified)
     End Sub
 
     <Fact>

@@ -22,7 +22,9 @@ Public Class WindowTests
     ' Menu positions (File = 0, Edit = 1), as the resource keys GUI_Main_FDeviceView_MenuItem_* order them.
     Private Shared ReadOnly MENU_LOAD As Integer() = {0, 0}
     Private Shared ReadOnly MENU_WRITE As Integer() = {0, 1}
+    Private Shared ReadOnly MENU_IMPORT As Integer() = {0, 3}
     Private Shared ReadOnly MENU_IMPORT_ALL As Integer() = {0, 3, 8}
+    Private Shared ReadOnly MENU_EXPORT As Integer() = {0, 4}
     Private Shared ReadOnly MENU_EXPORT_ALL As Integer() = {0, 4, 4}
     Private Shared ReadOnly MENU_IC_CARD_SERIAL As Integer() = {0, 3, 5, 1}
     Private Shared ReadOnly MENU_AUTH_RESTORE As Integer() = {0, 6}
@@ -205,6 +207,10 @@ Public Class WindowTests
             Assert.False(MenuItem(objForm, MENU_LIMIT_TRACK).Enabled)
             Assert.False(MenuItem(objForm, MENU_AUTH_RESTORE).Enabled)
             Assert.False(MenuItem(objForm, MENU_AUTH_MODE).Enabled)
+            ' Only the all-in-one export is on here, and File > Export opens to it.
+            Assert.False(MenuItem(objForm, MENU_IMPORT).Enabled)
+            Assert.True(MenuItem(objForm, MENU_EXPORT_ALL).Enabled)
+            Assert.True(MenuItem(objForm, MENU_EXPORT).Enabled)
         End Using
 
         ' No authentication: no lists, and only the mode can be changed.

@@ -443,8 +443,6 @@ Namespace GUI.Main
                         .mnuFileExportAll.Enabled = blnFileAllExport   ' エクスポート(全機能と一括管理情報ファイル)
                 End Select
 
-                ' Only these items decide whether the Import parent is enabled;
-                ' mnuFileImportFromFileAll is not among them.
                 blnImportEnabled = (.mnuFileImportFromFile.Enabled Or _
                                    .mnuFileImportFromLDAP.Enabled Or _
                                    .mnuFileImportFromDevice.Enabled Or _
@@ -452,12 +450,14 @@ Namespace GUI.Main
                                    .mnuFileImportFromICCardFileSerial.Enabled OrElse _
                                    .mnuFileImportFromHidICCardFile.Enabled OrElse _
                                    .mnuFileImportFromOldDeviceFile.Enabled OrElse _
-                                   .mnuFileImportRtua.Enabled)   ' インポートが可能であればtrue
+                                   .mnuFileImportRtua.Enabled OrElse _
+                                   .mnuFileImportFromFileAll.Enabled)   ' インポートが可能であればtrue
                 'エクスポートが可能であればtrue
                 blnExportEnabled = (.mnuFileExportTrack.Enabled Or _
                                     .mnuFileExportUser.Enabled Or _
                                     .mnuFileExportAddress.Enabled Or _
-                                    .mnuFileExportRtua.Enabled)
+                                    .mnuFileExportRtua.Enabled Or _
+                                    .mnuFileExportAll.Enabled)
             End With
 
         End Sub

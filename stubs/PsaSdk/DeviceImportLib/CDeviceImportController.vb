@@ -9,8 +9,8 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV422
 Namespace DRADEVIO.bt.psa.v2.Library.DeviceImportLib
     ''' <summary>
     ''' Asks which device to import from (and, for speed dials, where the rows go), reads that
-    ''' device and answers it in the v2.0 format. An account import leaves out the accounts whose
-    ''' names the caller has already and keeps to the caller's free rows.
+    ''' device and answers it in the v2.0 format: only its registered speed dials, or those of its
+    ''' accounts whose names the caller has not, up to the caller's free rows.
     ''' </summary>
     Public Class CDeviceImportController
 
@@ -38,6 +38,8 @@ Namespace DRADEVIO.bt.psa.v2.Library.DeviceImportLib
             objDevice.DeviceData = objDevice.DeviceDataB02
             If Me.Request.ImportItem = EImportItem.TRACK Then
                 selectTracks(objDevice.DeviceData.Authentication.TrackCollection)
+            Else
+                objDevice.DeviceData.Address.AbbrCollection.RemoveAll(Function(objAbbr) Not objAbbr.IsEntry)
             End If
             Me.Result.DataObject = DRADEVIO.bt.psa.v4.DataConvertV422.UnityToUnity.V422toV20.CConvertDevice.DeviceToV20(objDevice)
             Me.Result.Status = EStatus.SUCCESS

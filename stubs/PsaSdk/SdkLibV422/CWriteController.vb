@@ -9,7 +9,7 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
     ''' <summary>
     ''' Writes the edited settings (DeviceData) of a device to the record's printer, which applies
     ''' them and keeps them as its settings: list entries added, changed or sent become as loaded
-    ''' (None), deleted ones become blank slots (users and accounts are removed), and the counters
+    ''' (None), deleted or cleared (Change) ones become blank slots (users and accounts are removed), and the counters
     ''' of users and accounts marked for clearing are zeroed. Device is the device as the printer
     ''' then answers it.
     ''' </summary>
@@ -80,7 +80,7 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
                     Select Case CType(objFlag.GetValue(objItem, Nothing), CEnumDefine.EEditFlag)
                         Case CEnumDefine.EEditFlag.Add, CEnumDefine.EEditFlag.Modify, CEnumDefine.EEditFlag.Update
                             objFlag.SetValue(objItem, CEnumDefine.EEditFlag.None, Nothing)
-                        Case CEnumDefine.EEditFlag.Delete
+                        Case CEnumDefine.EEditFlag.Delete, CEnumDefine.EEditFlag.Change
                             If TypeOf objItem Is CUserInfo OrElse TypeOf objItem Is CTrackInfo Then
                                 objList.RemoveAt(intIndex)
                                 Continue For
