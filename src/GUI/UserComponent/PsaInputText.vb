@@ -126,6 +126,14 @@ Namespace GUI.UserComponent
             Me.OnTextChanged(e)
         End Sub
 
+        ''' <summary>
+        ''' 補足文字は幅の半分まで(入力欄を隠さない)
+        ''' </summary>
+        Protected Overrides Sub OnResize(ByVal e As EventArgs)
+            MyBase.OnResize(e)
+            lblSupplement.MaximumSize = New System.Drawing.Size(Me.Width \ 2, Me.Height)
+        End Sub
+
     End Class
 
 End Namespace

@@ -39,9 +39,7 @@ Partial Class UCtlAdminTextSR
         'grpTitle
         '
         Me.grpTitle.Controls.Add(Me.txtData2)
-        Me.grpTitle.Controls.Add(Me.lblTitle2_Acs)
         Me.grpTitle.Controls.Add(Me.txtData)
-        Me.grpTitle.Controls.Add(Me.lblTitle_Acs)
         Me.grpTitle.Location = New System.Drawing.Point(0, 0)
         Me.grpTitle.Name = "grpTitle"
         Me.grpTitle.Size = New System.Drawing.Size(344, 68)
@@ -86,6 +84,8 @@ Partial Class UCtlAdminTextSR
         'UCtlAdminTextSR
         '
         Me.Controls.Add(Me.lblDetail)
+        Me.Controls.Add(Me.lblTitle_Acs)
+        Me.Controls.Add(Me.lblTitle2_Acs)
         Me.Controls.Add(Me.grpTitle)
         Me.Name = "UCtlAdminTextSR"
         Me.Size = New System.Drawing.Size(480, 70)
