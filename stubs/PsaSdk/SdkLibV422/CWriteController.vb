@@ -9,9 +9,9 @@ Namespace DRADEVIO.bt.psa.v4.SdkLibV422.PublicInterface
     ''' <summary>
     ''' Writes the edited settings (DeviceData) of a device to the record's printer, which applies
     ''' them and keeps them as its settings: list entries added, changed or sent become as loaded
-    ''' (None), deleted or cleared (Change) ones become blank slots (users and accounts are removed), and the counters
-    ''' of users and accounts marked for clearing are zeroed. Device is the device as the printer
-    ''' then answers it.
+    ''' (None), deleted or cleared (Change) ones become blank slots (users and accounts are
+    ''' removed), and the counters of users and accounts marked for clearing are zeroed. Device is
+    ''' the device as the printer then answers it.
     ''' </summary>
     Public Class CWriteController
         Inherits CSdkController
