@@ -16,9 +16,6 @@ Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTre
 <Collection("Validater")>
 Public Class AdminViewTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     Shared Sub New()
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("PSA_DEVICE_DIR")) Then
             Environment.SetEnvironmentVariable("PSA_DEVICE_DIR", Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
@@ -35,11 +32,6 @@ Public Class AdminViewTests
         Return objRecord
     End Function
 
-    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
-        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
-    End Function
-
     ''' <summary>
     ''' A printer of the market area whose device the plug-in builds for a new local file (its dialogs
     ''' answered with their defaults); its host address.
@@ -47,17 +39,7 @@ Public Class AdminViewTests
     Private Shared Function NewPrinter(ByVal strMarketArea As String) As String
         Dim strHost As String = "admin-" & Guid.NewGuid().ToString("N")
         Dim strFile As String = m_DataFolder & strHost & ".dat"
-        Using objTimer As New Timer With {.Interval = 200}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
-                                                  objForm.AcceptButton.PerformClick()
-                                              End If
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Assert.True(NewPlugin(NewRecord(strHost, strMarketArea)).SaveLocalFile("", "", strFile, KEY))
-        End Using
+        Assert.True(AcceptingDialogs(Function() NewPlugin(NewRecord(strHost, strMarketArea)).SaveLocalFile("", "", strFile, KEY)))
         CDeviceStore.Save(strHost, MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY), "")
         Return strHost
     End Function

@@ -18,9 +18,6 @@ Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTre
 <Collection("Validater")>
 Public Class AuthViewTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     Shared Sub New()
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE)) Then
             Environment.SetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE, Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
@@ -188,17 +185,7 @@ Public Class AuthViewTests
     Private Shared Function NewPrinter(ByVal objChange As Action(Of DataObjectV422.Device.CDeviceData)) As String
         Dim strHost As String = "auth-" & Guid.NewGuid().ToString("N")
         Dim strFile As String = Path.Combine(Path.GetTempPath(), strHost & ".dat")
-        Using objTimer As New Timer With {.Interval = 200}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
-                                                  objForm.AcceptButton.PerformClick()
-                                              End If
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Assert.True(NewPlugin(strHost).SaveLocalFile("", "", strFile, KEY))
-        End Using
+        Assert.True(AcceptingDialogs(Function() NewPlugin(strHost).SaveLocalFile("", "", strFile, KEY)))
 
         Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
         With objDevice.DeviceDataB02.Authentication
@@ -214,11 +201,6 @@ Public Class AuthViewTests
         Return strHost
     End Function
 
-    ''' <summary>What the printer holds.</summary>
-    Private Shared Function Printer(ByVal strHost As String) As DataObjectV422.Device.CDeviceData
-        Return CDeviceStore.Load(strHost, "").DeviceDataB02
-    End Function
-
     ''' <summary>The plug-in as the host sets it up for the printer.</summary>
     Private Shared Function NewPlugin(ByVal strHost As String) As CCaldaLio
         Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
@@ -232,30 +214,9 @@ Public Class AuthViewTests
         Return objForm
     End Function
 
-    ''' <summary>Selects the function in the tree, which shows its view.</summary>
-    Private Shared Sub SelectNode(ByVal objForm As Form, ByVal enmType As NodeType)
-        FindControl(Of TreeView)(objForm, "tvwFunction").SelectedNode = FindNode(objForm, enmType)
-    End Sub
-
     ''' <summary>Chooses an item of the drop-down of the setting control, as a click does.</summary>
     Private Shared Sub ChooseItem(ByVal objForm As Form, ByVal strSetting As String, ByVal intItem As Integer)
         FindControl(Of ComboBox)(FindControl(Of Control)(objForm, strSetting), "cmbData").SelectedIndex = intItem
-    End Sub
-
-    ''' <summary>Selects the rows of the shown list, as a click does.</summary>
-    Private Shared Sub SelectRows(ByVal objForm As Form, ParamArray arrRows As Integer())
-        For Each objItem As ListViewItem In FindControl(Of ListView)(objForm, "lstData").Items
-            objItem.Selected = arrRows.Contains(objItem.Index)
-        Next
-        CType(objForm, FDeviceView).SetButtonsEnabled()
-    End Sub
-
-    Private Shared Function ListTexts(ByVal objForm As Form, ByVal strList As String, ByVal intColumn As Integer) As String()
-        Return FindControl(Of ListView)(objForm, strList).Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.SubItems(intColumn).Text).ToArray()
-    End Function
-
-    Private Shared Sub Write(ByVal objForm As Form)
-        FindControl(Of Button)(objForm, "btnWrite_AcsD").PerformClick()
     End Sub
 
 #End Region

@@ -368,10 +368,6 @@ Public Class ImportTests
         Return True
     End Function
 
-    Private Shared Function AllControls(ByVal ctlParent As Control) As IEnumerable(Of Control)
-        Return ctlParent.Controls.Cast(Of Control)().SelectMany(Function(ctl) {ctl}.Concat(AllControls(ctl)))
-    End Function
-
 #End Region
 
 End Class

@@ -22,9 +22,6 @@ Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTre
 <Collection("Validater")>
 Public Class InfoAddressViewTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     Shared Sub New()
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE)) Then
             Environment.SetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE, Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
@@ -238,17 +235,7 @@ Public Class InfoAddressViewTests
     Private Shared Function NewPrinter() As String
         Dim strHost As String = "infoaddress-" & Guid.NewGuid().ToString("N")
         Dim strFile As String = Path.Combine(Path.GetTempPath(), strHost & ".dat")
-        Using objTimer As New Timer With {.Interval = 200}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
-                                                  objForm.AcceptButton.PerformClick()
-                                              End If
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Assert.True(NewPlugin(NewRecord(strHost)).SaveLocalFile("", "", strFile, KEY))
-        End Using
+        Assert.True(AcceptingDialogs(Function() NewPlugin(NewRecord(strHost)).SaveLocalFile("", "", strFile, KEY)))
 
         Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
         objDevice.DeviceDataB02.Address = NewAddress()
@@ -273,48 +260,6 @@ Public Class InfoAddressViewTests
         Return strHost
     End Function
 
-    ''' <summary>What the printer holds.</summary>
-    Private Shared Function Printer(ByVal strHost As String) As DataObjectV422.Device.CDeviceData
-        Return CDeviceStore.Load(strHost, "").DeviceDataB02
-    End Function
-
-    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
-        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
-    End Function
-
-    ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
-    Private Shared Function OpenWindow(ByVal strHost As String) As FDeviceView
-        Dim objForm As FDeviceView = CType(NewPlugin(NewRecord(strHost)).GetDeviceInfoForm(), FDeviceView)
-        objForm.Show()
-        Return objForm
-    End Function
-
-    ''' <summary>Selects the function in the tree, which shows its view.</summary>
-    Private Shared Sub SelectNode(ByVal objForm As Form, ByVal enmType As NodeType)
-        FindControl(Of TreeView)(objForm, "tvwFunction").SelectedNode = FindNode(objForm, enmType)
-    End Sub
-
-    ''' <summary>Selects the rows of the shown list, as a click does.</summary>
-    Private Shared Sub SelectRows(ByVal objForm As Form, ParamArray arrRows As Integer())
-        For Each objItem As ListViewItem In FindControl(Of ListView)(objForm, "lstData").Items
-            objItem.Selected = arrRows.Contains(objItem.Index)
-        Next
-        CType(objForm, FDeviceView).SetButtonsEnabled()
-    End Sub
-
-    Private Shared Function ListTexts(ByVal objForm As Form, ByVal strList As String, ByVal intColumn As Integer) As String()
-        Return FindControl(Of ListView)(objForm, strList).Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.SubItems(intColumn).Text).ToArray()
-    End Function
-
-    Private Shared Sub Write(ByVal objForm As Form)
-        FindControl(Of Button)(objForm, "btnWrite_AcsD").PerformClick()
-    End Sub
-
-    Private Shared Sub SetText(ByVal ctlParent As Control, ByVal strName As String, ByVal strText As String)
-        FindControl(Of Control)(ctlParent, strName).Text = strText
-    End Sub
-
     Private Shared Function Click(ByVal ctlParent As Control, ByVal strName As String) As Boolean
         FindControl(Of Button)(ctlParent, strName).PerformClick()
         Return True
@@ -322,27 +267,6 @@ Public Class InfoAddressViewTests
 #End Region
 
 #Region "Answering the dialogs"
-    ''' <summary>
-    ''' Runs the call while a timer answers the dialogs it opens: each answer is offered the newest
-    ''' open form and returns True once it is done with it; the answers are used in turn, and all of
-    ''' them must have been used.
-    ''' </summary>
-    Private Shared Sub RunAnswered(ByVal objCall As Action, ByVal ParamArray arrAnswers() As Func(Of Form, Boolean))
-        Dim intNext As Integer = 0
-        Using objTimer As New Timer With {.Interval = 100}
-            AddHandler objTimer.Tick, Sub()
-                                          If intNext < arrAnswers.Length AndAlso Application.OpenForms.Count > 0 Then
-                                              Dim objForm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                              If objForm.Modal AndAlso objForm.Visible AndAlso arrAnswers(intNext)(objForm) Then
-                                                  intNext += 1
-                                              End If
-                                          End If
-                                      End Sub
-            objTimer.Start()
-            objCall()
-        End Using
-        Assert.Equal(arrAnswers.Length, intNext)
-    End Sub
 
     ''' <summary>
     ''' The dialog of type T: filled by the action, then confirmed with its accept button (posted, so
@@ -359,14 +283,6 @@ Public Class InfoAddressViewTests
                End Function
     End Function
 
-    ''' <summary>A message box: its first button (Yes, OK).</summary>
-    Private Shared Function AnswerMessage(ByVal frm As Form) As Boolean
-        If frm.GetType().Assembly IsNot GetType(Form).Assembly Then
-            Return False
-        End If
-        frm.AcceptButton.PerformClick()
-        Return True
-    End Function
 #End Region
 
 End Class

@@ -15,9 +15,6 @@ Imports DataObjectV422 = DRADEVIO.bt.psa.v4.DataObjectV422
 <Collection("Validater")>
 Public Class PluginTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     Shared Sub New()
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("PSA_DEVICE_DIR")) Then
             Environment.SetEnvironmentVariable("PSA_DEVICE_DIR", Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
@@ -25,27 +22,6 @@ Public Class PluginTests
     End Sub
 
 #Region "Helpers"
-    ''' <summary>The plug-in as the host sets it up for the record.</summary>
-    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
-        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
-    End Function
-
-    ''' <summary>Runs the call, answering each dialog it opens with its default button.</summary>
-    Private Shared Function AcceptingDialogs(Of T)(ByVal funcCall As Func(Of T)) As T
-        Using objTimer As New Timer With {.Interval = 200}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
-                                                  objForm.AcceptButton.PerformClick()
-                                              End If
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Return funcCall()
-        End Using
-    End Function
-
     ''' <summary>A new local file in the data folder (its name), saved by the plug-in under KEY.</summary>
     Private Shared Function NewLocalFile(ByVal objPlugin As CCaldaLio) As String
         Dim strName As String = Guid.NewGuid().ToString("N") & ".dat"

@@ -17,9 +17,6 @@ Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTre
 <Collection("Validater")>
 Public Class SystemViewTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     Shared Sub New()
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE)) Then
             Environment.SetEnvironmentVariable(CDeviceStore.DEVICE_DIR_VARIABLE, Path.Combine(Path.GetTempPath(), "CaldaLioTests.Devices"))
@@ -75,17 +72,7 @@ Public Class SystemViewTests
     Private Shared Function NewPrinter() As String
         Dim strHost As String = "system-" & Guid.NewGuid().ToString("N")
         Dim strFile As String = Path.Combine(Path.GetTempPath(), strHost & ".dat")
-        Using objTimer As New Timer With {.Interval = 200}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
-                                                  objForm.AcceptButton.PerformClick()
-                                              End If
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Assert.True(NewPlugin(NewRecord(strHost)).SaveLocalFile("", "", strFile, KEY))
-        End Using
+        Assert.True(AcceptingDialogs(Function() NewPlugin(NewRecord(strHost)).SaveLocalFile("", "", strFile, KEY)))
 
         Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
         With objDevice.DeviceDataB02.DeviceAdminSetting.DeviceDetailInfo
@@ -119,18 +106,6 @@ Public Class SystemViewTests
         Return objBox
     End Function
 
-    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
-        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
-    End Function
-
-    ''' <summary>Opens and shows the device window of the printer as the host does.</summary>
-    Private Shared Function OpenWindow(ByVal strHost As String) As FDeviceView
-        Dim objForm As FDeviceView = CType(NewPlugin(NewRecord(strHost)).GetDeviceInfoForm(), FDeviceView)
-        objForm.Show()
-        Return objForm
-    End Function
-
     ''' <summary>Selects the function in the tree, which shows its view.</summary>
     Private Shared Sub SelectNode(ByVal objForm As Form, ByVal enmType As NodeType)
         Dim colNodes As New Stack(Of TreeNode)(FindControl(Of TreeView)(objForm, "tvwFunction").Nodes.Cast(Of TreeNode)())
@@ -149,10 +124,6 @@ Public Class SystemViewTests
 
     Private Shared Function Headers(ByVal objForm As Form, ByVal strList As String) As String()
         Return FindControl(Of ListView)(objForm, strList).Columns.Cast(Of ColumnHeader)().Select(Function(objColumn) objColumn.Text).ToArray()
-    End Function
-
-    Private Shared Function ListTexts(ByVal objForm As Form, ByVal strList As String, ByVal intColumn As Integer) As String()
-        Return FindControl(Of ListView)(objForm, strList).Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.SubItems(intColumn).Text).ToArray()
     End Function
 
 #End Region

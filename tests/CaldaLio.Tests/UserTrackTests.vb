@@ -19,9 +19,6 @@ Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTre
 <Collection("Validater")>
 Public Class UserTrackTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     ' Menu positions (File = 0, Edit = 1), as the resource keys GUI_Main_FDeviceView_MenuItem_* order them.
     Private Shared ReadOnly MENU_IC_CARD_SERIAL As Integer() = {0, 3, 5, 1}
     Private Shared ReadOnly MENU_COPY As Integer() = {1, 4}
@@ -275,15 +272,7 @@ Public Class UserTrackTests
     Private Shared Function NewPrinter(ByVal arrUsers As String(), ByVal arrTracks As String(), Optional ByVal intCounter As Integer = 0) As String
         Dim strHost As String = "usertrack-" & Guid.NewGuid().ToString("N")
         Dim strFile As String = m_DataFolder & strHost & ".dat"
-        Using objTimer As New Timer With {.Interval = 100}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(frm) frm.Modal AndAlso frm.AcceptButton IsNot Nothing).ToArray()
-                                              objForm.AcceptButton.PerformClick()
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Assert.True(NewPlugin(strHost).SaveLocalFile("", "", strFile, KEY))
-        End Using
+        Assert.True(AcceptingDialogs(Function() NewPlugin(strHost).SaveLocalFile("", "", strFile, KEY)))
 
         Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
         With objDevice.DeviceDataB02.Authentication
@@ -373,24 +362,6 @@ Public Class UserTrackTests
         CType(objForm, FDeviceView).SetButtonsEnabled()
     End Sub
 
-    Private Shared Function ListTexts(ByVal objForm As Form, ByVal strList As String, ByVal intColumn As Integer) As String()
-        Return FindControl(Of ListView)(objForm, strList).Items.Cast(Of ListViewItem)().Select(Function(objItem) objItem.SubItems(intColumn).Text).ToArray()
-    End Function
-
-    Private Shared Sub Write(ByVal objForm As Form)
-        FindControl(Of Button)(objForm, "btnWrite_AcsD").PerformClick()
-    End Sub
-
-    Private Shared Function MenuItem(ByVal objForm As Form, ByVal intPath As Integer()) As MenuItem
-        Dim colItems As Menu.MenuItemCollection = objForm.Menu.MenuItems
-        Dim objItem As MenuItem = Nothing
-        For Each intIndex As Integer In intPath
-            objItem = colItems(intIndex)
-            colItems = objItem.MenuItems
-        Next
-        Return objItem
-    End Function
-
     ''' <summary>The control of that name within the parent (the first of its type when the name is empty).</summary>
     Private Shared Function FindControl(Of T As Control)(ByVal ctlParent As Control, ByVal strName As String) As T
         If strName = "" Then
@@ -399,37 +370,9 @@ Public Class UserTrackTests
         Return CType(ctlParent.Controls.Find(strName, True)(0), T)
     End Function
 
-    Private Shared Function AllControls(ByVal ctlParent As Control) As IEnumerable(Of Control)
-        Return ctlParent.Controls.Cast(Of Control)().SelectMany(Function(ctl) {ctl}.Concat(AllControls(ctl)))
-    End Function
-
-    Private Shared Sub SetText(ByVal ctlParent As Control, ByVal strName As String, ByVal strText As String)
-        FindControl(Of Control)(ctlParent, strName).Text = strText
-    End Sub
 #End Region
 
 #Region "Answering the dialogs"
-    ''' <summary>
-    ''' Runs the call while a timer answers the dialogs it opens: each answer is offered the newest
-    ''' open form and returns True once it is done with it; the answers are used in turn, and all of
-    ''' them must have been used.
-    ''' </summary>
-    Private Shared Sub RunAnswered(ByVal objCall As Action, ByVal ParamArray arrAnswers() As Func(Of Form, Boolean))
-        Dim intNext As Integer = 0
-        Using objTimer As New Timer With {.Interval = 100}
-            AddHandler objTimer.Tick, Sub()
-                                          If intNext < arrAnswers.Length AndAlso Application.OpenForms.Count > 0 Then
-                                              Dim objForm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                              If objForm.Modal AndAlso objForm.Visible AndAlso arrAnswers(intNext)(objForm) Then
-                                                  intNext += 1
-                                              End If
-                                          End If
-                                      End Sub
-            objTimer.Start()
-            objCall()
-        End Using
-        Assert.Equal(arrAnswers.Length, intNext)
-    End Sub
 
     ''' <summary>The dialog of type T: filled by the action, then confirmed with its accept button.</summary>
     Private Shared Function Accept(Of T As Form)(Optional ByVal objFill As Action(Of Form) = Nothing) As Func(Of Form, Boolean)

@@ -16,9 +16,6 @@ Imports NodeType = DRADEVIO.bt.psa.v4.Plugin.CaldaLio.CCaldaLioTypes.FunctionTre
 <Collection("Validater")>
 Public Class WindowTests
 
-    Private Const KEY As String = "TestKey"
-    Private Shared ReadOnly m_DataFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     ' Menu positions (File = 0, Edit = 1), as the resource keys GUI_Main_FDeviceView_MenuItem_* order them.
     Private Shared ReadOnly MENU_LOAD As Integer() = {0, 0}
     Private Shared ReadOnly MENU_WRITE As Integer() = {0, 1}
@@ -41,11 +38,6 @@ Public Class WindowTests
     End Sub
 
 #Region "Helpers"
-    Private Shared Function NewPlugin(ByVal objRecord As CDeviceManagementInfo) As CCaldaLio
-        Return New CCaldaLio With {.DataFolderPath = m_DataFolder, .LogFolderPath = Path.Combine(m_DataFolder, "Log"), .HelpFolderPath = m_DataFolder,
-                                   .CryptoKey = KEY, .MessageBoxTitle = "Tests", .TargetDeviceManagementInfo = objRecord}
-    End Function
-
     ''' <summary>
     ''' A printer whose device the plug-in builds for a new local file (its dialogs answered with their
     ''' defaults), with accounts and users set as given; its host address.
@@ -54,17 +46,7 @@ Public Class WindowTests
         Dim strHost As String = "window-" & Guid.NewGuid().ToString("N")
         Dim strFile As String = m_DataFolder & strHost & ".dat"
         Dim objPlugin As CCaldaLio = NewPlugin(NewRecord(strHost))
-        Using objTimer As New Timer With {.Interval = 200}
-            AddHandler objTimer.Tick, Sub()
-                                          For Each objForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                              If objForm.Modal AndAlso objForm.AcceptButton IsNot Nothing Then
-                                                  objForm.AcceptButton.PerformClick()
-                                              End If
-                                          Next
-                                      End Sub
-            objTimer.Start()
-            Assert.True(objPlugin.SaveLocalFile("", "", strFile, KEY))
-        End Using
+        Assert.True(AcceptingDialogs(Function() objPlugin.SaveLocalFile("", "", strFile, KEY)))
 
         Dim objDevice As DataObjectV422.CDevice = MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY)
         With objDevice.DeviceDataB02.Authentication
@@ -91,16 +73,6 @@ Public Class WindowTests
     Private Shared Function SelectNode(ByVal objForm As Form, ByVal enmType As NodeType) As Control
         FindControl(Of TreeView)(objForm, "tvwFunction").SelectedNode = FindNode(objForm, enmType)
         Return FindControl(Of Panel)(objForm, "pnlView").Controls.Cast(Of Control)().FirstOrDefault()
-    End Function
-
-    Private Shared Function MenuItem(ByVal objForm As Form, ByVal intPath As Integer()) As MenuItem
-        Dim colItems As Menu.MenuItemCollection = objForm.Menu.MenuItems
-        Dim objItem As MenuItem = Nothing
-        For Each intIndex As Integer In intPath
-            objItem = colItems(intIndex)
-            colItems = objItem.MenuItems
-        Next
-        Return objItem
     End Function
 
     ''' <summary>
