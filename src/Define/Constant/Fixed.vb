@@ -76,6 +76,7 @@ Namespace Define.Constant
         Public Enum ROW_PORT
             PortInfoList_ArraySize
             PortInfoList_PortInfo_Index
+            PortInfoList_PortInfo_Enable
             PortInfoList_PortInfo_PortNo
             PortInfoList_PortInfo_PrintSetting_Enable
             PortInfoList_PortInfo_PrintSetting_PrintNumber

@@ -132,7 +132,7 @@ Namespace Define.Valid.DeviceInfoDetail
                                 'Enable
                                 If Not chkDefineItem(.Enable, objDefObject.PortInfoList.PortInfo.Enable) Then
                                     Validater.ErrorArrayPoint = intCount
-                                    Call setErrorItem(Fixed.ROW_PORT.PortInfoList_PortInfo_Index)
+                                    Call setErrorItem(Fixed.ROW_PORT.PortInfoList_PortInfo_Enable)
                                 End If
 
                                 'ポート番号
