@@ -292,6 +292,7 @@ Namespace Define.Constant
             ScanFaxCounterList_ArraySize
             ScanFaxCounterList_ScanFaxCounter_CounterType
             ScanFaxCounterList_ScanFaxCounter_Count
+            TotalSizeCounterList_ArraySize
         End Enum
 
         ''' <summary>認証サーバー情報</summary>

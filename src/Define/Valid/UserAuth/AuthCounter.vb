@@ -138,12 +138,12 @@ Namespace Define.Valid.UserAuth
 			' size rules are the same as for the lists above.
 			If IsNothing(objCounter.TotalSizeCounterList) Then
 				If Not chkDefineItem("0", objDefObject.TotalSizeCounterList.ArraySize) Then
-					Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.ScanFaxCounterList_ArraySize
+					Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.TotalSizeCounterList_ArraySize
 					Return False
 				End If
 			Else
 				If Not chkDefineItem(objCounter.TotalSizeCounterList.Count.ToString(), objDefObject.TotalSizeCounterList.ArraySize) Then
-					Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.ScanFaxCounterList_ArraySize
+					Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.TotalSizeCounterList_ArraySize
 					Return False
 				End If
 
