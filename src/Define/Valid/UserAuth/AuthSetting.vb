@@ -75,12 +75,14 @@ Namespace Define.Valid.UserAuth
                         Return False
                     End If
                     'EnableHomeAddress
-                    If chkDefineItem(.EnableHomeAddress, objDefObject.AuthMode.EnableHomeAddress) Then
+                    If Not chkDefineItem(.EnableHomeAddress, objDefObject.AuthMode.EnableHomeAddress) Then
                         Validater.ErrorItem_AUTH_SETTING = AUTH_SETTING.AuthMode_EnableHomeAddress
+                        Return False
                     End If
                     'SendAddressLimit
-                    If chkDefineItem(.SendAddressLimit, objDefObject.AuthMode.SendAddressLimit) Then
+                    If Not chkDefineItem(.SendAddressLimit, objDefObject.AuthMode.SendAddressLimit) Then
                         Validater.ErrorItem_AUTH_SETTING = AUTH_SETTING.AuthMode_SendAddressLimit
+                        Return False
                     End If
                     ' ServerSetting is checked only when AuthType is exactly "Server". For any
                     ' other type its ReusableTime and ScanToUsb values pass without validation.
