@@ -96,6 +96,7 @@ Namespace Define.Valid.UserAuth
                     End If
 
 
+                    ret = objDefObject.TrackPassword.Necessary
                     'TrackPassword一致チェック
                     If chkDefineItem(.TrackPassword, objDefObject.TrackPassword) = False Then
                         objDefObject.TrackPassword.Necessary = ret
