@@ -416,9 +416,8 @@ Partial Public Class CParameterInfo
             IconImageLst.ImageSize = New Size(TreeItem_AuthModeServer, TreeItem_AuthModeServer)
         End If
 
-        ' Any exception thrown while loading an icon is caught here and ends the loop. Icons added
-        ' before the failure stay in the list, and later IDs are not loaded. The method still
-        ' returns normally, so the tree is built with whatever icons were loaded.
+        ' An icon that fails to load is skipped, and the loop goes on with the next ID. The method
+        ' still returns normally, so the tree is built with whatever icons were loaded.
         Try
             Dim myIndex As Integer
             ' Icon IDs run from 1 up to the value of TreeItem_OperatingDaySetting inclusive, and
@@ -431,19 +430,23 @@ Partial Public Class CParameterInfo
                 strFilePath = myDataFolderPath + "Define\CaldaLio\Icon\" + "ID" + myIndex.ToString + ".png"
                 '画像がファイルから読み込めたかどうか調べる
                 If IO.File.Exists(strFilePath) Then
-                    '画像を表示
-                    picLoadPicture.Load(strFilePath)
-                    ' Each icon is stored under its ID as a decimal string, such as "5", and not
-                    ' under a tree constant. Lookups must use the same key. A missing file is
-                    ' skipped without error, so that key is simply absent from the list.
-                    IconImageLst.Images.Add(myIndex.ToString, picLoadPicture.Image)
+                    Try
+                        '画像を表示
+                        picLoadPicture.Load(strFilePath)
+                        ' Each icon is stored under its ID as a decimal string, such as "5", and not
+                        ' under a tree constant. Lookups must use the same key. A missing file is
+                        ' skipped without error, so that key is simply absent from the list.
+                        IconImageLst.Images.Add(myIndex.ToString, picLoadPicture.Image)
+                    Catch ex As Exception
+                        'メタファイル MemoryStreamオブジェクトからのみ作成可能です。
+                    End Try
                 End If
             Next
         Catch ex As Exception
             'メタファイル MemoryStreamオブジェクトからのみ作成可能です。
         Finally
-            ' Only the local reference is cleared here. The PictureBox is not disposed at this
-            ' point.
+            ' The PictureBox is disposed and the local reference is cleared here.
+            picLoadPicture.Dispose()
             picLoadPicture = Nothing
         End Try
 
