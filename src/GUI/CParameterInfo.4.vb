@@ -359,10 +359,10 @@ Namespace GUI
         Public Function GetTrackPrintEnabled(ByVal objTrackSetting As UserAuth.Parameter.CTrackSetting) As String
             Dim objBuff As New System.Text.StringBuilder()
 
-            ' When colour sending is enabled, the whole summary collapses to the all-enabled text.
-            ' Otherwise the enabled items are joined with ", ".
+            ' When colour print, black-and-white print and colour sending are all enabled, the whole
+            ' summary collapses to the all-enabled text. Otherwise the enabled items are joined with ", ".
             With objTrackSetting
-                If .ColorSend.IsSend Then
+                If .ColorPrint.IsPrint AndAlso .BwPrint.IsPrint AndAlso .ColorSend.IsSend Then
                     objBuff.Append(myAllEnabled)
                 Else
                     If objTrackSetting.ColorPrint.IsPrint Then
