@@ -152,19 +152,21 @@ Partial Public Class CParameterInfo
                     Else
                         enmEditFlag(intTemp) = myAdminErrorList.GetEditFlag(enmFunctinType)
 
-                        ' Only these three USB values are compared. No other part of the box
-                        ' settings affects this flag when no page is open.
-                        Dim usbB02 As CUsbList = objDevice.DeviceData.DeviceAdminSetting.PermanentSetting.Box.UsbList
-                        If Not usbB02.ScanToUsb.Equals(objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Box.UsbList.ScanToUsb) Then
-                            enmEditFlag(intTemp) = CEnumDefine.EEditFlag.Modified
+                        If enmEditFlag(intTemp) = CEnumDefine.EEditFlag.NoModified Then
+                            ' Only these three USB values are compared. No other part of the box
+                            ' settings affects this flag when no page is open.
+                            Dim usbB02 As CUsbList = objDevice.DeviceData.DeviceAdminSetting.PermanentSetting.Box.UsbList
+                            If Not usbB02.ScanToUsb.Equals(objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Box.UsbList.ScanToUsb) Then
+                                enmEditFlag(intTemp) = CEnumDefine.EEditFlag.Modified
+                            End If
+                            If Not usbB02.UsbPrint.Equals(objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Box.UsbList.UsbPrint) Then
+                                enmEditFlag(intTemp) = CEnumDefine.EEditFlag.Modified
+                            End If
+                            If Not usbB02.UsbToBox.Equals(objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Box.UsbList.UsbToBox) Then
+                                enmEditFlag(intTemp) = CEnumDefine.EEditFlag.Modified
+                            End If
+                            usbB02 = Nothing
                         End If
-                        If Not usbB02.UsbPrint.Equals(objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Box.UsbList.UsbPrint) Then
-                            enmEditFlag(intTemp) = CEnumDefine.EEditFlag.Modified
-                        End If
-                        If Not usbB02.UsbToBox.Equals(objDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Box.UsbList.UsbToBox) Then
-                            enmEditFlag(intTemp) = CEnumDefine.EEditFlag.Modified
-                        End If
-                        usbB02 = Nothing
                     End If
 
                 Case CCaldaLioTypes.FunctionTreeNodeType.AdminFaxRootType
