@@ -349,18 +349,18 @@ Namespace GUI
                                             ByVal objSuffixSettingCollection As CSuffixSettingCollection)
             Dim intTreeItem As Integer = TreeItem_PrefixSetting
 
-            ' Prefix is tested before suffix, and the first match wins. An edited prefix marks the
-            ' node Edited even when the suffix is in error. The node is Normal only when both are
+            ' Prefix is tested before suffix, and the first match wins. An error in either marks
+            ' the node OnError before any edit is considered. The node is Normal only when both are
             ' clean.
             If Utility.CPrefixSuffix.IsPrefixError(objPrefixSettingCollection) Then
+                SetNodeText(NodeType.OnError, intTreeItem)
+                Me.myIsErrorNode(intTreeItem) = True
+            ElseIf Utility.CPrefixSuffix.IsSuffixError(objSuffixSettingCollection) Then
                 SetNodeText(NodeType.OnError, intTreeItem)
                 Me.myIsErrorNode(intTreeItem) = True
             ElseIf Utility.CPrefixSuffix.IsPrefixEdited(objPrefixSettingCollection) Then
                 SetNodeText(NodeType.Edited, intTreeItem)
                 Me.myIsEditedNode(intTreeItem) = True
-            ElseIf Utility.CPrefixSuffix.IsSuffixError(objSuffixSettingCollection) Then
-                SetNodeText(NodeType.OnError, intTreeItem)
-                Me.myIsErrorNode(intTreeItem) = True
             ElseIf Utility.CPrefixSuffix.IsSuffixEdited(objSuffixSettingCollection) Then
                 SetNodeText(NodeType.Edited, intTreeItem)
                 Me.myIsEditedNode(intTreeItem) = True
@@ -388,7 +388,7 @@ Namespace GUI
 
                 Select Case enmNodeType
                     Case NodeType.Normal
-                        objFont = New System.Drawing.Font(objNode.NodeFont.Name, objNode.NodeFont.Size, Drawing.FontStyle.Regular)
+                        If Not objNode.NodeFont Is Nothing Then objFont = New System.Drawing.Font(objNode.NodeFont.Name, objNode.NodeFont.Size, Drawing.FontStyle.Regular)
                     Case NodeType.Edited
                         strText.Append("(")
                         strText.Append(Me.myEditedResource)
@@ -397,13 +397,13 @@ Namespace GUI
                         ' 5-character label with a 4-character resource gives "label(rsrc)" of 11
                         ' characters, then 11 spaces, 22 in all.
                         strText.Append(Space(Len(strText.ToString)))
-                        objFont = New System.Drawing.Font(objNode.NodeFont.Name, objNode.NodeFont.Size, System.Drawing.FontStyle.Bold)
+                        If Not objNode.NodeFont Is Nothing Then objFont = New System.Drawing.Font(objNode.NodeFont.Name, objNode.NodeFont.Size, System.Drawing.FontStyle.Bold)
                     Case NodeType.OnError
                         strText.Append("(")
                         strText.Append(Me.myErrorResource)
                         strText.Append(")")
                         strText.Append(Space(Len(strText.ToString)))
-                        objFont = New System.Drawing.Font(objNode.NodeFont.Name, objNode.NodeFont.Size, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic)
+                        If Not objNode.NodeFont Is Nothing Then objFont = New System.Drawing.Font(objNode.NodeFont.Name, objNode.NodeFont.Size, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic)
                 End Select
 
                 ' The font is replaced only when the node already has its own NodeFont.
