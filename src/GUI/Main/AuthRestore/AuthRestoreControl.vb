@@ -42,6 +42,7 @@ Public Class AuthRestoreControl
         oWizard.StartPosition = FormStartPosition.CenterParent
         ' The owner is whatever form is active at call time, and CenterParent centers on it.
         Dim rslt As DialogResult = oWizard.ShowDialog(Form.ActiveForm)
+        oWizard.Dispose()
         ' Only Cancel counts as not run. Every other DialogResult returns True.
         If rslt = Windows.Forms.DialogResult.Cancel Then
             Return False
