@@ -63,11 +63,13 @@ Namespace GUI.Main.FileIO
             keyDlg.EnableConfirm = False
             ' Here any result other than OK counts as a cancel.
             If keyDlg.ShowDialog(m_ParentForm) <> DialogResult.OK Then
+                keyDlg.Dispose()
                 UserCancel = True
                 Return False
             End If
 
             Dim Key As String = keyDlg.Key
+            keyDlg.Dispose()
 
             'Exec File Import
             Dim impRes As PSA.v4.DataObjectV422.CDevice = MainControl.CLocalFileConctol.ImportLocalFile(ImptFilePath, Key)
@@ -169,11 +171,13 @@ Namespace GUI.Main.FileIO
             Dim keyDlg As FInputCryptoKey = New FInputCryptoKey(_HelpFolderPath, FInputCryptoKey.OpenMode.DoAuthRestore)
             keyDlg.EnableConfirm = False
             If keyDlg.ShowDialog(m_ParentForm) <> DialogResult.OK Then
+                keyDlg.Dispose()
                 UserCancel = True
                 Return False
             End If
 
             Dim Key As String = keyDlg.Key
+            keyDlg.Dispose()
 
             'Exec File Import
             Dim impRes As PSA.v4.DataObjectV422.CDevice = MainControl.CLocalFileConctol.ImportLocalFile(ImptFilePath, Key)
