@@ -575,17 +575,18 @@ Public Class MfpPrefixSuffixSetting
         Dim intIndex As Integer
         For intLoop As Integer = 0 To lstData.SelectedItems.Count - 1
 
-            ' Returns True as soon as one selected row has a prefix flag in the deletable set, and
-            ' False when none does.
+            ' Returns True as soon as one selected row has a combined row flag in the deletable set,
+            ' and False when none does.
             intIndex = lstData.SelectedItems.Item(intLoop).Index
 
             Dim Prefic As DataObjectV422.Device.AdminSetting.Permanent.Parameter.CPrefixSetting
             Prefic = m_DeviceInfo.DeviceData.DeviceAdminSetting.PermanentSetting.Scan.PrefixSettingList.Item(intIndex)
 
-            If (Prefic.EditFlag = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoEntryEdited) _
-            Or (Prefic.EditFlag = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSettingRegister) _
-            Or (Prefic.EditFlag = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSetting) _
-             Or (Prefic.EditFlag = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.EntryEdited) Then
+            If (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoEntryEdited) _
+            Or (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSettingRegister) _
+            Or (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSetting) _
+            Or (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSettingEdited) _
+             Or (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.EntryEdited) Then
                 Return True
             End If
 
