@@ -92,7 +92,7 @@ Public Class AdminViewTests
             Assert.True(IsEdited(objForm, NodeType.AdminFaxRootType))
             Assert.True(IsWriteEnabled(objForm))
 
-            ' Ten redials at most: the value is not stored, the node is in error and nothing can be written.
+            ' Seven redials at most: the value is not stored, the node is in error and nothing can be written.
             TypeText(objView, "ctlNumberOfRedial", "11")
             Assert.Equal("5", objForm.TargetDevice.DeviceData.DeviceAdminSetting.PermanentSetting.Fax.CircuitParameter.NumberOfReDial)
             Assert.True(IsError(objForm, NodeType.AdminFaxRootType))

@@ -555,10 +555,10 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process
                                     .CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_3
                                 Case CEnumDefine.FaxMarketAreaType.FaxType_UK
                                     .CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_2
-                                ' Other areas leave Max untouched, so the item keeps whatever Max
-                                ' it already holds. That may be a value written by an earlier
-                                ' call.
+                                ' Other areas get the default Max, so a limit written by an
+                                ' earlier call does not carry over.
                                 Case Else
+                                    .CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_15
 
                             End Select
                         End If
@@ -581,9 +581,9 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process
                                      CEnumDefine.FaxMarketAreaType.FaxType_MiddleEast, _
                                      CEnumDefine.FaxMarketAreaType.FaxType_Africa
                                     .CircuitParameter.NumberOfReDial.Max = DEF_NUMBEROFREDIAL_1
-                                ' Unlisted areas keep the Max the item already holds, as with the
-                                ' ring count.
+                                ' Unlisted areas get the default Max, as with the ring count.
                                 Case Else
+                                    .CircuitParameter.NumberOfReDial.Max = DEF_NUMBEROFREDIAL_7
 
                             End Select
                         End If
