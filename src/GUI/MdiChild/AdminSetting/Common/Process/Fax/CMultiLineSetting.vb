@@ -312,8 +312,8 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process.Fax
 				Case CConst.TypeAdminSetting.ctlNumberOfReceive2nd
                     '機器が"ヨーロッパ"の場合、最大値を3に設定
                     If Not objDevice Is Nothing Then
-                        ' Only Max is changed, and only for EuropeLike (3) and Korea_Taiwan (2).
-                        ' Other areas, and calls without objDevice, keep the definition's own
+                        ' Only Max is changed: EuropeLike (3), Korea_Taiwan (2), other areas (15).
+                        ' Calls without objDevice keep the definition's current
                         ' limits. The new Max is written onto the definition itself before it is
                         ' returned.
                         Select Case objDevice.WhatIsMyFaxMarketArea()
@@ -321,6 +321,8 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process.Fax
                                 DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_3 'OKM1-C0172
                             Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Korea_Taiwan
                                 DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_2 'OKM1-C0172
+                            Case Else
+                                DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_15
                         End Select 'OKM1-C0172
                     End If
                     Return DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive
