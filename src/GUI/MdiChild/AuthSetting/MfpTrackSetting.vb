@@ -333,12 +333,12 @@ Namespace GUI.MdiChild.AuthSetting
 
                         Me.m_DeviceInfo.DeviceData.Authentication.TrackCollection.Add(.EditTrackInfo)
 
-                        ' GetDataCount returns the entry count, and the row at that count minus
-                        ' one is selected.
+                        ' The counts are refreshed, and the newly appended department, which is
+                        ' the last row, is selected.
                         intCount = Me.GetDataCount()
                         Me.DispListView()
                         Me.ClearSelectedRow()
-                        Me.lstTrack.Items(intCount - 1).Selected = True
+                        Me.lstTrack.Items(Me.lstTrack.Items.Count - 1).Selected = True
 
                         Me.SetButtonsEnabled()
                         Me.m_ParameterInfo.UpdateTree(Me.m_DeviceInfo, False, False)
@@ -407,6 +407,7 @@ Namespace GUI.MdiChild.AuthSetting
                 End If
 
             End With
+            fEdit.Dispose()
             fEdit = Nothing
 
         End Sub
@@ -1483,7 +1484,8 @@ Namespace GUI.MdiChild.AuthSetting
                     Dim b02UserInfo As DataObjectV422.Device.UserAuth.CUserInfo = Nothing
                     Try
                         If userInfo.AuthUserSetting.AuthNo.Equals("") = False Then
-                            b02UserInfo = Me.m_DeviceInfo.DeviceDataB02.Authentication.UserCollection.ItemByAuthNo(CInt(userInfo.AuthUserSetting.AuthNo)).Copy()
+                            b02UserInfo = Me.m_DeviceInfo.DeviceDataB02.Authentication.UserCollection.ItemByAuthNo(CInt(userInfo.AuthUserSetting.AuthNo))
+                            If Not b02UserInfo Is Nothing Then b02UserInfo = b02UserInfo.Copy()
                             If userInfo.EditFlag = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoEdit Then
                                 If Not b02UserInfo Is Nothing Then
                                     If Not userInfo.Equals(b02UserInfo) Then
