@@ -298,9 +298,9 @@ Public Class MfpUserSetting
                     DispListView()
                     ' DispListView selected row 0, so that selection is cleared first.
                     ClearSelectedRow()
-                    ' Selects row entryCount - 1. This is the new user while entries fill the list
-                    ' from the top; for example, 5 entries selects row 4.
-                    lstUser.Items(intAddIndex - 1).Selected = True
+                    ' Selects the last row, which holds the new user because it was appended to the
+                    ' end of the collection.
+                    lstUser.Items(lstUser.Items.Count - 1).Selected = True
                     Me.SetButtonsEnabled()
                     m_ParameterInfo.UpdateTree(m_DeviceInfo, False, False)
                 End If
@@ -358,6 +358,8 @@ Public Class MfpUserSetting
                 m_ParameterInfo.UpdateTree(m_DeviceInfo, False, False)
             End If
         End With
+        objFEdit.Dispose()
+        objFEdit = Nothing
     End Sub
 
     Private Sub SetList(ByVal objEdit As CUserInfo, ByVal objEditState As GUI.Setting.Authentication.Parameter.CUserEditState)
@@ -415,6 +417,18 @@ Public Class MfpUserSetting
 
                 '' 宛先手入力
                 objEditState.AddressManualInputEnabled.Move(.AuthUserSetting.FunctionLimit.EnableAddressManualInput, objUserInfo.AuthUserSetting.FunctionLimit.EnableAddressManualInput)
+
+                '' 認証抑制
+                objEditState.EnableAuthDevice.Move(.AuthUserSetting.FunctionLimit.IsEnableAuthDevice, objUserInfo.AuthUserSetting.FunctionLimit.IsEnableAuthDevice)
+
+                ''モバイル印刷
+                objEditState.EnableMobilePrint.Move(.AuthUserSetting.FunctionLimit.IsEnableMobilePrint, objUserInfo.AuthUserSetting.FunctionLimit.IsEnableMobilePrint)
+
+                ''ドライブ読込（USB）
+                objEditState.EnableUsbRead.Move(.AuthUserSetting.FunctionLimit.IsEnableUsbRead, objUserInfo.AuthUserSetting.FunctionLimit.IsEnableUsbRead)
+
+                ''WEBブラウザー
+                objEditState.EnableWebBrowser.Move(.AuthUserSetting.FunctionLimit.IsEnableWebBrowser, objUserInfo.AuthUserSetting.FunctionLimit.IsEnableWebBrowser)
 
                 ''制限設定
                 objEditState.LimitSetting.Move(.AuthUserSetting, objUserInfo.AuthUserSetting, .IsExecuteCounterClear, objUserInfo.IsExecuteCounterClear)
@@ -1402,6 +1416,7 @@ Public Class MfpUserSetting
         Dim f As New Bt.Library.UserAuth.GUI.FICCardSerialRead
         f.SetHelpProvider(m_ParameterInfo.HelpFolderPath)
         If Not f.IsInstalled Then
+            f.Dispose()
             Return
         End If
         ' Device card type names are mapped to the names the reader form uses. Other values leave
@@ -1460,6 +1475,7 @@ Public Class MfpUserSetting
             Me.SetButtonsEnabled()
             m_ParameterInfo.UpdateTree(m_DeviceInfo, False, False)
         End If
+        f.Dispose()
     End Sub
 #End Region
 #End Region
