@@ -44,8 +44,8 @@ Namespace GUI.MdiChild.DeviceInfo
          CDeviceBasicInfo.ResetListColumns(Me.m_ParameterInfo.DeviceBasicInfoColumn, Me.lstDeviceBasicInfo)
          CDeviceBasicInfo.ResetListColumns(Me.m_ParameterInfo.DeviceLastAccessInfoColumn, Me.lstLastAccess)
          CDeviceBasicInfo.ResetListColumns(Me.m_ParameterInfo.DeviceStatusInfoColumn, Me.lstDeviceStatus)
-         ' The heading is stamped only here, so Refrash leaves the time from when the screen was
-         ' built. The resource text needs a {0} slot for the time.
+         ' The heading is stamped here and again by Refrash. The resource text needs a {0} slot
+         ' for the time.
          Me.grpDeviceStatus.Text = String.Format(CResource.GetResource("Message_DeviceCurrentStatus", "現在のステータス({0}時点)", ""), Date.Now.ToString())
       End Sub
 #End Region
@@ -184,6 +184,7 @@ Namespace GUI.MdiChild.DeviceInfo
          Me.lstLastAccess.Items.Clear()
          Me.lstDeviceStatus.Items.Clear()
 
+         Me.grpDeviceStatus.Text = String.Format(CResource.GetResource("Message_DeviceCurrentStatus", "現在のステータス({0}時点)", ""), Date.Now.ToString())
          updateDisplay()
       End Sub
 
