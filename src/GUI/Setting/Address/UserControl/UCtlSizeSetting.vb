@@ -60,6 +60,8 @@ Public Class UCtlSizeSetting
         Dim intMicroMax As Integer
         Dim intMicroMin As Integer
 
+        RemoveHandlerProcess()
+
         '設定値（strMilli）が数値であれば、
         '(x100)千分のミリメートル単位に変換 
         If IsNumeric(strMilli) Then
