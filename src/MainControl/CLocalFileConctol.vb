@@ -140,6 +140,7 @@ Public Class CLocalFileConctol
             SipFuncType = .SelectSipFaxType
 
             'フォームクラスを破棄
+            .Dispose()
         End With
 
         '全部trueをデフォルト設定で入れる
@@ -169,6 +170,7 @@ Public Class CLocalFileConctol
                 BlockNo = .BlockNo
 
                 'フォームクラスを破棄
+                .Dispose()
             End With
         End If
 
@@ -184,6 +186,7 @@ Public Class CLocalFileConctol
                 PidLength = .PidLength
 
                 'フォームクラスを破棄
+                .Dispose()
             End With
         End If
 
@@ -199,6 +202,7 @@ Public Class CLocalFileConctol
 
 
                 'フォームクラスを破棄
+                .Dispose()
             End With
         End If
 
@@ -215,15 +219,16 @@ Public Class CLocalFileConctol
                 .Title = CResource.GetResource("FelicaPrivate_Title", "", "")
                 ' CheckFileExists is False, so the dialog can return a name that does not exist.
                 ' FileMode.Open accepts only an existing file, so any open or read failure lands
-                ' in the empty Catch below and the method carries on.
+                ' in the Catch below, which reports it, and the method carries on.
                 .CheckFileExists = False
                 .Filter = CResource.GetResource("FelicaPrivate_Filter", "", "")
 
                 If (.ShowDialog() = DialogResult.OK) Then
                     Try
-                        sReader = New IO.FileStream(.FileName, IO.FileMode.Open)
+                        sReader = New IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                         cBuffSize = sReader.Read(cBuff, 0, 2048)
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message)
                     Finally
                         If sReader IsNot Nothing Then
                             Try
@@ -233,8 +238,9 @@ Public Class CLocalFileConctol
                             End Try
                         End If
                     End Try
-                    LoadableDriverData = Convert.ToBase64String(cBuff)
+                    LoadableDriverData = Convert.ToBase64String(cBuff, 0, cBuffSize)
                 End If
+                .Dispose()
             End With
         End If
 
