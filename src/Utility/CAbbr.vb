@@ -542,7 +542,7 @@ Namespace Utility
                             'Remove old info from AbbrNoList field of Group Abbr
                             If lastAbbrPos <> -1 Then
                                 .AbbrNoList.RemoveAt(lastAbbrPos)
-                                If .EditFlag = EEditFlag.Modify Then .EditFlag = EEditFlag.NoModify
+                                If .EditFlag = EEditFlag.NoModify Then .EditFlag = EEditFlag.Modify
                                 _abbrCnt -= 1
                             End If
                             ' A group left with no numbers is deleted, together with its program
