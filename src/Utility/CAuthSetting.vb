@@ -308,14 +308,13 @@ Namespace Utility
             '<SPEC NO="13358">
             'HDDが無いとき、初期化時ALL/1Pageからmaxentry値に自動で変換する
             If bHddInstalled = False Then
-                ' A non-numeric AssignedAuthUser makes the whole method return at this point. The
-                ' value is left as it is, and the mode-specific values further down are not
-                ' applied either.
+                ' A non-numeric AssignedAuthUser is replaced by MaxEntry here, and processing
+                ' continues with the mode-specific values further down.
                 Dim intAssignedAuthUserInt32 As Integer '※変換処理用Int32型 2009/01/05追加
                 Try
                     intAssignedAuthUserInt32 = Integer.Parse(objAuthentication.AuthSetting.AuthMode.AssignedAuthUser) '※変換処理用Int32型 2009/01/05追加
                 Catch ex As Exception
-                    Return
+                    objAuthentication.AuthSetting.AuthMode.AssignedAuthUser = objAuthentication.AuthCapability.MaxEntry
                 End Try
 
                 'UserAuth_And_TrackAuthのとき、割当数を割合に変換する
