@@ -135,7 +135,7 @@ Public Class CProgramKey
                   Try
                      ' Both dates are parsed by CDate using the current culture, so devDate must
                      ' be in a form that culture accepts. A parse failure propagates, because the
-                     ' Finally block only drops the certificate reference. The comparison is
+                     ' Finally block only releases the certificate. The comparison is
                      ' strict, so a certificate that expires exactly at devDate still passes.
                      If CDate(cert5.GetExpirationDateString) < CDate(devDate) Then
                         Validater.ErrorItem_ABBR = Constant.Fixed.ABBR.SendConfiguration_AddressInfo_SendMode
@@ -143,6 +143,7 @@ Public Class CProgramKey
                         strErrorResource = "Error_SMime_File"
                      End If
                   Finally
+                     cert5.Reset()
                      cert5 = Nothing
                   End Try
 
@@ -313,7 +314,7 @@ Public Class CProgramKey
       IsFoundLinkAbbrData = False
 
       ' Any exception, such as a stored number that is not numeric or a Nothing collection, ends
-      ' in False. False therefore means either no link or a failed lookup.
+      ' in True, so a failed lookup is treated as a possible link.
       Try
 
          If IsNumeric(strAbbrNo) = False Then
@@ -356,7 +357,7 @@ Public Class CProgramKey
 
       Catch ex As Exception
 
-         Return False
+         Return True
 
       Finally
 
@@ -1472,14 +1473,14 @@ Public Class CProgramKey
          .ScanConfiguration.OriginalErase.IsFrameErase = True
          'Format
          Select Case objProgramKey.WhatIsMySendMode
-            ' The file format is "Pdf" on every branch. Only the branch below changes anything
-            ' beyond the scan configuration.
+            ' The file format is "Pdf" except for non-Color SIP and IP-address fax, which get
+            ' "Tiff". Only the branch below changes anything beyond the scan configuration.
             Case Common.CEnumDefine.SendModeType.SipFax, Common.CEnumDefine.SendModeType.IPAddressFax
                Select Case objProgramKey.WhatIsMyTargetModel
                   Case Common.CEnumDefine.TargetModelType.Color
                      .ScanConfiguration.FileFormat = "Pdf"
                   Case Else
-                     .ScanConfiguration.FileFormat = "Pdf"
+                     .ScanConfiguration.FileFormat = "Tiff"
 
                      '------一時保存--
                      'COLOR_FAXと共通になってしまったため一時的に切り出し
