@@ -274,6 +274,7 @@ Namespace Define.Constant
             ScanFaxCounterList_ArraySize
             ScanFaxCounterList_ScanFaxCounter_CounterType
             ScanFaxCounterList_ScanFaxCounter_Count
+            TotalSizeCounterList_ArraySize
         End Enum
 
         ''' <summary>ユーザー集計</summary>

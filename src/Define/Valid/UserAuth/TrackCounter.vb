@@ -180,13 +180,13 @@ Namespace Define.Valid.UserAuth
                 If .TotalSizeCounterList Is Nothing = True Then
                     'TotalSizeCounterList配列サイズ一致チェック
                     If chkDefineItem("0", objDefObject.TotalSizeCounterList.ArraySize) = False Then
-                        Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.ScanFaxCounterList_ArraySize
+                        Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.TotalSizeCounterList_ArraySize
                         Return False
                     End If
                 Else
                     'TotalSizeCounterList配列サイズ一致チェック
                     If chkDefineItem(.TotalSizeCounterList.Count.ToString, objDefObject.TotalSizeCounterList.ArraySize) = False Then
-                        Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.ScanFaxCounterList_ArraySize
+                        Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.TotalSizeCounterList_ArraySize
                         Return False
                     End If
 
