@@ -82,6 +82,19 @@ Public Class CoreTests
     End Sub
 
     <Fact>
+    Public Sub AuthSettingValidatorRefusesAHomeAddressFlagThatIsNotABoolean()
+        Dim strError As String = Nothing
+        Dim strSecurityErrors() As String = Nothing
+        Dim enmSecurityItems() As AUTH_SETTING = Nothing
+        Dim objAuthSetting As New UserAuth.CAuthSetting
+        Assert.True(CAuthSetting.Validator(objAuthSetting, New AdminSetting.Permanent.CSecurity, strError, strSecurityErrors, enmSecurityItems))
+
+        objAuthSetting.AuthMode.EnableHomeAddress = "yes"
+        Assert.False(CAuthSetting.Validator(objAuthSetting, New AdminSetting.Permanent.CSecurity, strError, strSecurityErrors, enmSecurityItems))
+        Assert.Equal(AUTH_SETTING.AuthMode_EnableHomeAddress, Validater.ErrorItem_AUTH_SETTING)
+    End Sub
+
+    <Fact>
     Public Sub SpeedDialValidatorChecksTheFtpPortTheBoxAndTheName()
         Dim strError As String = Nothing
         Dim objAbbr As New Address.CAbbr

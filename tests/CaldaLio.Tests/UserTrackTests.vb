@@ -95,6 +95,20 @@ Public Class UserTrackTests
     End Sub
 
     <Fact>
+    Public Sub EditOfSeveralUsersSetsTheFunctionsMarkedForChange()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter({"alice", "bob"}, {"Sales"}))
+            SelectNode(objForm, NodeType.AuthUserType)
+            SelectRows(objForm, "lstUser", 0, 1)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnEdit_AcsD").PerformClick(),
+                        Accept(Of User.FEdit)(Sub(frm) FindControl(Of CheckBox)(frm, "chkMobilePrint").Checked = False))
+
+            For Each objUser As CUserInfo In objForm.TargetDevice.DeviceData.Authentication.UserCollection
+                Assert.False(objUser.AuthUserSetting.FunctionLimit.IsEnableMobilePrint)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeleteMarksTheUserAndWriteRemovesIt()
         Dim strHost As String = NewPrinter({"alice", "bob"}, {"Sales"})
         Using objForm As FDeviceView = OpenWindow(strHost)
@@ -234,6 +248,46 @@ Public Class UserTrackTests
         End With
         Assert.Equal("ValidateError_OverLength", strMessage)
         Assert.Equal(EEditFlag.Error, objUser.EditFlag)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOfAnAccountClearsItFromAUserAddedThisSession()
+        Dim strSource As String = NewPrinter({"alice", "bob"}, {"Sales"})
+        Dim objPrinter As DataObjectV422.CDevice = CDeviceStore.Load(strSource, "")
+        objPrinter.DeviceDataB02.Authentication.UserCollection(1).AuthUserSetting.TrackID = "1"
+        objPrinter.DeviceDataB02.Authentication.UserCollection(1).AuthUserSetting.TrackName = "Sales"
+        CDeviceStore.Save(strSource, objPrinter, "")
+        Using objSource As FDeviceView = OpenWindow(strSource)
+            Using objTarget As FDeviceView = OpenWindow(NewPrinter({"carol"}, {"Sales"}))
+                SelectNode(objSource, NodeType.AuthUserType)
+                SelectRows(objSource, "lstUser", 1)
+                MenuItem(objSource, MENU_COPY).PerformClick()
+                SelectNode(objTarget, NodeType.AuthUserType)
+                SelectRows(objTarget, "lstUser")
+                MenuItem(objTarget, MENU_PASTE).PerformClick()
+
+                ' The pasted user is not among the users read from the printer.
+                SelectNode(objTarget, NodeType.AuthAccountType)
+                SelectRows(objTarget, "lstTrack", 0)
+                RunAnswered(Sub() FindControl(Of Button)(objTarget, "btnDelete_Acs").PerformClick(), AddressOf AnswerMessage)
+
+                Assert.Equal("", objTarget.TargetDevice.DeviceData.Authentication.UserCollection(1).AuthUserSetting.TrackName)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddSelectsTheNewAccountWhenTheListShowsADeletedOne()
+        Using objForm As FDeviceView = OpenWindow(NewPrinter({}, {"Sales", "Support"}))
+            SelectNode(objForm, NodeType.AuthAccountType)
+            SelectRows(objForm, "lstTrack", 0)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnDelete_Acs").PerformClick(), AddressOf AnswerMessage)
+            RunAnswered(Sub() FindControl(Of Button)(objForm, "btnAdd_AcsD").PerformClick(),
+                        Accept(Of Track.Template.FList)(),
+                        Accept(Of Track.FEdit)(Sub(frm) SetText(frm, "txtTrackName", "Dev")))
+
+            Assert.Equal({2}, FindControl(Of ListView)(objForm, "lstTrack").SelectedIndices.Cast(Of Integer)().ToArray())
+        End Using
     End Sub
 
     <Fact>

@@ -328,6 +328,22 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub ANewFelicaPrivateDeviceKeepsTheDriverFileAsItIs()
+        Dim strDriver As String = m_DataFolder & Guid.NewGuid().ToString("N") & ".bin"
+        File.WriteAllBytes(strDriver, New Byte() {1, 2, 3})
+        Dim strFile As String = strDriver & ".dat"
+        RunAnswered(Sub() Assert.True(NewPlugin(NewRecord("felica")).SaveLocalFile("", "", strFile, KEY)),
+                    Function(frm)
+                        If Not TypeOf frm Is FLocalFileSettingMs2 Then Return False
+                        FindControl(Of ComboBox)(frm, "cmbDeviceAuthMethod").SelectedItem = FLocalFileSettingMs2.DeviceAuthMethodType.CardTypeFelicaPrivate
+                        frm.AcceptButton.PerformClick()
+                        Return True
+                    End Function,
+                    ChooseFile(strDriver))
+        Assert.Equal("AQID", MainControl.CLocalFileConctol.GetDeviceData(strFile, KEY).DeviceDataB02.DeviceAdminSetting.PermanentSetting.AuthDeviceSetting.CardAuthSetting.CardAuthAttributeSetting.FelicaPrivate.LoadableDriverData)
+    End Sub
+
+    <Fact>
     Public Sub TheColumnDialogShowsMovesAndHidesColumnsBehindTheFirst()
         Dim objColumns As MainControl.CListView.CListColumnCollection = Utility.CTrack.CreateListColumns(False)
         Dim strHidden As String = objColumns.First(Function(c) Not c.ColumnVisible).ColumnText
