@@ -19,7 +19,7 @@ Public Class UCtlEmail
     Private myAdrNo As String = ""
     Private myMessageBox As CMessageBox 'add
 
-    Private myDevDate As String 'add 2010/05/26 FTWⅤUG-0007,FTWⅤUG-0047
+    Private myDevDate As String
 
     Private CanChangeSMIME As Boolean = False
 
@@ -80,7 +80,7 @@ Public Class UCtlEmail
         ' Unlike the current setting, no Copy is taken here, so this field refers to the object
         ' the caller passed in.
         myOldSmimeSetting = objOldSMimeSetting 'add
-        myDevDate = devDate 'add 2010/05/26 FTWⅤUG-0007,FTWⅤUG-0047
+        myDevDate = devDate
 
         'S/MIME状態表示
         dispSMimeStatus() 'add

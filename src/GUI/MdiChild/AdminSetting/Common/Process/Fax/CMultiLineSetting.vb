@@ -261,28 +261,28 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process.Fax
             ' The range is written onto the definition returned here before it is handed to the
             ' control, so the control gets the market-area range. Example: a Japan device accepts
             ' 4 to 29, and a device in an unlisted area accepts 0 to 45.
-            enmType = GetDefineItem(CConst.TypeAdminSetting.ctlTimeOfReceive2nd, objDevice) 'OKM1-C0172
+            enmType = GetDefineItem(CConst.TypeAdminSetting.ctlTimeOfReceive2nd, objDevice)
             ' Every area gets a range. EuropeLike, Korea_Taiwan and any other area fall to Case
             ' Else.
-            Select Case objDevice.WhatIsMyFaxMarketArea() 'OKM1-C0172
-                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Export '海外 OKM1-C0172
+            Select Case objDevice.WhatIsMyFaxMarketArea()
+                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Export '海外
                     ' Min and Max are set as strings, the type the definition holds them in.
-                    enmType.Min = "3" 'OKM1-C0172
-                    enmType.Max = "14" 'OKM1-C0172
-                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Japan '日本 OKM1-C0172
-                    enmType.Min = "4" 'OKM1-C0172
-                    enmType.Max = "29" 'OKM1-C0172
-                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.US_Area '北中南アメリカ OKM1-C0172
-                    enmType.Min = "0" 'OKM1-C0172
-                    enmType.Max = "8" 'OKM1-C0172
-                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Canada '北中南アメリカ OKM1-C0172
-                    enmType.Min = "0" 'OKM1-C0172
-                    enmType.Max = "9" 'OKM1-C0172
-				Case Else 'OKM1-C0172
-					enmType.Min = "0" 'OKM1-C0172
-					enmType.Max = "45" 'OKM1-C0172
-            End Select 'OKM1-C0172
-            objMfpMultiLineSetting.ctlTimeOfReceive2nd.InitControl(enmType, UCtlAdminText.ControlType.Text, objMfpMultiLineSetting.ToolTip1, objParameterInfo, CConst.IsReadOnly.No, CConst.DoDispValueOnSpread.Yes) 'OKM1-C0172
+                    enmType.Min = "3"
+                    enmType.Max = "14"
+                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Japan '日本
+                    enmType.Min = "4"
+                    enmType.Max = "29"
+                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.US_Area '北中南アメリカ
+                    enmType.Min = "0"
+                    enmType.Max = "8"
+                Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Canada '北中南アメリカ
+                    enmType.Min = "0"
+                    enmType.Max = "9"
+				Case Else
+					enmType.Min = "0"
+					enmType.Max = "45"
+            End Select
+            objMfpMultiLineSetting.ctlTimeOfReceive2nd.InitControl(enmType, UCtlAdminText.ControlType.Text, objMfpMultiLineSetting.ToolTip1, objParameterInfo, CConst.IsReadOnly.No, CConst.DoDispValueOnSpread.Yes)
             ' The sound setting is a two-way choice whose labels come from objParameterInfo, not
             ' from a definition item.
             objMfpMultiLineSetting.ctlSoundEnable2nd.InitControl(objParameterInfo.MsgFuncSetting, objParameterInfo.MsgFuncNoSetting, objMfpMultiLineSetting.ToolTip1, objParameterInfo, CConst.DoDispValueOnSpread.Yes)
@@ -318,12 +318,12 @@ Namespace GUI.MdiChild.AdminSetting.Common.Process.Fax
                         ' returned.
                         Select Case objDevice.WhatIsMyFaxMarketArea()
                             Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.EuropeLike
-                                DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_3 'OKM1-C0172
+                                DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_3
                             Case DataObjectV422.Device.Common.CEnumDefine.FaxMarketAreaType.Korea_Taiwan
-                                DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_2 'OKM1-C0172
+                                DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_2
                             Case Else
                                 DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive.Max = DEF_NUMBEROFRECIVE_15
-                        End Select 'OKM1-C0172
+                        End Select
                     End If
                     Return DefDevicePermanentSetting_Fax_MultiLinesSetting.CircuitParameter.NumberOfReceive
                 Case CConst.TypeAdminSetting.ctlTimeOfReceive2nd
