@@ -579,9 +579,6 @@ Public Class MfpPrefixSuffixSetting
             ' and False when none does.
             intIndex = lstData.SelectedItems.Item(intLoop).Index
 
-            Dim Prefic As DataObjectV422.Device.AdminSetting.Permanent.Parameter.CPrefixSetting
-            Prefic = m_DeviceInfo.DeviceData.DeviceAdminSetting.PermanentSetting.Scan.PrefixSettingList.Item(intIndex)
-
             If (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoEntryEdited) _
             Or (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSettingRegister) _
             Or (EditFlagData(intIndex) = DataObjectV422.Device.Common.CEnumDefine.EEditFlag.NoSetting) _

@@ -289,7 +289,6 @@ Namespace GUI.MdiChild.AuthSetting
 
             Dim fTemplate As Setting.Authentication.Track.Template.FList
             Dim fEdit As Setting.Authentication.Track.FEdit
-            Dim intCount As Int32
 
             Dim objTemplate As v2.Plugin.InterfaceDefine.Template.CTemplate = Me.m_ParameterInfo.FDeviceView.GetTemplate()
 
@@ -335,7 +334,7 @@ Namespace GUI.MdiChild.AuthSetting
 
                         ' The counts are refreshed, and the newly appended department, which is
                         ' the last row, is selected.
-                        intCount = Me.GetDataCount()
+                        Me.GetDataCount()
                         Me.DispListView()
                         Me.ClearSelectedRow()
                         Me.lstTrack.Items(Me.lstTrack.Items.Count - 1).Selected = True

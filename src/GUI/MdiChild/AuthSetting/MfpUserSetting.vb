@@ -254,7 +254,6 @@ Public Class MfpUserSetting
 
     Private Sub btnAdd_AcsD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd_AcsD.Click
         Dim f As GUI.Setting.Authentication.User.Template.FList
-        Dim intAddIndex As Integer
         Dim objTemplate As DRADEVIO.bt.psa.v2.Plugin.InterfaceDefine.Template.CTemplate = Me.m_ParameterInfo.FDeviceView.GetTemplate()
         Dim objNewAddItem As CUserInfo = Nothing
 
@@ -294,7 +293,7 @@ Public Class MfpUserSetting
                     .EditUserInfo.EditFlag = CEnumDefine.EEditFlag.Added
                     .EditUserInfo.IsDisplayValue = True
                     m_DeviceInfo.DeviceData.Authentication.UserCollection.Add(.EditUserInfo)
-                    intAddIndex = GetDataCount()
+                    GetDataCount()
                     DispListView()
                     ' DispListView selected row 0, so that selection is cleared first.
                     ClearSelectedRow()
