@@ -74,19 +74,19 @@ Namespace GUI.Main.FileIO
             'Exec File Import
             Dim impRes As PSA.v4.DataObjectV422.CDevice = MainControl.CLocalFileConctol.ImportLocalFile(ImptFilePath, Key)
 
-            ' Despite the name, True means the import may go on. Each failed check below only
+            ' True means the import may go on. Each failed check below only
             ' clears it, so one mismatch is enough to reject the file.
-            Dim ImportErrFlg As Boolean = True
+            Dim ImportOkFlg As Boolean = True
             If impRes Is Nothing Then
-                ImportErrFlg = False
+                ImportOkFlg = False
             Else
                 'Suitable data for registered device
                 If impRes.SysObjectId <> _DeviceManagementInfo.SysObjectId Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                 End If
 
                 If impRes.MacAddress <> _DeviceManagementInfo.MacAddress Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                 End If
 
             End If
@@ -94,7 +94,7 @@ Namespace GUI.Main.FileIO
 
             ' Returns before _Device is assigned, so the caller's device is left untouched on any
             ' failure.
-            If Not ImportErrFlg Then
+            If Not ImportOkFlg Then
                 Return False
             End If
 
@@ -131,13 +131,13 @@ Namespace GUI.Main.FileIO
             Dim dummy2 As String = ""
             CSubjectContent.Validator(impRes.DeviceData.DeviceAdminSetting.PermanentSetting.Scan, dummy2)
             '3. adjust all of edit flag
-            If ImportErrFlg Then
+            If ImportOkFlg Then
                 ' Edit flags must be set before the device is handed back through _Device.
                 setAddressDataEditFlag(impRes)
                 _Device = impRes
             End If
 
-            Return ImportErrFlg
+            Return ImportOkFlg
 
         End Function
         ''' <summary>
@@ -182,20 +182,20 @@ Namespace GUI.Main.FileIO
             'Exec File Import
             Dim impRes As PSA.v4.DataObjectV422.CDevice = MainControl.CLocalFileConctol.ImportLocalFile(ImptFilePath, Key)
 
-            Dim ImportErrFlg As Boolean = True
+            Dim ImportOkFlg As Boolean = True
             If impRes Is Nothing Then
-                ImportErrFlg = False
+                ImportOkFlg = False
             Else
                 'Suitable data for registered device
                 If impRes.SysObjectId <> _DeviceManagementInfo.SysObjectId Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                     ' A device mismatch both rejects the file and sets bDeviceConflict, so the
                     ' caller can report the reason.
                     bDeviceConflict = True
                 End If
 
                 If impRes.MacAddress <> _DeviceManagementInfo.MacAddress Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                     bDeviceConflict = True
                 End If
 
@@ -204,7 +204,7 @@ Namespace GUI.Main.FileIO
                 ' to the Else branch.
                 If Not impRes.DeviceDataB02.DeviceAdminSetting.DeviceDetailInfo.LoadingOption.Hdd.Installed.Equals(_CurrentDevice.DeviceDataB02.DeviceAdminSetting.DeviceDetailInfo.LoadingOption.Hdd.Installed) Then
                     If impRes.DeviceDataB02.DeviceAdminSetting.DeviceDetailInfo.LoadingOption.Hdd.IsInstalled AndAlso Not _CurrentDevice.DeviceDataB02.DeviceAdminSetting.DeviceDetailInfo.LoadingOption.Hdd.IsInstalled Then
-                        ImportErrFlg = False
+                        ImportOkFlg = False
                         bOptionConflict = True
                     Else
                         'HDDは強制的にインストールさせる
@@ -229,19 +229,19 @@ Namespace GUI.Main.FileIO
 
                 ' A backup using LocalMFP authentication is always rejected as an option conflict.
                 If impRes.DeviceDataB02.Authentication.AuthSetting.AuthenticateMode = PSA.v4.DataObjectV422.Device.UserAuth.CAuthSetting.EAuthMode.LocalMFP Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                     bOptionConflict = True
                 End If
 
                 ' Security level and password agreement must equal the current device's values
                 ' exactly. A difference rejects the file and sets OnSecurity.
                 If Not impRes.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Security.SecurityLevel.Equals(_CurrentDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Security.SecurityLevel) Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                     OnSecurity = True
                 End If
 
                 If Not impRes.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Security.PasswordAgreement.Equals(_CurrentDevice.DeviceDataB02.DeviceAdminSetting.PermanentSetting.Security.PasswordAgreement) Then
-                    ImportErrFlg = False
+                    ImportOkFlg = False
                     OnSecurity = True
                 End If
 
@@ -262,7 +262,7 @@ Namespace GUI.Main.FileIO
                 End If
 
                 ' Card and biometric conflicts only set bDeviceConflict and do not clear
-                ' ImportErrFlg. The import still returns True, and the caller must check the flag.
+                ' ImportOkFlg. The import still returns True, and the caller must check the flag.
                 If CanUseAuthDevice Then
                     ' DeviceAuthMethod is compared case-sensitively. Any value other than these
                     ' two exact strings skips the conflict check.
@@ -280,7 +280,7 @@ Namespace GUI.Main.FileIO
             End If
 
 
-            If Not ImportErrFlg Then
+            If Not ImportOkFlg Then
                 Return False
             End If
 
