@@ -95,6 +95,18 @@ Public Class CoreTests
     End Sub
 
     <Fact>
+    Public Sub CounterValidatorsReportTheSizeCounterEntryThatFails()
+        Dim objTrack As New UserAuth.Parameter.CTrackCounter
+        Dim objUser As New UserAuth.Parameter.CAuthCounter With {.AuthNo = "1"}
+        objTrack.TotalSizeCounterList.Add(New UserAuth.Parameter.CTypeCounter With {.SizeCode = New String("A"c, 17)})
+        objUser.TotalSizeCounterList.Add(New UserAuth.Parameter.CTypeCounter With {.SizeCode = "A4", .Count = "-1"})
+        Assert.False(Valid.UserAuth.TrackCounter.Valid(objTrack, Validater.DefAuth_TrackCounter))
+        Assert.Equal(TRACK_COUNTER.TotalSizeCounterList_SizeCounter_SizeCode, Validater.ErrorItem_TRACK_COUNTER)
+        Assert.False(Valid.UserAuth.AuthCounter.Valid(objUser, Validater.DefAuth_AuthCounter))
+        Assert.Equal(AUTH_COUNTER.TotalSizeCounterList_SizeCounter_Count, Validater.ErrorItem_AUTH_COUNTER)
+    End Sub
+
+    <Fact>
     Public Sub SpeedDialValidatorChecksTheFtpPortTheBoxAndTheName()
         Dim strError As String = Nothing
         Dim objAbbr As New Address.CAbbr

@@ -275,6 +275,8 @@ Namespace Define.Constant
             ScanFaxCounterList_ScanFaxCounter_CounterType
             ScanFaxCounterList_ScanFaxCounter_Count
             TotalSizeCounterList_ArraySize
+            TotalSizeCounterList_SizeCounter_SizeCode
+            TotalSizeCounterList_SizeCounter_Count
         End Enum
 
         ''' <summary>ユーザー集計</summary>
@@ -294,6 +296,8 @@ Namespace Define.Constant
             ScanFaxCounterList_ScanFaxCounter_CounterType
             ScanFaxCounterList_ScanFaxCounter_Count
             TotalSizeCounterList_ArraySize
+            TotalSizeCounterList_SizeCounter_SizeCode
+            TotalSizeCounterList_SizeCounter_Count
         End Enum
 
         ''' <summary>認証サーバー情報</summary>

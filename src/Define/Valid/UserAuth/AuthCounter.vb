@@ -149,12 +149,12 @@ Namespace Define.Valid.UserAuth
 
 				For i As Integer = 0 To objCounter.TotalSizeCounterList.Count - 1
 					If Not chkDefineItem(objCounter.TotalSizeCounterList(i).SizeCode, objDefObject.TotalSizeCounterList.SizeCounter.SizeCode) Then
-						Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.ScanFaxCounterList_ScanFaxCounter_CounterType
+						Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.TotalSizeCounterList_SizeCounter_SizeCode
 						Validater.ErrorArrayPoint = i
 						Return False
 					End If
 					If Not chkDefineItem(objCounter.TotalSizeCounterList(i).Count, objDefObject.TotalSizeCounterList.SizeCounter.Count) Then
-						Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.ScanFaxCounterList_ScanFaxCounter_Count
+						Validater.ErrorItem_AUTH_COUNTER = Constant.Fixed.AUTH_COUNTER.TotalSizeCounterList_SizeCounter_Count
 						Validater.ErrorArrayPoint = i
 						Return False
 					End If

@@ -195,14 +195,14 @@ Namespace Define.Valid.UserAuth
                     For idx5 = 0 To .TotalSizeCounterList.Count - 1
                         'TotalSizeCounter//SizeCode一致チェック
                         If chkDefineItem(.TotalSizeCounterList(idx5).SizeCode, objDefObject.TotalSizeCounterList.SizeCounter.SizeCode) = False Then
-                            Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.ScanFaxCounterList_ScanFaxCounter_CounterType
+                            Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.TotalSizeCounterList_SizeCounter_SizeCode
                             Validater.ErrorArrayPoint = idx5
                             Return False
                         End If
 
                         'TotalSizeCounter//Count一致チェック
                         If chkDefineItem(.TotalSizeCounterList(idx5).Count, objDefObject.TotalSizeCounterList.SizeCounter.Count) = False Then
-                            Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.ScanFaxCounterList_ScanFaxCounter_Count
+                            Validater.ErrorItem_TRACK_COUNTER = Constant.Fixed.TRACK_COUNTER.TotalSizeCounterList_SizeCounter_Count
                             Validater.ErrorArrayPoint = idx5
                             Return False
                         End If
