@@ -33,9 +33,9 @@ Namespace GUI
         Public Function GetPageCopyBindName(ByVal strBind As String) As String
             Select Case strBind
                 Case "LeftBind"
-                    Return myPageCopyBindNameRight
-                Case "RightBind"
                     Return myPageCopyBindNameLeft
+                Case "RightBind"
+                    Return myPageCopyBindNameRight
             End Select
             Return ""
         End Function
